@@ -1,0 +1,10 @@
+Namespace ApiKeys
+    ''' <summary>
+    ''' Only the "key" field is read; any other fields in the reply are ignored.
+    ''' </summary>
+    <System.Runtime.Serialization.DataContract()> _
+    Friend Class ApiKeyResult
+        <System.Runtime.Serialization.DataMember(Name:="key")> _
+        Public Property Key() As String
+    End Class
+End Namespace

@@ -1,0 +1,11 @@
+#!/bin/bash
+# Installs what is missing (Mono, Xvfb), builds every project and runs the tests under Mono and Xvfb.
+set -o pipefail
+cd "$(dirname "$0")"
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v xauth >/dev/null; then
+  export DEBIAN_FRONTEND=noninteractive
+  apt-get update -q && apt-get install -y -q mono-complete xvfb xauth || exit 1
+fi
+export MONO_IOMAP=all
+dotnet build MELVANIA.slnx -nologo -v q || exit 1
+xvfb-run -a dotnet test MELVANIA.slnx --no-build -nologo

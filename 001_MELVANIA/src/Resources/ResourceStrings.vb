@@ -55,11 +55,21 @@ Namespace Resources
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
         Friend Function GetBitmapPrimary() As System.Drawing.Bitmap
-            ' A missing resource returns Nothing. A resource named "en" that is not a Bitmap makes
+            ' A missing resource returns Nothing. A resource named "advanced" that is not a Bitmap makes
             ' CType throw InvalidCastException.
-            Dim obj As Object = Manager.GetObject("en", resourceCulture)
+            Dim obj As Object = Manager.GetObject("advanced", resourceCulture)
             Return CType(obj, System.Drawing.Bitmap)
         End Function
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
+        Friend ReadOnly Property security_high_16() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = Manager.GetObject("security_high_16", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
 
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.

@@ -29,7 +29,7 @@ Namespace MELVANIA.Core.RallaLin.SharedServices
             Me.results = results
         End Sub
         
-        Public ReadOnly Property Result() As MELVANIA.Core.enumActivationResult
+        Public ReadOnly Property Result() As enumActivationResult
             Get
                 ' RaiseExceptionIfNecessary throws when the call failed or was cancelled. A
                 ' failure gives TargetInvocationException wrapping Error, and a cancellation gives
@@ -38,7 +38,7 @@ Namespace MELVANIA.Core.RallaLin.SharedServices
                 Me.RaiseExceptionIfNecessary
                 ' CType does not validate enum values, so a number the service sends outside the
                 ' defined members passes through unchanged.
-                Return CType(Me.results(0),MELVANIA.Core.enumActivationResult)
+                Return CType(Me.results(0),enumActivationResult)
             End Get
         End Property
         
@@ -65,10 +65,10 @@ Namespace MELVANIA.Core.RallaLin.SharedServices
             Me.results = results
         End Sub
         
-        Public ReadOnly Property Result() As MELVANIA.Core.enumDeactivationResult
+        Public ReadOnly Property Result() As enumDeactivationResult
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),MELVANIA.Core.enumDeactivationResult)
+                Return CType(Me.results(0),enumDeactivationResult)
             End Get
         End Property
     End Class
@@ -86,10 +86,10 @@ Namespace MELVANIA.Core.RallaLin.SharedServices
             Me.results = results
         End Sub
         
-        Public ReadOnly Property Result() As MELVANIA.Core.enumLicenseUnlockRequestResult
+        Public ReadOnly Property Result() As enumLicenseUnlockRequestResult
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),MELVANIA.Core.enumLicenseUnlockRequestResult)
+                Return CType(Me.results(0),enumLicenseUnlockRequestResult)
             End Get
         End Property
     End Class
@@ -243,11 +243,11 @@ Namespace MELVANIA.Core.RallaLin.SharedServices
         ''' namespace. Renaming a property or changing the namespace stops that element from being
         ''' read, and the field silently keeps its default.
         ''' </summary>
-        Private resultField As MELVANIA.Core.enumCheckUpdateResult
+        Private resultField As enumCheckUpdateResult
         
         Private versionField As String
         
-        Public Property Result() As MELVANIA.Core.enumCheckUpdateResult
+        Public Property Result() As enumCheckUpdateResult
             Get
                 Return Me.resultField
             End Get

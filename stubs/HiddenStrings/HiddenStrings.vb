@@ -1,0 +1,38 @@
+' Stand-in for the hidden-string tables the code looks its texts up in: Localization.StringTable (001),
+' StringTable.ResourceStrings (007) and c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq (002). The tables themselves are not
+' part of the code and are not decoded here: each lookup returns its own number as text, so every lookup stays
+' distinct.
+
+Namespace Localization
+
+    Public NotInheritable Class StringTable
+        Public Shared Function GetString(intID As Integer) As String
+            Return CStr(intID)
+        End Function
+    End Class
+
+End Namespace
+
+Namespace StringTable
+
+    Public NotInheritable Class ResourceStrings
+        Public Shared Function GetString(intID As Integer) As String
+            Return CStr(intID)
+        End Function
+
+        Public Shared Function l56H0eyG2U(intID As Integer) As String
+            Return CStr(intID)
+        End Function
+    End Class
+
+End Namespace
+
+Namespace c3XiaWhsO99xaq5naY
+
+    Public NotInheritable Class TwkoxJ3IGi8iUJ0PYq
+        Public Shared Function eiuFsnbOHB(intID As Integer) As String
+            Return CStr(intID)
+        End Function
+    End Class
+
+End Namespace

@@ -27,7 +27,7 @@ Partial Public Class OutputAddInGemini
 
     Protected Overrides ReadOnly Property Category As OutputCategory
         Get
-            Return OutputCategory.IssueTracker
+            Return OutputCategory.BugTracker
         End Get
     End Property
 
@@ -75,7 +75,7 @@ Partial Public Class OutputAddInGemini
     ''' </summary>
     Protected Overrides ReadOnly Property Description As String
         Get
-            Return Core.LanguageRecources.LanguageRecources.GetText(10867)
+            Return Core.LanguageRecources.Instance.GetText(10867)
         End Get
     End Property
 
@@ -89,7 +89,7 @@ Partial Public Class OutputAddInGemini
         ' A new output starts with proxy port 8080, PNG at quality 100, opening items in the
         ' browser, and last project, item type and issue IDs of 1. It is only kept if the user
         ' confirms the edit dialog.
-        Dim objOutput As New clsOutputGemini(Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, Core.enumLoginType.CredentialsOfThisOutput, String.Empty, String.Empty, Core.enumFileNameType.DEfault, Core.OutputHelper.GetDefaultFileNameText, Core.enumImageFormat.PNG, 100, blnOpenItemInBrowser:=True, intLastProjectID:=1, intLastItemTypeID:=1, intLastIssueID:=1)
+        Dim objOutput As New clsOutputGemini(Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, Core.enumLoginType.FixedCredentials, String.Empty, String.Empty, Core.enumFileNameType.FixedText, Core.OutputHelper.GetDefaultFileNameText, Core.enumImageFormat.PNG, 100, blnOpenItemInBrowser:=True, intLastProjectID:=1, intLastItemTypeID:=1, intLastIssueID:=1)
         Return EditOutput(objFormOwner, objOutput)
     End Function
 
@@ -173,10 +173,10 @@ Partial Public Class OutputAddInGemini
                                                CBool(objOutputValues.Item("ProxyUseautentication", False).Value),
                                                objOutputValues.Item("ProxyUserName", String.Empty).Value,
                                                Core.CryptHelper.Decrypt(objOutputValues.Item("ProxyPassword", String.Empty).Value),
-                                               CInt(objOutputValues.Item("LoginType", Core.enumLoginType.CredentialsOfThisOutput).Value),
+                                               CInt(objOutputValues.Item("LoginType", Core.enumLoginType.FixedCredentials).Value),
                                                objOutputValues.Item("UserName", "").Value,
                                                Core.CryptHelper.Decrypt(objOutputValues.Item("Password", "").Value),
-                                               CInt(objOutputValues.Item("FileNameType", Core.enumFileNameType.DEfault).Value),
+                                               CInt(objOutputValues.Item("FileNameType", Core.enumFileNameType.FixedText).Value),
                                                objOutputValues.Item("FileNameValue", Core.OutputHelper.GetDefaultFileNameText).Value,
                                                CInt(objOutputValues.Item("ImageFormat", Core.enumImageFormat.PNG).Value),
                                                CInt(objOutputValues.Item("ImageQuality", 100).Value),
@@ -209,7 +209,7 @@ Partial Public Class OutputAddInGemini
             While Not blnSuccess
 
                 If Not objLoginHelper.Login Then
-                    objSendResult.Result = enumSendResult.Cancelled
+                    objSendResult.Result = enumSendResult.Canceled
                     Exit Sub
                 End If
 
@@ -217,7 +217,7 @@ Partial Public Class OutputAddInGemini
                     ' Windows authentication passes empty user name and password with the
                     ' integrated flag set. Every other login type sends the credentials held by
                     ' the login helper.
-                    If objLoginHelper.RememberLoginType = Core.enumLoginType.CurrentWindowsUser Then
+                    If objLoginHelper.RememberLoginType = Core.enumLoginType.IntegratedAuthentication Then
                         objGeminiServices = New CounterSoft.Gemini.WebServices.ServiceManager(objOutput.URL, "", "", "", True)
                     Else
                         objGeminiServices = New CounterSoft.Gemini.WebServices.ServiceManager(objOutput.URL, objLoginHelper.UserName, objLoginHelper.Password, "", False)
@@ -234,7 +234,7 @@ Partial Public Class OutputAddInGemini
                     blnSuccess = objCurrentUser.UserID > 0
                 Catch ex As UriFormatException
                     objSendResult.Result = enumSendResult.Failed
-                    objSendResult.ResultMessage = Core.LanguageRecources.LanguageRecources.GetText(11125)
+                    objSendResult.ResultMessage = Core.LanguageRecources.Instance.GetText(11125)
                     Exit Sub
                 Catch ex As Net.WebException
                     objSendResult.Result = enumSendResult.Failed
@@ -257,7 +257,7 @@ Partial Public Class OutputAddInGemini
             ' A False result means the user closed the issue dialog without confirming, and the
             ' send is reported as Cancelled.
             If Not CBool(Core.MainThreadHelper.InvokeOnMainThread(New MainThreadCallback(AddressOf ShowIssueDialog), objArguments)) Then
-                objSendResult.Result = enumSendResult.Cancelled
+                objSendResult.Result = enumSendResult.Canceled
                 Exit Sub
             End If
 
@@ -298,7 +298,7 @@ Partial Public Class OutputAddInGemini
                 ' fails before any comment or attachment is uploaded.
                 If IsNothing(objIssue) OrElse objIssue.IssueID <> objResult.IssueID Then
                     objSendResult.Result = enumSendResult.Failed
-                    objSendResult.ResultMessage = Core.LanguageRecources.LanguageRecources.GetText(11185)
+                    objSendResult.ResultMessage = Core.LanguageRecources.Instance.GetText(11185)
                     Exit Sub
                 End If
 
@@ -342,7 +342,7 @@ Partial Public Class OutputAddInGemini
                 End If
             End If
 
-            objSendResult.Result = enumSendResult.Existing
+            objSendResult.Result = enumSendResult.Success
         Catch ex As Exception
             Core.LogHelper.WriteLog(ex)
             objSendResult.Result = enumSendResult.Failed

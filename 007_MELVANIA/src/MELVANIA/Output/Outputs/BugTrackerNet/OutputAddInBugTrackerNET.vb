@@ -9,7 +9,7 @@ Imports MELVANIA.Output.V2
 Namespace MELVANIA.Output.Outputs.BugTrackerNet
 
     Public Class OutputAddInBugTrackerNET
-        Inherits OutputAddIn(Of clsOutputBugTrackerNET, clsBugTrackerNETSendOptions)
+        Inherits MELVANIA.Output.V2.OutputAddIn(Of clsOutputBugTrackerNET, clsBugTrackerNETSendOptions)
 
         Protected Overrides ReadOnly Property ID As Guid
             Get
@@ -61,14 +61,14 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
 
         Protected Overrides ReadOnly Property Description As String
             Get
-                Return LanguageRecources.GetText("Dieses Modul ermöglicht Screenshots an ein BugTracker.NET zu senden.")
+                Return LanguageRecources.Instance.GetText("Dieses Modul ermöglicht Screenshots an ein BugTracker.NET zu senden.")
             End Get
         End Property
 
         Protected Overrides Function CreateOutput(ByVal objFormOwner As IWin32Window) As clsOutputBugTrackerNET
             ' A new output starts with proxy port 8080, quality 100, opening in the browser, and
             ' LastBugID 1.
-            Dim objOutput As New clsOutputBugTrackerNET(Me.Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.Default, String.Empty, String.Empty, enumFileNameType.None, OutputHelper.GetDefaultFileNameText, enumImageFormat.PNG, 100, True, 1)
+            Dim objOutput As New clsOutputBugTrackerNET(Me.Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.OnDemand, String.Empty, String.Empty, enumFileNameType.FixedText, OutputHelper.GetDefaultFileNameText, enumImageFormat.PNG, 100, True, 1)
             Return EditOutput(objFormOwner, objOutput)
         End Function
 
@@ -149,7 +149,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
                 ' outcome falls through to LoginFailed and signs in again.
                 Do
                     If objLoginHelper.Login = False Then
-                        objSendResult.Result = enumSendResult.Cancel
+                        objSendResult.Result = enumSendResult.Canceled
                         Exit Sub
                     End If
 
@@ -211,7 +211,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
                         ' GetResponse throws a WebException for HTTP error statuses, so these end
                         ' the send at once with no new login. For the same reason, the StatusCode
                         ' check above only sees success codes.
-                        objSendResult.Result = enumSendResult.False
+                        objSendResult.Result = enumSendResult.Failed
                         objSendResult.ResultMessage = ex.Message
                         Exit Sub
                     Catch ex As Exception
@@ -230,19 +230,19 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
                     Dim strAddress As String = objOutput.URL & "/edit_bug.aspx?id=" & intBugID.ToString
                     Dim strErrorMessage As String = String.Empty
                     If BrowserHelper.OpenURLInDefaultBrowser(strAddress, strErrorMessage) = False Then
-                        objSendResult.Result = enumSendResult.False
+                        objSendResult.Result = enumSendResult.Failed
                         objSendResult.ResultMessage = strErrorMessage
                         Exit Sub
                     End If
                 End If
 
-                objSendResult.Result = enumSendResult.True
+                objSendResult.Result = enumSendResult.Success
             Catch ex As UriFormatException
-                objSendResult.Result = enumSendResult.False
-                objSendResult.ResultMessage = LanguageRecources.GetText("Die URL ist ungültig.")
+                objSendResult.Result = enumSendResult.Failed
+                objSendResult.ResultMessage = LanguageRecources.Instance.GetText("Die URL ist ungültig.")
             Catch ex As Exception
                 LogHelper.WriteLog(ex)
-                objSendResult.Result = enumSendResult.False
+                objSendResult.Result = enumSendResult.Failed
                 objSendResult.ResultMessage = ex.Message
             End Try
         End Sub

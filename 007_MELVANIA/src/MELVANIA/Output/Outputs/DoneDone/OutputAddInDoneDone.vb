@@ -8,7 +8,7 @@ Imports System.Web.Services.Protocols
 Namespace MELVANIA.Output.Outputs.DoneDone
 Partial Public Class OutputAddInDoneDone
 
-    Inherits OutputAddIn(Of clsOutputDoneDone, IOutputSendOptions)
+    Inherits MELVANIA.Output.V2.OutputAddIn(Of clsOutputDoneDone, IOutputSendOptions)
 
 
 #Region "Public Sub New"
@@ -34,7 +34,7 @@ Partial Public Class OutputAddInDoneDone
 
     Protected Overrides ReadOnly Property Category() As MELVANIA.Output.OutputCategory
         Get
-            Return OutputCategory.IssueTracker
+            Return OutputCategory.BugTracker
         End Get
     End Property
 
@@ -70,7 +70,7 @@ Partial Public Class OutputAddInDoneDone
 
     Protected Overrides ReadOnly Property Description() As String
         Get
-            Return GetText("Ausgabeziel_DoneDone_Beschreibung")
+            Return LanguageRecources.Instance.GetText("Ausgabeziel_DoneDone_Beschreibung")
         End Get
     End Property
 
@@ -83,7 +83,7 @@ Partial Public Class OutputAddInDoneDone
 
         ' These defaults match the fallbacks in DeserializeOutput: proxy port 8080, quality 100,
         ' every Last ID 1. Change both places together.
-        objOutput = New clsOutputDoneDone(Me.Name, String.Empty, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.Standard, String.Empty, String.Empty, enumFileNameType.Fuerher, OutputHelper.GetDefaultFileNameText(), enumImageFormat.PNG, 100, True, 1, 1, 1, 1, 1)
+        objOutput = New clsOutputDoneDone(Me.Name, String.Empty, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.OnDemand, String.Empty, String.Empty, enumFileNameType.FixedText, OutputHelper.GetDefaultFileNameText(), enumImageFormat.PNG, 100, True, 1, 1, 1, 1, 1)
 
         Return EditOutput(objFormOwner, objOutput)
     End Function
@@ -134,7 +134,7 @@ Partial Public Class OutputAddInDoneDone
             ' exception end it as Failed.
             Do Until blnProjectsSuccess
                 If Not objLoginHelper.Login() Then
-                    objSendResult.Result = enumSendResult.Cancelled
+                    objSendResult.Result = enumSendResult.Canceled
                     Exit Sub
                 End If
 
@@ -211,7 +211,7 @@ Partial Public Class OutputAddInDoneDone
             ' helper rather than from this send routine. A False result means the user closed the
             ' dialog without OK.
             If Not CBool(MainThreadHelper.InvokeOnMainThread(New ShowSendOptionsDelegate(AddressOf GetSendOptionsOnMainThread), objInvokeParams)) Then
-                objSendResult.Result = enumSendResult.Cancelled
+                objSendResult.Result = enumSendResult.Canceled
                 Exit Sub
             End If
 
@@ -307,7 +307,7 @@ Partial Public Class OutputAddInDoneDone
             objSendResult.Result = enumSendResult.Success
         Catch ex As UriFormatException
             objSendResult.Result = enumSendResult.Failed
-            objSendResult.ResultMessage = GetText("Ausgabeziel_Allgemein_UngueltigeURL")
+            objSendResult.ResultMessage = LanguageRecources.Instance.GetText("Ausgabeziel_Allgemein_UngueltigeURL")
         Catch ex As Exception
             LogHelper.WriteLog(ex)
             objSendResult.Result = enumSendResult.Failed
@@ -393,10 +393,10 @@ Partial Public Class OutputAddInDoneDone
                                      CBool(objOutputValues("ProxyUseAuthentication", CStr(False)).Value),
                                      objOutputValues("ProxyUserName", String.Empty).Value,
                                      CryptHelper.Decrypt(objOutputValues("ProxyPassword", String.Empty).Value),
-                                     CType(objOutputValues("LoginType", CStr(enumLoginType.Standard)).Value, enumLoginType),
+                                     CType(objOutputValues("LoginType", CStr(enumLoginType.OnDemand)).Value, enumLoginType),
                                      objOutputValues("UserName", "").Value,
                                      CryptHelper.Decrypt(objOutputValues("Password", "").Value),
-                                     CType(objOutputValues("FileNameType", CStr(enumFileNameType.Fuerher)).Value, enumFileNameType),
+                                     CType(objOutputValues("FileNameType", CStr(enumFileNameType.FixedText)).Value, enumFileNameType),
                                      objOutputValues("FileNameValue", OutputHelper.GetDefaultFileNameText()).Value,
                                      CType(objOutputValues("ImageFormat", CStr(enumImageFormat.PNG)).Value, enumImageFormat),
                                      CInt(objOutputValues("ImageQuality", CStr(100)).Value),

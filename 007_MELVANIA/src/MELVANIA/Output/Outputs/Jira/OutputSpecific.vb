@@ -12,7 +12,7 @@ Namespace MELVANIA.Output.Outputs.Jira
     ''' Class to add the output to the output list in MELVANIA.UI
     ''' </summary>
     Partial Public Class OutputAddInJira
-        Inherits OutputAddIn(Of OutputJira, IOutputSendOptions)
+        Inherits MELVANIA.Output.V2.OutputAddIn(Of OutputJira, IOutputSendOptions)
 
         Protected Overrides ReadOnly Property ID As Guid
             Get
@@ -66,14 +66,14 @@ Namespace MELVANIA.Output.Outputs.Jira
 
         Protected Overrides ReadOnly Property Description As String
             Get
-                Return LanguageRecources.LanguageRecources.GetText("DESCRIPTION_BUGTRACKER_JIRA")
+                Return LanguageRecources.Instance.GetText("DESCRIPTION_BUGTRACKER_JIRA")
             End Get
         End Property
 
         Protected Overrides Function CreateOutput(ByVal objFormOwner As IWin32Window) As OutputJira
             ' These defaults (proxy port 8080, quality 100, open in browser, issue type 0, issue
             ' number 1) match the fallbacks in DeserializeOutput, so change both together.
-            Dim objOutput As New OutputJira(Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, Core.enumLoginType.UserNameAndPassword, String.Empty, String.Empty, Core.enumFileNameType.Default, OutputHelper.GetDefaultFileNameText, Core.enumImageFormat.Default, 100, True, String.Empty, 0, 1)
+            Dim objOutput As New OutputJira(Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, Core.enumLoginType.OnDemand, String.Empty, String.Empty, Core.enumFileNameType.FixedText, OutputHelper.GetDefaultFileNameText, Core.enumImageFormat.Png, 100, True, String.Empty, 0, 1)
             Return EditOutput(objFormOwner, objOutput)
         End Function
 
@@ -148,12 +148,12 @@ Namespace MELVANIA.Output.Outputs.Jira
                                   CBool(objOutputValues(OUTPUT_OPTION_PROXY_USE_AUTHENTICATION, CStr(False)).Value),
                                   objOutputValues(OUTPUT_OPTION_PROXY_USER_NAME, String.Empty).Value,
                                   CryptHelper.Decrypt(objOutputValues(OUTPUT_OPTION_PROXY_PASSWORD, String.Empty).Value),
-                                  CType(CInt(objOutputValues(OUTPUT_OPTION_LOGIN_TYPE, CStr(enumLoginType.UserNameAndPassword)).Value), enumLoginType),
+                                  CType(CInt(objOutputValues(OUTPUT_OPTION_LOGIN_TYPE, CStr(enumLoginType.OnDemand)).Value), enumLoginType),
                                   objOutputValues(OUTPUT_OPTION_USERNAME, "").Value,
                                   CryptHelper.Decrypt(objOutputValues(OUTPUT_OPTION_PASSWORD, "").Value),
-                                  CType(CInt(objOutputValues(OUTPUT_OPTION_FILE_NAME_TYPE, CStr(enumFileNameType.Default)).Value), enumFileNameType),
+                                  CType(CInt(objOutputValues(OUTPUT_OPTION_FILE_NAME_TYPE, CStr(enumFileNameType.FixedText)).Value), enumFileNameType),
                                   objOutputValues(OUTPUT_OPTION_FILE_NAME_VALUE, OutputHelper.GetDefaultFileNameText).Value,
-                                  CType(CInt(objOutputValues(OUTPUT_OPTION_IMAGE_FORMAT, CStr(enumImageFormat.Default)).Value), enumImageFormat),
+                                  CType(CInt(objOutputValues(OUTPUT_OPTION_IMAGE_FORMAT, CStr(enumImageFormat.Png)).Value), enumImageFormat),
                                   CInt(objOutputValues(OUTPUT_OPTION_IMAGE_QUALITY, CStr(100)).Value),
                                   CBool(objOutputValues(OUTPUT_OPTION_OPEN_ITEM_IN_BROWSER, CStr(True)).Value),
                                   objOutputValues(OUTPUT_OPTION_LAST_POROJECT_KEY, String.Empty).Value,
@@ -182,7 +182,7 @@ Namespace MELVANIA.Output.Outputs.Jira
 
                     'LOGIN
                     If Not objLoginHelper.Login Then
-                        objSendResult.Result = enumSendResult.Cancel
+                        objSendResult.Result = enumSendResult.Canceled
                         Return
                     End If
 
@@ -228,7 +228,7 @@ Namespace MELVANIA.Output.Outputs.Jira
                     ' the user cancelled.
                     If Not CBool(MainThreadHelper.InvokeOnMainThread(New SendAsync_EditOptionsDelegate(AddressOf SendAsync_EditOptions), objData)) Then
                         'user has cancelled the form
-                        objSendResult.Result = enumSendResult.Cancel
+                        objSendResult.Result = enumSendResult.Canceled
                         Return
                     End If
 
@@ -334,7 +334,7 @@ Namespace MELVANIA.Output.Outputs.Jira
 
             Catch ex_uriFormat As UriFormatException
                 objSendResult.Result = enumSendResult.Failed
-                objSendResult.ResultMessage = LanguageRecources.LanguageRecources.GetText("ERROR_ENTER_VALID_URL")
+                objSendResult.ResultMessage = LanguageRecources.Instance.GetText("ERROR_ENTER_VALID_URL")
             Catch ex As Exception
                 ' Any other error is logged and its message is returned as the result.
                 LogHelper.WriteLog(ex)

@@ -24,7 +24,7 @@ Public Class OutputAddInTwitPic
 
     Protected Overrides ReadOnly Property Category As OutputCategory
         Get
-            Return OutputCategory.Imaging
+            Return OutputCategory.MediaSharing
         End Get
     End Property
 
@@ -60,7 +60,7 @@ Public Class OutputAddInTwitPic
 
     Protected Overrides ReadOnly Property Description As String
         Get
-            Return LanguageRecources.LanguageRecources.GetText(901)
+            Return LanguageRecources.Instance.GetText(901)
         End Get
     End Property
 
@@ -71,7 +71,7 @@ Public Class OutputAddInTwitPic
     Protected Overrides Function CreateOutput(objFormOwner As System.Windows.Forms.IWin32Window) As clsOutputTwitPic
         ' These are the defaults for a new output. The user edits them before the output exists,
         ' and a cancelled dialog creates nothing.
-        Dim objOutput As New clsOutputTwitPic(Name, False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.TwitterLogin, String.Empty, String.Empty, True, False)
+        Dim objOutput As New clsOutputTwitPic(Name, False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.OnDemand, String.Empty, String.Empty, True, False)
         Return EditOutput(objFormOwner, objOutput)
     End Function
 
@@ -147,7 +147,7 @@ Public Class OutputAddInTwitPic
                                     objOutputValues("ProxyUseAuthentication", False).Value,
                                     objOutputValues("ProxyUserName", String.Empty).Value,
                                     CryptHelper.Decrypt(objOutputValues("ProxyPassword", String.Empty).Value),
-                                    objOutputValues("LoginType", enumLoginType.TwitterLogin).Value,
+                                    objOutputValues("LoginType", enumLoginType.OnDemand).Value,
                                     objOutputValues("UserName", String.Empty).Value,
                                     CryptHelper.Decrypt(objOutputValues("Password", String.Empty).Value),
                                     objOutputValues("OpenItemInBrowser", True).Value,
@@ -158,7 +158,7 @@ Public Class OutputAddInTwitPic
         Try
             Dim objLoginHelper As New LoginHelper(objOutput, objOutput)
             Dim objProxy As Net.WebProxy = OutputHelper.GetOutputProxy(objOutput)
-            Dim objOutputImageFormat As New MELVANIA.Core.Output.OutputImageFormat(objImageData.Image, 9090, enumImageFormat.JPG, 100)
+            Dim objOutputImageFormat As New MELVANIA.Core.Output.OutputImageFormat(objImageData.Image, 9090, enumImageFormat.Jpeg, 100)
             Dim strItemUrl As String = String.Empty
 
             ' Only three things end this loop: Success leaves it, FatalError reports an error, and
@@ -166,7 +166,7 @@ Public Class OutputAddInTwitPic
             ' LoginFailed and tries again.
             Do
                 If objLoginHelper.Login = False Then
-                    objSendResult.Result = enumSendResult.RetryOrCancelLater
+                    objSendResult.Result = enumSendResult.Canceled
                     Exit Sub
                 End If
 
@@ -179,7 +179,7 @@ Public Class OutputAddInTwitPic
                     Case TwitPicApi.TwitPicClient.LoginResult.Success
                         Exit Do
                     Case TwitPicApi.TwitPicClient.LoginResult.FatalError
-                        objSendResult.Result = enumSendResult.Error
+                        objSendResult.Result = enumSendResult.Failed
                         objSendResult.ResultMessage = strErrorMessage
                         Exit Sub
                 End Select
@@ -212,7 +212,7 @@ Public Class OutputAddInTwitPic
                 ' The upload has already succeeded at this point. A browser failure still reports
                 ' the whole send as Error with the browser's message.
                 If BrowserHelper.OpenURLInDefaultBrowser(strItemUrl, strErrorMessage) = False Then
-                    objSendResult.Result = enumSendResult.Error
+                    objSendResult.Result = enumSendResult.Failed
                     objSendResult.ResultMessage = strErrorMessage
                     Exit Sub
                 End If
@@ -221,7 +221,7 @@ Public Class OutputAddInTwitPic
             objSendResult.Result = enumSendResult.Success
         Catch ex As Exception
             LogHelper.WriteLog(ex)
-            objSendResult.Result = enumSendResult.Error
+            objSendResult.Result = enumSendResult.Failed
             objSendResult.ResultMessage = ex.Message
         End Try
     End Sub

@@ -7,7 +7,7 @@ Imports MELVANIA.Output.V2
 Namespace MELVANIA.Output.Outputs.YouTrack
   Partial Public Class OutputAddInYouTrack
 
-    Inherits OutputAddIn(Of clsOutputYouTrack, IOutputSendOptions)
+    Inherits MELVANIA.Output.V2.OutputAddIn(Of clsOutputYouTrack, IOutputSendOptions)
 
     Protected Overrides ReadOnly Property ID As Guid
       Get
@@ -55,7 +55,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
     End Property
     Protected Overrides ReadOnly Property Description As String
       Get
-        Return LanguageRecources.LanguageRecources.GetText("OutputYouTrack")
+        Return LanguageRecources.Instance.GetText("OutputYouTrack")
       End Get
     End Property
 
@@ -63,7 +63,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
       ' A new output starts with an empty URL, proxy off on port 8080, form login, the default
       ' file name, PNG at quality 100, browser opening on, and no remembered project or issue.
       ' Nothing is returned if the editor is cancelled.
-      Dim objOutput As clsOutputYouTrack = New clsOutputYouTrack(Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.Form, String.Empty, String.Empty, enumFileNameType.Default, OutputHelper.GetDefaultFileNameText(), enumImageFormat.Png, 100, True, String.Empty, String.Empty)
+      Dim objOutput As clsOutputYouTrack = New clsOutputYouTrack(Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.OnDemand, String.Empty, String.Empty, enumFileNameType.FixedText, OutputHelper.GetDefaultFileNameText(), enumImageFormat.Png, 100, True, String.Empty, String.Empty)
       Return EditOutput(objFormOwner, objOutput)
     End Function
     Protected Overrides Function EditOutput(ByVal objFormOwner As IWin32Window, ByVal objOutput As clsOutputYouTrack) As clsOutputYouTrack
@@ -125,7 +125,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
         ' Only a failed server login repeats the loop. Every other path exits the sub.
         Do
           If Not objLoginHelper.Login Then
-            objSendResult.Result = enumSendResult.Aborted
+            objSendResult.Result = enumSendResult.Canceled
             Exit Sub
           End If
           Dim objCookieCollection As CookieCollection = Nothing
@@ -139,7 +139,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
               ' call. The order must match the ShowSendDialog parameters.
               Dim arrParam As Object() = {objOutput, objImageData, objProjects, Nothing}
               If Not CBool(MainThreadHelper.InvokeOnMainThread(New ShowSendDialogHandler(AddressOf ShowSendDialog), arrParam)) Then
-                objSendResult.Result = enumSendResult.Aborted
+                objSendResult.Result = enumSendResult.Canceled
                 Exit Sub
               End If
               Dim objUploadOptions As IssueSendData = CType(arrParam(3), IssueSendData)
@@ -201,7 +201,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
         ' Only reaches here from proxy setup or login. The inner handler catches everything after
         ' login.
         objSendResult.Result = enumSendResult.Failed
-        objSendResult.ResultMessage = LanguageRecources.LanguageRecources.GetText("UriTooShort")
+        objSendResult.ResultMessage = LanguageRecources.Instance.GetText("UriTooShort")
         Exit Sub
       Catch ex As Exception
         LogHelper.WriteLog(ex)

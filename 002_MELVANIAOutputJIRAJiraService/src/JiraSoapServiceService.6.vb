@@ -417,4 +417,20 @@ Partial Public Class JiraSoapServiceService
         Me.getVersionsAsync(in0, in1, Nothing)
     End Sub
     
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub getVersionsAsync(ByVal in0 As String, ByVal in1 As String, ByVal userState As Object)
+        If (Me.getVersionsOperationCompleted Is Nothing) Then
+            Me.getVersionsOperationCompleted = AddressOf Me.OngetVersionsOperationCompleted
+        End If
+        Me.InvokeAsync("getVersions", New Object() {in0, in1}, Me.getVersionsOperationCompleted, userState)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Private Sub OngetVersionsOperationCompleted(ByVal arg As Object)
+        If (Not (Me.getVersionsCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent getVersionsCompleted(Me, New getVersionsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
 End Class

@@ -54,6 +54,7 @@ Public Class StandInServer
     Public Sub New(objSettings As ServerSettings)
         m_objListener.Prefixes.Add(objSettings.BaseUrl)
         m_lstHandlers.Add(New SharedServicesHandler(objSettings))
+        m_lstHandlers.Add(New JiraSoapHandler(objSettings))
     End Sub
 
     Public Sub Start()

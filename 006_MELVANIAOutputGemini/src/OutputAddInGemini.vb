@@ -89,7 +89,7 @@ Partial Public Class OutputAddInGemini
         ' A new output starts with proxy port 8080, PNG at quality 100, opening items in the
         ' browser, and last project, item type and issue IDs of 1. It is only kept if the user
         ' confirms the edit dialog.
-        Dim objOutput As New clsOutputGemini(Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, Core.enumLoginType.FixedCredentials, String.Empty, String.Empty, Core.enumFileNameType.FixedText, Core.OutputHelper.GetDefaultFileNameText, Core.enumImageFormat.PNG, 100, blnOpenItemInBrowser:=True, intLastProjectID:=1, intLastItemTypeID:=1, intLastIssueID:=1)
+        Dim objOutput As New clsOutputGemini(Name, String.Empty, False, String.Empty, 8080, False, String.Empty, String.Empty, Core.enumLoginType.FixedCredentials, String.Empty, String.Empty, Core.enumFileNameType.FixedText, Core.OutputHelper.GetDefaultFileNameText, Core.enumImageFormat.PNG, 100, blnOpenIssueInBrowser:=True, intLastProjectID:=1, intLastItemTypeID:=1, intLastIssueID:=1)
         Return EditOutput(objFormOwner, objOutput)
     End Function
 

@@ -178,25 +178,21 @@ Public Class clsOutputGemini
 
 #Region " File name "
 
-    ''' <summary>
-    ''' This property and the two file name properties below implement no interface, so callers
-    ''' holding only an interface reference cannot see them.
-    ''' </summary>
-    ReadOnly Property FileNameAvailable() As Boolean
+    ReadOnly Property FileNameAvailable() As Boolean Implements MELVANIA.Core.IOutputFileName.FileNameAvailable
         Get
             Return True
         End Get
     End Property
 
     Dim m_FileNameType As MELVANIA.Core.enumFileNameType
-    Public ReadOnly Property FileNameType() As MELVANIA.Core.enumFileNameType
+    Public ReadOnly Property FileNameType() As MELVANIA.Core.enumFileNameType Implements MELVANIA.Core.IOutputFileName.FileNameType
         Get
             Return m_FileNameType
         End Get
     End Property
 
     Dim m_FileNameValue As String
-    Public ReadOnly Property FileNameValue() As String
+    Public ReadOnly Property FileNameValue() As String Implements MELVANIA.Core.IOutputFileName.FileNameValue
         Get
             Return m_FileNameValue
         End Get

@@ -33,6 +33,18 @@ Namespace DevComponents.DotNetBar.Controls
             End Set
         End Property
 
+        ''' <summary>
+        ''' The designers set the bullet of the Wingdings symbol font (U+F06C), which other fonts lack; it is shown as "●".
+        ''' </summary>
+        Public Shadows Property PasswordChar As Char
+            Get
+                Return MyBase.PasswordChar
+            End Get
+            Set(value As Char)
+                MyBase.PasswordChar = If(value = ChrW(61548), ChrW(9679), value)
+            End Set
+        End Property
+
         Private Sub UpdateWatermark()
             m_lblWatermark.Font = Me.Font
             m_lblWatermark.Visible = Me.TextLength = 0 AndAlso m_lblWatermark.Text.Length > 0 AndAlso

@@ -162,6 +162,11 @@ Namespace DevComponents.DotNetBar
         Public Property ImageTextSpacing As Integer
         Public ReadOnly Property SubItems As New SubItemsCollection
 
+        Public Sub New()
+            ' The image stands left of the text (ImagePosition Left); laid out so, the text also shows on low buttons.
+            Me.TextImageRelation = TextImageRelation.ImageBeforeText
+        End Sub
+
         Public Property TextAlignment As eButtonTextAlignment
             Get
                 Return m_intTextAlignment
@@ -173,6 +178,7 @@ Namespace DevComponents.DotNetBar
                     Case eButtonTextAlignment.Right : Me.TextAlign = ContentAlignment.MiddleRight
                     Case Else : Me.TextAlign = ContentAlignment.MiddleCenter
                 End Select
+                Me.ImageAlign = Me.TextAlign
             End Set
         End Property
 
@@ -252,7 +258,6 @@ Namespace DevComponents.DotNetBar
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             Dim lstLinks As New List(Of KeyValuePair(Of CharacterRange, String))
             Dim strText As String = GetPlainText(lstLinks)
-            e.Graphics.Clear(Me.BackColor)
             Using objFormat As StringFormat = GetFormat(), objBrush As New SolidBrush(If(Me.Enabled, Me.ForeColor, SystemColors.GrayText))
                 e.Graphics.DrawString(strText, Me.Font, objBrush, Me.ClientRectangle, objFormat)
                 For Each objRegion As Region In GetLinkRegions(e.Graphics, strText, lstLinks, objFormat)

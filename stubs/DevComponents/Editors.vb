@@ -27,6 +27,8 @@ Namespace DevComponents.Editors
 
         Public Sub New()
             Me.Maximum = Integer.MaxValue
+            ' Mono docks the number box first, under the up-down buttons; docking the buttons first keeps it beside them.
+            Me.Controls.SetChildIndex(Me.Controls(Me.Controls.Count - 1), 0)
         End Sub
 
         Public Shadows Property Value As Integer

@@ -208,6 +208,8 @@ Public Class frmOutputEditDefault
         End If
 
         LanguageRecources.Instance.Translate(Me)
+        ' The example follows its label, whose width depends on the language and the font.
+        Me.lblURLExample.Left = Me.lblURLExampleLabel.Right
 
         cmdURLBrowse.Tooltip = LanguageRecources.Instance.GetText("Open URL in default browser.")
 

@@ -50,6 +50,8 @@ Namespace MELVANIA.Core.Output
             Me.SetDetailHeight(intDetailHeight)
             'Sprache anpassen:
             LanguageRecources.Instance.Translate(Me)
+            ' The message label's Tag holds no text key; it tells that the last login failed.
+            Me.lblMessage.Text = LanguageRecources.Instance.GetText("ERROR_NAME")
 
         End Sub
 

@@ -46,7 +46,7 @@ Partial Public Class OutputAddInDoneDone
 
     Protected Overrides ReadOnly Property Image64x32() As Image
         Get
-            Return Icons.BitmapResources.GetDoneDoneBitmap()
+            Return Icons.BitmapResources.GetBitmap16()
         End Get
     End Property
 
@@ -319,7 +319,7 @@ Partial Public Class OutputAddInDoneDone
         Try
             Using objFormProject As New SendOptionsForm(objOutput, objImageData, objProxy, strUserName, strPassword, objProjects, objPriorities)
                 If objFormProject.ShowDialog() = DialogResult.OK Then
-                    objSendOptions = New clsSendOptions(objFormProject.CreateNewIssue, objFormProject.OpenIssueInBrowser, objFormProject.ProjectID, objFormProject.PriorityID, objFormProject.ResolverID, objFormProject.Title, objFormProject.Description, objFormProject.IssueID, objFormProject.Comment, objFormProject.FileName, objFormProject.ImageFormat.Value, objFormProject.ImageQuality.Value, objFormProject.OpenItemInBrowser)
+                    objSendOptions = New clsSendOptions(objFormProject.CreateNewIssue, objFormProject.OpenIssueInBrowser, objFormProject.ProjectID, objFormProject.PriorityID, objFormProject.ResolverID, objFormProject.TesterID, objFormProject.Title, objFormProject.Description, objFormProject.IssueID, objFormProject.Comment, objFormProject.FileName, objFormProject.ImageFormat.Value, objFormProject.ImageQuality.Value, objFormProject.OpenItemInBrowser)
 
                     Return True
                 Else

@@ -56,6 +56,7 @@ Public Class StandInServer
         m_lstHandlers.Add(New SharedServicesHandler(objSettings))
         m_lstHandlers.Add(New JiraSoapHandler(objSettings))
         m_lstHandlers.Add(New BugTrackerNetHandler(objSettings))
+        m_lstHandlers.Add(New DoneDoneHandler(objSettings))
     End Sub
 
     Public Sub Start()

@@ -353,8 +353,8 @@ Namespace MELVANIA.Output.Outputs.Jira
                 Using objForm As New IssueEditForm(objOutput, objImageData, objProjects, objProjectsResponse)
                     If objForm.ShowDialog() = DialogResult.OK Then
 
-                        objOptions = New IssueSendOptions(objForm.GetProjectKey(),
-                                                          objForm.GetNewIssue(),
+                        objOptions = New IssueSendOptions(objForm.GetNewIssue(),
+                                                          objForm.GetProjectKey(),
                                                           objForm.GetIssueTypeID(),
                                                           objForm.Summary,
                                                           objForm.Description,

@@ -3,9 +3,8 @@ Imports System.IO
 Imports MELVANIA.Core.Output
 
 ''' <summary>
-''' Behind the licence check (a design-time licence context, as in the forms designer), with a temp AppDataPath, the
-''' stand-in server on a free port of 127.0.0.1, and the Jira add-in in the loader's list, where the send dialogs
-''' look it up.
+''' Stands where the host stands, behind the licence check as tests do: the add-ins deployed in AppData\Plugins\ and
+''' loaded through OutputLoader, the stand-in server on a free port of 127.0.0.1, and a way to answer the dialogs.
 ''' </summary>
 Public Class JiraFixture
     Implements IDisposable
@@ -21,30 +20,37 @@ Public Class JiraFixture
 
     Public Sub New()
         LicenseManager.CurrentContext = New Design.DesigntimeLicenseContext()
-        Dim strAppDataPath As String = Path.Combine(Path.GetTempPath, "jira-tests-" & Guid.NewGuid.ToString("N")) & Path.DirectorySeparatorChar
-        Directory.CreateDirectory(strAppDataPath)
-        ApplicationHelper.InitApplication(Nothing, New Version(1, 0), strAppDataPath, String.Empty)
+        ApplicationHelper.InitApplication(Nothing, New Version(1, 0), Path.Combine(Path.GetDirectoryName(GetType(JiraFixture).Assembly.Location), "AppData") & Path.DirectorySeparatorChar, String.Empty)
 
         Dim objProbe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         objProbe.Start()
         Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
         objProbe.Stop()
-        DataFolder = strAppDataPath & "server"
+        DataFolder = Path.Combine(Path.GetTempPath, "jira-tests-" & Guid.NewGuid.ToString("N"))
         m_objServer = New Global.StandInServer.StandInServer(New Global.StandInServer.ServerSettings({"--port", CStr(intPort), "--data", DataFolder, "--user", USER, "--password", PASSWORD}))
         m_objServer.Start()
         BaseUrl = "http://127.0.0.1:" & intPort
 
-        ' Under the test host there is no entry assembly, so the loader stops before its plug-in folder and keeps its
-        ' list empty; the add-in is put in that list as the loader would put it there.
-        Dim objList As OutputAddInList
-        Try
-            objList = OutputLoader.GetAddInList()
-        Catch ex As NullReferenceException
-            objList = OutputLoader.GetAddInList()
-        End Try
-        AddIn = New OutputAddInJira
-        If objList(AddIn.ID) Is Nothing Then objList.Add(AddIn)
+        For Each objAddIn As MELVANIA.Output.V2.IOutputAddIn In OutputLoader.GetAddInList()
+            If objAddIn.Name = "Jira" Then AddIn = objAddIn
+        Next
     End Sub
+
+    ''' <summary>
+    ''' An output of the add-in as saved settings give it, with fixed credentials and the last project WEB, issue type 3
+    ''' and issue number 7.
+    ''' </summary>
+    Public Function GetOutput(ByVal strURL As String, ByVal strPassword As String) As IOutput
+        Dim objValues As New OutputValueCollection
+        objValues.Add(New OutputValue("URL", strURL))
+        objValues.Add(New OutputValue("LoginType", CStr(CInt(enumLoginType.FixedCredentials))))
+        objValues.Add(New OutputValue("UserName", USER))
+        objValues.Add(New OutputValue("Password", CryptHelper.Encrypt(strPassword)))
+        objValues.Add(New OutputValue("LastProjectKey", "WEB"))
+        objValues.Add(New OutputValue("LastIssueTypeID", "3"))
+        objValues.Add(New OutputValue("LastIssueID", "7"))
+        Return AddIn.DeserializeOutput(objValues)
+    End Function
 
     ''' <summary>
     ''' A URL from which the client reaches the stand-in's route. The client puts the hidden path prefix
@@ -68,19 +74,19 @@ Public Class JiraFixture
     End Function
 
     ''' <summary>
-    ''' Calls one of JiraRestClient's shared methods; its ByRef results come back in objArgs.
+    ''' Calls one of the add-in's JiraRestClient methods; its ByRef results come back in objArgs.
     ''' </summary>
-    Public Shared Function Client(ByVal strMethod As String, ByVal objArgs() As Object) As Object
-        Dim objType As Type = GetType(OutputJira).Assembly.GetType("Jira.JiraRestClient")
+    Public Function Client(ByVal strMethod As String, ByVal objArgs() As Object) As Object
+        Dim objType As Type = AddIn.OutputType.Assembly.GetType("Jira.JiraRestClient")
         Return objType.GetMethod(strMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, objArgs)
     End Function
 
-    Public Shared Function JiraResult(ByVal strName As String) As Object
-        Return [Enum].Parse(GetType(OutputJira).Assembly.GetType("Jira.JiraRestClient+JiraResult"), strName)
+    Public Function JiraResult(ByVal strName As String) As Object
+        Return [Enum].Parse(AddIn.OutputType.Assembly.GetType("Jira.JiraRestClient+JiraResult"), strName)
     End Function
 
     ''' <summary>
-    ''' Runs objAction while a timer on this thread hands each dialog that opens to objOnDialog.
+    ''' Runs objAction while a timer on this thread hands the first dialog that opens to objOnDialog.
     ''' </summary>
     Public Shared Sub WithDialog(ByVal objOnDialog As Action(Of Form), ByVal objAction As Action)
         Using objTimer As New Timer With {.Interval = 100}

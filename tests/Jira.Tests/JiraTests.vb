@@ -13,25 +13,21 @@ Public Class JiraTests
         m_objFixture = objFixture
     End Sub
 
-    Private Function NewOutput(ByVal strURL As String, ByVal strPassword As String) As OutputJira
-        Return New OutputJira("Jira", strURL, False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.FixedCredentials, JiraFixture.USER, strPassword,
-                              enumFileNameType.FixedText, "shot", enumImageFormat.Png, 100, True, "WEB", 3, 7)
-    End Function
-
     Private Shared Function NewImage() As ImageData
         Return New ImageData(New Bitmap(20, 10), "title", String.Empty, Date.Now, Date.Now)
     End Function
 
     <Fact>
     Public Sub SaveAndRestore_KeepsEverySetting_PasswordsEncrypted()
-        Dim objOutput As New OutputJira("My Jira", "http://jira.example/", True, "proxy", 3128, True, "proxyuser", "proxypass", enumLoginType.FixedCredentials, "user", "pass",
-                                        enumFileNameType.DateTimeFormat, "yyyy-MM-dd", enumImageFormat.Jpeg, 80, False, "WEB", 3, 42)
+        Assert.NotNull(m_objFixture.AddIn)
+        Dim objOutput As Object = Activator.CreateInstance(m_objFixture.AddIn.OutputType, "My Jira", "http://jira.example/", True, "proxy", 3128, True, "proxyuser", "proxypass",
+                                                           enumLoginType.FixedCredentials, "user", "pass", enumFileNameType.DateTimeFormat, "yyyy-MM-dd", enumImageFormat.Jpeg, 80, False, "WEB", 3, 42)
         Dim objValues As OutputValueCollection = m_objFixture.AddIn.SerializeOutput(objOutput)
         Assert.NotEqual("pass", objValues("Password", "").Value)
         Assert.NotEqual("proxypass", objValues("ProxyPassword", "").Value)
 
-        Dim objRestored As OutputJira = CType(m_objFixture.AddIn.DeserializeOutput(objValues), OutputJira)
-        For Each objProperty As Reflection.PropertyInfo In GetType(OutputJira).GetProperties()
+        Dim objRestored As IOutput = m_objFixture.AddIn.DeserializeOutput(objValues)
+        For Each objProperty As Reflection.PropertyInfo In m_objFixture.AddIn.OutputType.GetProperties()
             Assert.Equal(objProperty.GetValue(objOutput), objProperty.GetValue(objRestored))
         Next
     End Sub
@@ -46,12 +42,12 @@ Public Class JiraTests
     <InlineData(False)>
     Public Sub IssueEditForm_GivesBackWhatWasChosen(ByVal blnNewIssue As Boolean)
         Dim objArgs() As Object = {m_objFixture.ApiUrl("project"), Nothing, JiraFixture.USER, JiraFixture.PASSWORD, Nothing, Nothing}
-        Dim objProjects As Object = JiraFixture.Client("GetProjects", objArgs)
+        Dim objProjects As Object = m_objFixture.Client("GetProjects", objArgs)
         objArgs(0) = m_objFixture.ApiUrl("issue/createmeta?expand=projects.issuetypes.fields")
-        Dim objProjectsResponse As Object = JiraFixture.Client("GetProjectList", objArgs)
+        Dim objProjectsResponse As Object = m_objFixture.Client("GetProjectList", objArgs)
 
         Dim strPresets As String = Nothing
-        Dim objEditArgs() As Object = {NewOutput(m_objFixture.BaseUrl, JiraFixture.PASSWORD), NewImage(), objProjects, objProjectsResponse, Nothing}
+        Dim objEditArgs() As Object = {m_objFixture.GetOutput(m_objFixture.BaseUrl, JiraFixture.PASSWORD), NewImage(), objProjects, objProjectsResponse, Nothing}
         Dim objResult As Object = Nothing
         JiraFixture.WithDialog(
             Sub(objForm)
@@ -78,7 +74,7 @@ Public Class JiraTests
                 CType(objForm.Controls.Find("chkOpenItemInBrowser", True)(0), CheckBox).Checked = False
                 objForm.DialogResult = DialogResult.OK
             End Sub,
-            Sub() objResult = GetType(OutputAddInJira).GetMethod("SendAsync_EditOptions", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m_objFixture.AddIn, objEditArgs))
+            Sub() objResult = m_objFixture.AddIn.GetType().GetMethod("SendAsync_EditOptions", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m_objFixture.AddIn, objEditArgs))
 
         Assert.Equal("Web site|Task|7|True|Bug,New Feature,Task,Improvement", strPresets)
         Assert.True(CBool(objResult))
@@ -107,13 +103,13 @@ Public Class JiraTests
     Public Sub CommentAndAttachment_ReachTheIssue()
         Dim strKey As String = m_objFixture.CreateIssue("DEMO", "Broken layout")
         Dim objArgs() As Object = {m_objFixture.ApiUrl("issue/" & strKey & "/comment"), Nothing, JiraFixture.USER, JiraFixture.PASSWORD, strKey, "Looks wrong here.", Nothing, Nothing}
-        JiraFixture.Client("AddComment", objArgs)
-        Assert.Equal(JiraFixture.JiraResult("Success"), objArgs(6))
+        m_objFixture.Client("AddComment", objArgs)
+        Assert.Equal(m_objFixture.JiraResult("Success"), objArgs(6))
 
         Dim objFile As New OutputImageFormat(New Bitmap(20, 10), "screen", enumImageFormat.Png, 100)
         objArgs = {m_objFixture.ApiUrl("issue/" & strKey & "/attachments"), Nothing, JiraFixture.USER, JiraFixture.PASSWORD, strKey, objFile, Nothing, Nothing}
-        JiraFixture.Client("UploadAttachment", objArgs)
-        Assert.Equal(JiraFixture.JiraResult("Success"), objArgs(6))
+        m_objFixture.Client("UploadAttachment", objArgs)
+        Assert.Equal(m_objFixture.JiraResult("Success"), objArgs(6))
 
         Assert.Contains("Looks wrong here.", File.ReadAllText(Path.Combine(m_objFixture.DataFolder, "jira", strKey & ".json")))
         Assert.Equal(objFile.ImageBytes, File.ReadAllBytes(Path.Combine(m_objFixture.DataFolder, "jira", strKey, "screen.png")))
@@ -126,31 +122,31 @@ Public Class JiraTests
     <Fact>
     Public Sub ErrorMapping()
         Dim objArgs() As Object = {m_objFixture.BaseUrl, Nothing, JiraFixture.USER, JiraFixture.PASSWORD, Nothing, Nothing}
-        Assert.Null(JiraFixture.Client("GetProjects", objArgs))
-        Assert.Equal(JiraFixture.JiraResult("Failed"), objArgs(4))
+        Assert.Null(m_objFixture.Client("GetProjects", objArgs))
+        Assert.Equal(m_objFixture.JiraResult("Failed"), objArgs(4))
         Assert.Equal("Not Found", objArgs(5))
 
         objArgs = {m_objFixture.ApiUrl("project"), Nothing, JiraFixture.USER, "wrong", Nothing, Nothing}
-        Assert.Null(JiraFixture.Client("GetProjects", objArgs))
-        Assert.Equal(JiraFixture.JiraResult("LoginFailed"), objArgs(4))
-        Assert.Equal(JiraFixture.JiraResult("InvalidUsernameOrPassword"), objArgs(4))
+        Assert.Null(m_objFixture.Client("GetProjects", objArgs))
+        Assert.Equal(m_objFixture.JiraResult("LoginFailed"), objArgs(4))
+        Assert.Equal(m_objFixture.JiraResult("InvalidUsernameOrPassword"), objArgs(4))
 
         ' The client's create-issue body is hidden text, which the stand-in refuses as not being JSON.
         objArgs = {m_objFixture.ApiUrl("issue"), Nothing, JiraFixture.USER, JiraFixture.PASSWORD, "DEMO", 1, "Crash", "Steps", Nothing, Nothing}
-        Assert.Equal(String.Empty, JiraFixture.Client("CreateIssue", objArgs))
-        Assert.Equal(JiraFixture.JiraResult("Failed"), objArgs(8))
+        Assert.Equal(String.Empty, m_objFixture.Client("CreateIssue", objArgs))
+        Assert.Equal(m_objFixture.JiraResult("Failed"), objArgs(8))
         Assert.Equal("The request body is not a valid JSON object.", objArgs(9))
 
         Dim strKey As String = m_objFixture.CreateIssue("WEB", "Typo")
         objArgs = {m_objFixture.ApiUrl("issue/" & strKey & "/comment"), Nothing, JiraFixture.USER, JiraFixture.PASSWORD, strKey, " ", Nothing, Nothing}
-        JiraFixture.Client("AddComment", objArgs)
-        Assert.Equal(JiraFixture.JiraResult("Failed"), objArgs(6))
+        m_objFixture.Client("AddComment", objArgs)
+        Assert.Equal(m_objFixture.JiraResult("Failed"), objArgs(6))
         Assert.Equal("The comment body can not be empty.", objArgs(7))
 
         Dim objFile As New OutputImageFormat(New Bitmap(20, 10), "screen", enumImageFormat.Png, 100)
         objArgs = {m_objFixture.ApiUrl("issue/WEB-999/attachments"), Nothing, JiraFixture.USER, JiraFixture.PASSWORD, "WEB-999", objFile, Nothing, Nothing}
-        JiraFixture.Client("UploadAttachment", objArgs)
-        Assert.Equal(JiraFixture.JiraResult("Failed"), objArgs(6))
+        m_objFixture.Client("UploadAttachment", objArgs)
+        Assert.Equal(m_objFixture.JiraResult("Failed"), objArgs(6))
         Assert.Equal("Issue does not exist: WEB-999", objArgs(7))
     End Sub
 
@@ -166,7 +162,7 @@ Public Class JiraTests
                 strDialog = objForm.GetType().Name
                 objForm.DialogResult = DialogResult.Cancel
             End Sub,
-            Sub() m_objFixture.AddIn.SendAsync(NewOutput(m_objFixture.ApiUrl("project"), "wrong"), NewImage(), Nothing, objSendResult))
+            Sub() m_objFixture.AddIn.SendAsync(m_objFixture.GetOutput(m_objFixture.ApiUrl("project"), "wrong"), NewImage(), Nothing, objSendResult))
         Assert.Equal("frmOutputLogin", strDialog)
         Assert.Equal(enumSendResult.Canceled, objSendResult.Result)
     End Sub

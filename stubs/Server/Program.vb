@@ -57,6 +57,7 @@ Public Class StandInServer
         m_lstHandlers.Add(New JiraSoapHandler(objSettings))
         m_lstHandlers.Add(New BugTrackerNetHandler(objSettings))
         m_lstHandlers.Add(New DoneDoneHandler(objSettings))
+        m_lstHandlers.Add(New JiraRestHandler(objSettings))
     End Sub
 
     Public Sub Start()

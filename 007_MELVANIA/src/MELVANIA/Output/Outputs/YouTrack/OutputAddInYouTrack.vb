@@ -143,7 +143,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
                 Exit Sub
               End If
               Dim objUploadOptions As IssueSendData = CType(arrParam(3), IssueSendData)
-              Dim objOutputImageFormat As OutputImageFormat = New OutputImageFormat(objImageData.Image, objUploadOptions.UseGUIValues, objUploadOptions.ImageFormat, objUploadOptions.ImageQuality)
+              Dim objOutputImageFormat As OutputImageFormat = New OutputImageFormat(objImageData.Image, objUploadOptions.FileName, objUploadOptions.ImageFormat, objUploadOptions.ImageQuality)
 
               Dim strErrorText As String = String.Empty
               Dim strProjectID As String

@@ -3,8 +3,8 @@ Imports MELVANIA.Core.Output
 Imports StandInServer
 
 ''' <summary>
-''' The YouTrack add-in as the program joins it: looked up through OutputLoader, its outputs restored from saved
-''' values, sent on a worker thread while a main thread serves its dialogs, against the stand-in server.
+''' The YouTrack add-in as the program joins it: loaded by OutputLoader from AppData\Plugins\, its outputs restored from
+''' saved values, sent on a worker thread while a main thread serves its dialogs, against the stand-in server.
 ''' </summary>
 Public Class YouTrackTests
     Implements IDisposable
@@ -25,14 +25,8 @@ Public Class YouTrackTests
             If s_strAppDataPath Is Nothing Then
                 ' Behind the licence check, as in the forms designer; the product never sets this context.
                 LicenseManager.CurrentContext = New Design.DesigntimeLicenseContext()
-                s_strAppDataPath = Path.Combine(Path.GetTempPath, "youtrack-tests-" & Guid.NewGuid.ToString("N")) & Path.DirectorySeparatorChar
-                Directory.CreateDirectory(s_strAppDataPath)
+                s_strAppDataPath = Path.Combine(Path.GetDirectoryName(GetType(YouTrackTests).Assembly.Location), "AppData") & Path.DirectorySeparatorChar
                 ApplicationHelper.InitApplication(Nothing, New Version(1, 0), s_strAppDataPath, String.Empty)
-                ' OutputLoader looks beside the entry assembly, which the test host lacks (GetEntryAssembly is
-                ' Nothing), so the list the program would load is handed to it here: the add-in, as the plug-in holds it.
-                Dim objList As New OutputAddInList
-                objList.Add(New MELVANIA.Output.Outputs.YouTrack.OutputAddInYouTrack)
-                GetType(OutputLoader).GetField("_AddInList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, objList)
                 ' One main thread for the whole run, as in the program (Mono's WinForms serves one UI thread).
                 Dim objStarted As New ManualResetEvent(False)
                 Dim objUiThread As New Thread(

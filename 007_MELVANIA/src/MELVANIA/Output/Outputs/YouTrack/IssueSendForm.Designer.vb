@@ -126,14 +126,14 @@ Partial Class IssueSendForm
         '
         Me.optExistingIssue.Location = New System.Drawing.Point(19, 132)
         Me.optExistingIssue.Name = "optExistingIssue"
-        Me.optExistingIssue.Size = New System.Drawing.Size(100, 20)
+        Me.optExistingIssue.Size = New System.Drawing.Size(150, 20)
         Me.optExistingIssue.TabIndex = 7
         Me.optExistingIssue.Tag = "Existing issue:"
         Me.optExistingIssue.Text = "Existing issue:"
         '
         'txtIssueID
         '
-        Me.txtIssueID.Location = New System.Drawing.Point(120, 132)
+        Me.txtIssueID.Location = New System.Drawing.Point(175, 132)
         Me.txtIssueID.Name = "txtIssueID"
         Me.txtIssueID.Size = New System.Drawing.Size(100, 20)
         Me.txtIssueID.TabIndex = 8

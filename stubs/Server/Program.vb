@@ -58,6 +58,7 @@ Public Class StandInServer
         m_lstHandlers.Add(New BugTrackerNetHandler(objSettings))
         m_lstHandlers.Add(New DoneDoneHandler(objSettings))
         m_lstHandlers.Add(New JiraRestHandler(objSettings))
+        m_lstHandlers.Add(New YouTrackHandler(objSettings))
     End Sub
 
     Public Sub Start()

@@ -55,6 +55,10 @@ Public Class StandInServer
         m_objListener.Prefixes.Add(objSettings.BaseUrl)
         m_lstHandlers.Add(New SharedServicesHandler(objSettings))
         m_lstHandlers.Add(New JiraSoapHandler(objSettings))
+        m_lstHandlers.Add(New BugTrackerNetHandler(objSettings))
+        m_lstHandlers.Add(New DoneDoneHandler(objSettings))
+        m_lstHandlers.Add(New JiraRestHandler(objSettings))
+        m_lstHandlers.Add(New YouTrackHandler(objSettings))
         m_lstHandlers.Add(New GeminiHandler(objSettings))
     End Sub
 

@@ -15,25 +15,11 @@ Public Class GeminiHost
     Public ReadOnly Property URL As String
     Public ReadOnly Property DataFolder As String
     Private ReadOnly m_objServer As StandInServer.StandInServer
-    Private m_objMainForm As Form
 
     Public Sub New()
         LicenseManager.CurrentContext = New Design.DesigntimeLicenseContext()
-        Dim strAppData As String = Path.Combine(Path.GetTempPath, "gemini-tests-" & Guid.NewGuid.ToString("N")) & Path.DirectorySeparatorChar
-        Dim strPlugin As String = Path.Combine(strAppData, "Plugins", "Gemini")
-        Directory.CreateDirectory(strPlugin)
-        For Each strFile As String In {"MELVANIA.Output.Gemini.dll", "CounterSoft.Gemini.WebServices.dll"}
-            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, strFile), Path.Combine(strPlugin, strFile))
-        Next
+        Dim strAppData As String = Path.Combine(Path.GetDirectoryName(GetType(GeminiHost).Assembly.Location), "AppData") & Path.DirectorySeparatorChar
         ApplicationHelper.InitApplication(Nothing, New Version(1, 0), strAppData, String.Empty)
-        If Reflection.Assembly.GetEntryAssembly Is Nothing Then
-            ' OutputLoader looks beside the entry assembly first, which the test runner lacks: the list is filled
-            ' here as the loader fills it from the plug-in folder.
-            Dim objList As New MELVANIA.Core.Output.OutputAddInList
-            Dim objAssembly As Reflection.Assembly = Reflection.Assembly.LoadFile(Path.Combine(strPlugin, "MELVANIA.Output.Gemini.dll"))
-            objList.Add(CType(objAssembly.CreateInstance("MELVANIA.Output.Gemini.OutputAddInGemini"), MELVANIA.Output.V2.IOutputAddIn))
-            GetType(MELVANIA.Core.Output.OutputLoader).GetField("_AddInList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, objList)
-        End If
         For Each objAddIn As MELVANIA.Output.V2.IOutputAddIn In MELVANIA.Core.Output.OutputLoader.GetAddInList()
             If objAddIn.Name = "Gemini" Then Me.AddIn = objAddIn
         Next
@@ -42,24 +28,24 @@ Public Class GeminiHost
         objProbe.Start()
         Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
         objProbe.Stop()
-        DataFolder = Path.Combine(strAppData, "server")
+        DataFolder = Path.Combine(Path.GetTempPath, "gemini-server-" & Guid.NewGuid.ToString("N"))
         m_objServer = New StandInServer.StandInServer(New StandInServer.ServerSettings({"--port", CStr(intPort), "--data", DataFolder, "--user", USER, "--password", PASSWORD}))
         m_objServer.Start()
         URL = "http://127.0.0.1:" & intPort & "/gemini"
 
         Dim objReady As New Threading.ManualResetEvent(False)
         Dim objUIThread As New Threading.Thread(Sub()
-                                                    m_objMainForm = New Form With {.ShowInTaskbar = False}
-                                                    AddHandler m_objMainForm.Load, Sub()
-                                                                                       MainThreadHelper.SetUISyncronisationContext(m_objMainForm, Threading.SynchronizationContext.Current)
-                                                                                       objReady.Set()
-                                                                                   End Sub
-                                                    Application.Run(m_objMainForm)
+                                                    Dim objMainForm As New Form With {.ShowInTaskbar = False}
+                                                    AddHandler objMainForm.Load, Sub()
+                                                                                     MainThreadHelper.SetUISyncronisationContext(objMainForm, Threading.SynchronizationContext.Current)
+                                                                                     objReady.Set()
+                                                                                 End Sub
+                                                    Application.Run(objMainForm)
                                                 End Sub)
         objUIThread.SetApartmentState(Threading.ApartmentState.STA)
         objUIThread.IsBackground = True
         objUIThread.Start()
-        objReady.WaitOne()
+        If Not objReady.WaitOne(30000) Then Throw New TimeoutException("The main form did not start.")
     End Sub
 
     ''' <summary>
@@ -80,24 +66,36 @@ Public Class GeminiHost
     End Function
 
     ''' <summary>
-    ''' Sends an image with the output as the program does (SendAsync on a worker thread) while objAnswer answers the
-    ''' first dialog named strFormName that opens on the UI thread.
+    ''' Sends an image with the output on this thread, the host's worker, while the main thread serves the add-in's
+    ''' dialog and a watcher answers the first dialog named strFormName, on the dialog's own thread, once it shows.
     ''' </summary>
     Public Function Send(ByVal objOutput As IOutput, ByVal strFormName As String, ByVal objAnswer As Action(Of Form)) As SendResult
         Dim objResult As New SendResult
-        Dim objImageData As New ImageData(New Bitmap(40, 30), "Shot", String.Empty, Date.Now, Date.Now)
-        Dim objSend As Task = Task.Run(Sub() Me.AddIn.SendAsync(objOutput, objImageData, Nothing, objResult))
-        Dim objAnswered As Boolean = False
-        While Not objSend.Wait(100)
-            If Not objAnswered Then
-                Dim objForm As Form = CType(m_objMainForm.Invoke(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = strFormName)), Form)
-                If objForm IsNot Nothing Then
-                    m_objMainForm.Invoke(Sub() objAnswer(objForm))
-                    objAnswered = True
-                End If
-            End If
-        End While
-        Assert.True(objAnswered, strFormName & " did not open.")
+        Dim blnDone As Boolean = False
+        Dim blnAnswered As Boolean = False
+        Dim objWatcher As New Threading.Thread(
+            Sub()
+                Do Until blnDone OrElse blnAnswered
+                    Threading.Thread.Sleep(100)
+                    Dim arrForms As Form() = {}
+                    Try
+                        arrForms = Application.OpenForms.Cast(Of Form).ToArray
+                    Catch ex As InvalidOperationException
+                    End Try
+                    For Each objForm As Form In arrForms
+                        If objForm.Name = strFormName AndAlso objForm.Visible Then
+                            objForm.Invoke(objAnswer, objForm)
+                            blnAnswered = True
+                        End If
+                    Next
+                Loop
+            End Sub)
+        objWatcher.IsBackground = True
+        objWatcher.Start()
+        Me.AddIn.SendAsync(objOutput, New ImageData(New Bitmap(40, 30), "Shot", String.Empty, Date.Now, Date.Now), Nothing, objResult)
+        blnDone = True
+        objWatcher.Join()
+        Assert.True(blnAnswered, strFormName & " did not open.")
         Return objResult
     End Function
 
@@ -111,7 +109,7 @@ Public Class GeminiHost
 
     Public Sub Dispose() Implements IDisposable.Dispose
         m_objServer.Stop()
-        m_objMainForm.Invoke(Sub() m_objMainForm.Close())
+        Directory.Delete(DataFolder, True)
     End Sub
 
 End Class

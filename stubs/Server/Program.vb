@@ -55,6 +55,7 @@ Public Class StandInServer
         m_objListener.Prefixes.Add(objSettings.BaseUrl)
         m_lstHandlers.Add(New SharedServicesHandler(objSettings))
         m_lstHandlers.Add(New JiraSoapHandler(objSettings))
+        m_lstHandlers.Add(New TwitPicHandler(objSettings))
     End Sub
 
     Public Sub Start()

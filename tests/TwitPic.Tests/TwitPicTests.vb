@@ -1,11 +1,9 @@
 Imports System.ComponentModel
-Imports System.Threading
 Imports MELVANIA.Core.Output
-Imports StandInServer
 
 ''' <summary>
-''' The TwitPic add-in, loaded from its plug-in DLL as the program loads it, against the stand-in server. The tests
-''' begin behind the licence check (a design-time licence context, as in the forms designer).
+''' The TwitPic add-in as the host runs it: found by OutputLoader among the deployed add-ins, saved and restored,
+''' sending to the stand-in server. The tests begin behind the licence check (a design-time licence context).
 ''' </summary>
 Public Class TwitPicTests
     Implements IDisposable
@@ -24,22 +22,9 @@ Public Class TwitPicTests
         SyncLock s_objLock
             If s_objAddIn Is Nothing Then
                 LicenseManager.CurrentContext = New Design.DesigntimeLicenseContext()
-                Dim strAppDataPath As String = Path.Combine(Path.GetTempPath, "twitpic-tests-" & Guid.NewGuid.ToString("N")) & Path.DirectorySeparatorChar
-                Dim strPluginFolder As String = Path.Combine(strAppDataPath, "Plugins", "TwitPic")
-                Directory.CreateDirectory(strPluginFolder)
-                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MELVANIA.Output.Outputs.dll"), Path.Combine(strPluginFolder, "MELVANIA.Output.Outputs.dll"))
-                ApplicationHelper.InitApplication(Nothing, New Version(1, 0), strAppDataPath, String.Empty)
+                ApplicationHelper.InitApplication(Nothing, New Version(1, 0), Path.Combine(Path.GetDirectoryName(GetType(TwitPicTests).Assembly.Location), "AppData") & Path.DirectorySeparatorChar, String.Empty)
                 ' The clipboard is written on the calling thread, as a host's UI context would do it.
-                MainThreadHelper.SetUISyncronisationContext(Nothing, New SynchronizationContext)
-                Try
-                    OutputLoader.GetAddInList()
-                Catch ex As NullReferenceException
-                    ' The test host has no entry assembly, beside which the loader looks first, so it stops before
-                    ' the Plugins folder. Its list, left empty, gets the plug-in here as the loader adds it.
-                    ' (A workaround in the tests only.)
-                    Dim objAssembly As Reflection.Assembly = Reflection.Assembly.LoadFile(Path.Combine(strPluginFolder, "MELVANIA.Output.Outputs.dll"))
-                    OutputLoader.GetAddInList().Add(CType(objAssembly.CreateInstance("MELVANIA.Output.Outputs.TwitPic.OutputAddInTwitPic"), V2.IOutputAddIn))
-                End Try
+                MainThreadHelper.SetUISyncronisationContext(Nothing, New Threading.SynchronizationContext)
                 s_objAddIn = OutputLoader.GetAddInList()(New Guid("F2FA576B-48FE-4D91-A61D-F8BDEBE735FF"))
             End If
         End SyncLock
@@ -48,11 +33,11 @@ Public Class TwitPicTests
         objProbe.Start()
         Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
         objProbe.Stop()
-        m_objServer = New StandInServer.StandInServer(New ServerSettings({"--port", CStr(intPort), "--data", m_strDataFolder, "--user", USER, "--password", PASSWORD}))
+        m_objServer = New StandInServer.StandInServer(New StandInServer.ServerSettings({"--port", CStr(intPort), "--data", m_strDataFolder, "--user", USER, "--password", PASSWORD}))
         m_objServer.Start()
         m_strBaseUrl = "http://127.0.0.1:" & intPort & "/"
         ' The service address is a setting: here it points at the stand-in server on this machine.
-        s_objAddIn.GetType.Assembly.GetType("MELVANIA.Output.TwitPic.TwitPicApi.TwitPicClient").GetField("API_URL").SetValue(Nothing, m_strBaseUrl & "twitpic/api/")
+        s_objAddIn.OutputType.Assembly.GetType("MELVANIA.Output.TwitPic.TwitPicApi.TwitPicClient").GetField("API_URL").SetValue(Nothing, m_strBaseUrl & "twitpic/api/")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -60,65 +45,71 @@ Public Class TwitPicTests
         Directory.Delete(m_strDataFolder, True)
     End Sub
 
+    Private Shared Function GetOutput(blnUseProxy As Boolean, strPassword As String, blnCopyItemUrl As Boolean) As IOutput
+        Dim objValues As New OutputValueCollection
+        objValues.Add(New OutputValue("OutputName", "My TwitPic"))
+        objValues.Add(New OutputValue("UseProxy", CStr(blnUseProxy)))
+        objValues.Add(New OutputValue("ProxyAddress", "proxy.local"))
+        objValues.Add(New OutputValue("ProxyPort", "3128"))
+        objValues.Add(New OutputValue("ProxyUseAuthentication", "True"))
+        objValues.Add(New OutputValue("ProxyUserName", "proxyuser"))
+        objValues.Add(New OutputValue("ProxyPassword", CryptHelper.Encrypt("proxypw")))
+        objValues.Add(New OutputValue("LoginType", CStr(CInt(enumLoginType.FixedCredentials))))
+        objValues.Add(New OutputValue("UserName", USER))
+        objValues.Add(New OutputValue("Password", CryptHelper.Encrypt(strPassword)))
+        objValues.Add(New OutputValue("OpenItemInBrowser", "False"))
+        objValues.Add(New OutputValue("CopyItemUrl", CStr(blnCopyItemUrl)))
+        Return s_objAddIn.DeserializeOutput(objValues)
+    End Function
+
     <Fact>
     Public Sub SaveAndRestore_KeepsEverySetting_PasswordsStoredEncrypted()
-        Dim objOutput As IOutput = NewOutput("My TwitPic", True, "proxy.local", 3128, True, "proxyuser", "proxypw", enumLoginType.FixedCredentials, "anna", "pw", False, True)
-
-        Dim colValues As OutputValueCollection = s_objAddIn.SerializeOutput(objOutput)
+        Dim colValues As OutputValueCollection = s_objAddIn.SerializeOutput(GetOutput(True, PASSWORD, True))
         Dim objRestored As IOutput = s_objAddIn.DeserializeOutput(colValues)
 
-        Assert.NotEqual("pw", colValues("Password", String.Empty).Value)
+        Assert.NotEqual(PASSWORD, colValues("Password", String.Empty).Value)
         Assert.NotEqual("proxypw", colValues("ProxyPassword", String.Empty).Value)
-        Assert.Equal("My TwitPic|True|proxy.local|3128|True|proxyuser|proxypw|FixedCredentials|anna|pw|False|True", Describe(objRestored))
+        Assert.Equal("My TwitPic|True|proxy.local|3128|True|proxyuser|proxypw|FixedCredentials|tester|secret|False|True", Describe(objRestored))
     End Sub
 
     <Fact>
     Public Sub Send_WithMessage_ImageReachesServer_AndItsUrlIsCopied()
-        Dim objOutput As IOutput = NewOutput("TwitPic", False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.FixedCredentials, USER, PASSWORD, False, True)
-        Using objImage As New Bitmap(40, 30)
-            Dim objImageData As New ImageData(objImage, "shot", String.Empty, Date.Now, Date.Now)
-            ' The send dialog: a message is typed and Send pressed.
-            WhenFormOpens("TwitPicSendOptionsForm", Sub(objForm)
-                                                        objForm.Controls.Find("txtMessage", True)(0).Text = "Hello from the tests"
-                                                        CType(objForm.Controls.Find("cmdSend", True)(0), Button).PerformClick()
-                                                    End Sub)
-            Dim blnCancel As Boolean
-            Dim objSendOptions As IOutputSendOptions = s_objAddIn.GetSendOptions(Nothing, objOutput, objImageData, blnCancel)
-            Dim objSendResult As New SendResult
-            s_objAddIn.SendAsync(objOutput, objImageData, objSendOptions, objSendResult)
+        Dim objOutput As IOutput = GetOutput(False, PASSWORD, True)
+        Dim objImageData As New ImageData(New Bitmap(40, 30), "shot", String.Empty, Date.Now, Date.Now)
+        ' The send dialog: a message is typed and Send pressed.
+        Answer("TwitPicSendOptionsForm", Sub(objForm)
+                                             objForm.Controls.Find("txtMessage", True)(0).Text = "Hello from the tests"
+                                             CType(objForm.Controls.Find("cmdSend", True)(0), Button).PerformClick()
+                                         End Sub)
+        Dim blnCancel As Boolean = False
+        Dim objSendOptions As IOutputSendOptions = s_objAddIn.GetSendOptions(Nothing, objOutput, objImageData, blnCancel)
+        Dim objSendResult As New SendResult
+        s_objAddIn.SendAsync(objOutput, objImageData, objSendOptions, objSendResult)
 
-            Assert.Equal(enumSendResult.Success, objSendResult.Result)
-            Dim strUrl As String = Clipboard.GetText()
-            Assert.StartsWith(m_strBaseUrl & "twitpic/", strUrl)
-            Assert.Equal(USER & vbLf & "Hello from the tests", File.ReadAllText(Path.Combine(m_strDataFolder, "TwitPic", strUrl.Split("/"c).Last & ".txt")))
-            ' The URL shows the image that was sent.
-            Using objClient As New Net.WebClient, objShown As Image = Image.FromStream(New MemoryStream(objClient.DownloadData(strUrl)))
-                Assert.Equal(New Size(40, 30), objShown.Size)
-            End Using
+        Assert.Equal(enumSendResult.Success, objSendResult.Result)
+        Dim strUrl As String = Clipboard.GetText()
+        Assert.StartsWith(m_strBaseUrl & "twitpic/", strUrl)
+        Assert.Equal(USER & vbLf & "Hello from the tests", File.ReadAllText(Path.Combine(m_strDataFolder, "TwitPic", strUrl.Split("/"c).Last & ".txt")))
+        ' The URL shows the image that was sent.
+        Using objClient As New Net.WebClient, objShown As Image = Image.FromStream(New MemoryStream(objClient.DownloadData(strUrl)))
+            Assert.Equal(New Size(40, 30), objShown.Size)
         End Using
     End Sub
 
     <Fact>
     Public Sub Send_WrongPassword_AsksForTheLoginAgain()
-        Dim objOutput As IOutput = NewOutput("TwitPic", False, String.Empty, 8080, False, String.Empty, String.Empty, enumLoginType.FixedCredentials, USER, "wrong", False, False)
-        Dim objSendOptions As IOutputSendOptions = CType(Activator.CreateInstance(s_objAddIn.GetType.Assembly.GetType("MELVANIA.Output.Outputs.TwitPic.clsTwitPicSendOptions"), "Hello", False, False), IOutputSendOptions)
-        Dim blnLoginShown As Boolean = False
-        WhenFormOpens("frmOutputLogin", Sub(objForm)
-                                            blnLoginShown = True
-                                            objForm.DialogResult = DialogResult.Cancel
-                                        End Sub)
-        Using objImage As New Bitmap(40, 30)
-            Dim objSendResult As New SendResult
-            s_objAddIn.SendAsync(objOutput, New ImageData(objImage, "shot", String.Empty, Date.Now, Date.Now), objSendOptions, objSendResult)
+        Dim objOutput As IOutput = GetOutput(False, "wrong", False)
+        Dim objImageData As New ImageData(New Bitmap(40, 30), "shot", String.Empty, Date.Now, Date.Now)
+        Answer("TwitPicSendOptionsForm", Sub(objForm) CType(objForm.Controls.Find("cmdSend", True)(0), Button).PerformClick())
+        Dim objSendOptions As IOutputSendOptions = s_objAddIn.GetSendOptions(Nothing, objOutput, objImageData, False)
 
-            Assert.True(blnLoginShown)
-            Assert.Equal(enumSendResult.Canceled, objSendResult.Result)
-        End Using
+        Dim objLoginShown As Func(Of Boolean) = Answer("frmOutputLogin", Sub(objForm) CType(objForm.Controls.Find("cmdCancel", True)(0), Button).PerformClick())
+        Dim objSendResult As New SendResult
+        s_objAddIn.SendAsync(objOutput, objImageData, objSendOptions, objSendResult)
+
+        Assert.True(objLoginShown())
+        Assert.Equal(enumSendResult.Canceled, objSendResult.Result)
     End Sub
-
-    Private Shared Function NewOutput(ParamArray objValues As Object()) As IOutput
-        Return CType(Activator.CreateInstance(s_objAddIn.OutputType, objValues), IOutput)
-    End Function
 
     Private Shared Function Describe(objOutput As IOutput) As String
         Dim objProxy As IOutputProxyWithAuthentication = CType(objOutput, IOutputProxyWithAuthentication)
@@ -128,24 +119,21 @@ Public Class TwitPicTests
     End Function
 
     ''' <summary>
-    ''' Acts on the modal dialog (found by its class name) once it is open, on its own thread, as a user would.
+    ''' Answers the first dialog named strFormName that opens on this thread, as a user would; the result tells
+    ''' whether it was seen.
     ''' </summary>
-    Private Shared Sub WhenFormOpens(strFormName As String, objAction As Action(Of Form))
-        Dim objThread As New Thread(Sub()
-                                        For intTry As Integer = 1 To 200
-                                            Thread.Sleep(100)
-                                            Try
-                                                Dim objForm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType.Name = strFormName AndAlso f.Visible)
-                                                If objForm IsNot Nothing Then
-                                                    objForm.Invoke(objAction, objForm)
-                                                    Return
-                                                End If
-                                            Catch ex As InvalidOperationException
-                                            End Try
-                                        Next
-                                    End Sub)
-        objThread.IsBackground = True
-        objThread.Start()
-    End Sub
+    Private Shared Function Answer(strFormName As String, objAnswer As Action(Of Form)) As Func(Of Boolean)
+        Dim blnSeen As Boolean = False
+        Dim objTimer As New Timer With {.Interval = 100}
+        AddHandler objTimer.Tick, Sub()
+                                      Dim objForm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = strFormName AndAlso f.Visible)
+                                      If objForm Is Nothing Then Return
+                                      objTimer.Stop()
+                                      blnSeen = True
+                                      objAnswer(objForm)
+                                  End Sub
+        objTimer.Start()
+        Return Function() blnSeen
+    End Function
 
 End Class

@@ -1,5 +1,6 @@
 ' Stand-in for the shared services web service (SOAP 1.1, document/literal, wrapped) that the core library's
-' SharedServices proxy calls. Licence operations always refuse; SendErrorReport is recorded in the data folder.
+' SharedServices proxy calls. Licence operations always refuse; unlock requests and SendErrorReport are recorded
+' in the data folder.
 Imports System.Net
 
 Public Class SharedServicesHandler
@@ -28,6 +29,7 @@ Public Class SharedServicesHandler
             Case "DeactivateLicense"
                 Answer(objContext, strOperation, New XElement(s_xnsService + "DeactivateLicenseResult", "ActivationNotAvailable"))
             Case "RequestLicenseUnlock"
+                Save("LicenseUnlockRequests", CStr(xelOperation.Element(s_xnsService + "strSerialID")) & ".xml", xelOperation.ToString)
                 Answer(objContext, strOperation, New XElement(s_xnsService + "RequestLicenseUnlockResult", "LicenseNotAvailable"))
             Case "SendErrorReport"
                 m_intReportCount += 1

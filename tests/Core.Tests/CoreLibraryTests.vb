@@ -70,7 +70,9 @@ Public Class CoreLibraryTests
 
     <Fact>
     Public Sub GuardedClass_RefusedAtRunTimeWithoutLicense()
-        Dim objDomain As AppDomain = AppDomain.CreateDomain("runtime", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Dim objSetup As AppDomainSetup = AppDomain.CurrentDomain.SetupInformation
+        objSetup.ApplicationBase = IO.Path.GetDirectoryName(GetType(CoreLibraryTests).Assembly.Location)
+        Dim objDomain As AppDomain = AppDomain.CreateDomain("runtime", Nothing, objSetup)
         Try
             Dim objError As Exception = Assert.ThrowsAny(Of Exception)(Sub() objDomain.DoCallBack(AddressOf UseCryptHelper))
             Assert.IsType(Of ComponentModel.LicenseException)(objError.InnerException)

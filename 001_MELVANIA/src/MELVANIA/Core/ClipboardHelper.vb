@@ -22,21 +22,20 @@ Public Class ClipboardHelper
             'https://code.google.com/p/greenshot/source/browse/trunk/Greenshot/Helpers/ClipboardHelper.cs
             'http://stackoverflow.com/questions/5852827/vb-net-copy-image-with-transparency-to-clipboard/18579647#18579647
             'http://www.pluralsight.com/courses/visualstudio-2010-tips-part-2
-            Using bmp As New Bitmap(objImage.Width, objImage.Height, Imaging.PixelFormat.Format32bppPArgb)
-                Using g As Graphics = Graphics.FromImage(bmp)
-                    g.Clear(Color.White)
-                    g.DrawImage(objImage, 0, 0)
-                End Using
-                objDataObject.SetData(bmp)
-                Using clipboardMemoryStream As New MemoryStream()
-                    objImage.Save(clipboardMemoryStream, System.Drawing.Imaging.ImageFormat.Png)
-                    objDataObject.SetData("PNG", False, clipboardMemoryStream)
-                    ' Called inside the Using so the PNG stream is still open. With copy set to
-                    ' True the data stays after the application exits, and the call retries up to
-                    ' 10 times, 100 ms apart.
-                    Clipboard.SetDataObject(objDataObject, True, 10, 100)
-                End Using
+            ' The bitmap and the PNG stream stay open: the clipboard may read them when they are
+            ' pasted (Mono does), after this method has returned.
+            Dim bmp As New Bitmap(objImage.Width, objImage.Height, Imaging.PixelFormat.Format32bppPArgb)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(Color.White)
+                g.DrawImage(objImage, 0, 0)
             End Using
+            objDataObject.SetData(bmp)
+            Dim clipboardMemoryStream As New MemoryStream()
+            objImage.Save(clipboardMemoryStream, System.Drawing.Imaging.ImageFormat.Png)
+            objDataObject.SetData("PNG", False, clipboardMemoryStream)
+            ' With copy set to True the data stays after the application exits, and the call
+            ' retries up to 10 times, 100 ms apart.
+            Clipboard.SetDataObject(objDataObject, True, 10, 100)
         Catch ex As Exception
             ' Logged, then rethrown to the caller.
             LogHelper.WriteLog(ex)

@@ -189,8 +189,8 @@ Public Class LicenseHelper
 
         Try
             Dim objLanguage As SharedServices.enumLanguage
-            ' Only the language ID "DE" selects German; every other language gets English.
-            If LanguageRecources.Instance.CurrentLanguageID = "DE" Then
+            ' Only the language ID "de" selects German; every other language gets English.
+            If LanguageRecources.Instance.CurrentLanguageID = "de" Then
                 objLanguage = SharedServices.enumLanguage.German
             Else
                 objLanguage = SharedServices.enumLanguage.English

@@ -187,23 +187,26 @@ Public Class CoreCallsTests
     ''' </summary>
     Private Shared Sub RunBesideMainForm(objWork As Action(Of Form))
         Dim objError As Exception = Nothing
-        Dim objUIThread As New Thread(Sub()
-                                          Using frmMain As New Form
-                                              AddHandler frmMain.Shown, Sub()
-                                                                            MainThreadHelper.SetUISyncronisationContext(frmMain, SynchronizationContext.Current)
-                                                                            Dim objWorker As New Thread(Sub()
-                                                                                                            Try
-                                                                                                                objWork(frmMain)
-                                                                                                            Catch ex As Exception
-                                                                                                                objError = ex
-                                                                                                            End Try
-                                                                                                            frmMain.BeginInvoke(New Action(AddressOf frmMain.Close))
-                                                                                                        End Sub)
-                                                                            objWorker.Start()
-                                                                        End Sub
-                                              Application.Run(frmMain)
-                                          End Using
-                                      End Sub)
+        Dim objUIThread As New Thread(
+            Sub()
+                Using frmMain As New Form
+                    AddHandler frmMain.Shown,
+                        Sub()
+                            MainThreadHelper.SetUISyncronisationContext(frmMain, SynchronizationContext.Current)
+                            Dim objWorker As New Thread(
+                                Sub()
+                                    Try
+                                        objWork(frmMain)
+                                    Catch ex As Exception
+                                        objError = ex
+                                    End Try
+                                    frmMain.BeginInvoke(New Action(AddressOf frmMain.Close))
+                                End Sub)
+                            objWorker.Start()
+                        End Sub
+                    Application.Run(frmMain)
+                End Using
+            End Sub)
         objUIThread.SetApartmentState(ApartmentState.STA)
         objUIThread.Start()
         Assert.True(objUIThread.Join(30000))
@@ -212,22 +215,50 @@ Public Class CoreCallsTests
 
     <Fact>
     Public Sub ClipboardHelper_TextAndImageFromWorkerThread()
-        RunBesideMainForm(Sub(frmMain)
-                              ClipboardHelper.TextToClipboard("http://127.0.0.1/item/7")
-                              Assert.Equal("http://127.0.0.1/item/7", frmMain.Invoke(New Func(Of String)(AddressOf Clipboard.GetText)))
+        RunBesideMainForm(
+            Sub(frmMain)
+                ClipboardHelper.TextToClipboard("http://127.0.0.1/item/7")
+                Assert.Equal("http://127.0.0.1/item/7", frmMain.Invoke(New Func(Of String)(AddressOf Clipboard.GetText)))
 
-                              Using objImage As New Bitmap(30, 20)
-                                  Using objGraphics As Graphics = Graphics.FromImage(objImage)
-                                      objGraphics.Clear(Color.Lime)
-                                  End Using
-                                  ClipboardHelper.ImageToClipboard(objImage)
-                              End Using
-                              Dim objPng As MemoryStream = frmMain.Invoke(New Func(Of Object)(Function() Clipboard.GetData("PNG")))
-                              objPng.Position = 0
-                              Assert.Equal(Color.Lime.ToArgb, New Bitmap(objPng).GetPixel(3, 3).ToArgb)
-                              Dim objBitmap As Bitmap = frmMain.Invoke(New Func(Of Object)(Function() Clipboard.GetDataObject().GetData(GetType(Bitmap))))
-                              Assert.Equal(Color.Lime.ToArgb, objBitmap.GetPixel(3, 3).ToArgb)
-                          End Sub)
+                Using objImage As New Bitmap(30, 20)
+                    Using objGraphics As Graphics = Graphics.FromImage(objImage)
+                        objGraphics.Clear(Color.Lime)
+                    End Using
+                    ClipboardHelper.ImageToClipboard(objImage)
+                End Using
+                Dim objPng As MemoryStream = frmMain.Invoke(New Func(Of Object)(Function() Clipboard.GetData("PNG")))
+                objPng.Position = 0
+                Assert.Equal(Color.Lime.ToArgb, New Bitmap(objPng).GetPixel(3, 3).ToArgb)
+                Dim objBitmap As Bitmap = frmMain.Invoke(New Func(Of Object)(Function() Clipboard.GetDataObject().GetData(GetType(Bitmap))))
+                Assert.Equal(Color.Lime.ToArgb, objBitmap.GetPixel(3, 3).ToArgb)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub clsHotkey_LocalHotKeysFireThroughTheMessageFilter_DuplicatesRefused()
+        Dim lstPressed As New List(Of String)
+        RunBesideMainForm(
+            Sub(frmMain)
+                Dim objHotkey As clsHotkey = frmMain.Invoke(New Func(Of clsHotkey)(Function() New clsHotkey(frmMain.Handle)))
+                AddHandler objHotkey.HotKeyPressed, Sub(e) lstPressed.Add(e.Name & " " & e.Modifiers.ToString)
+                Assert.True(objHotkey.AddHotKey("Capture", Keys.F9, enumModifiers.None, False))
+                Assert.True(objHotkey.AddHotKey("Region", Keys.F9, enumModifiers.Control Or enumModifiers.Shift, False))
+                Assert.False(objHotkey.AddHotKey("Other", Keys.F9, enumModifiers.None, False))
+                Assert.False(objHotkey.AddHotKey("Capture", Keys.F8, enumModifiers.None, False))
+
+                Dim objCentre As Point = frmMain.Invoke(New Func(Of Point)(Function() frmMain.PointToScreen(New Point(frmMain.ClientSize.Width \ 2, frmMain.ClientSize.Height \ 2))))
+                ' One press at a time: the stand-in reads the modifiers as they are when the message is handled.
+                For Each strKeys As String In {"mousemove " & objCentre.X & " " & objCentre.Y & " key F8 key F9", "keydown ctrl keydown shift key F9"}
+                    Dim intCount As Integer = lstPressed.Count
+                    Process.Start("xdotool", strKeys).WaitForExit()
+                    For intTry As Integer = 1 To 50
+                        If lstPressed.Count > intCount Then Exit For
+                        Thread.Sleep(100)
+                    Next
+                Next
+                Process.Start("xdotool", "keyup shift keyup ctrl").WaitForExit()
+            End Sub)
+        Assert.Equal({"Capture None", "Region Control, Shift"}, lstPressed)
     End Sub
 
     <Fact>
@@ -246,7 +277,7 @@ Public Class CoreCallsTests
 
             Assert.True(BrowserHelper.OpenURLInDefaultBrowser("http://127.0.0.1/item?id=7&x=""q""", strMessage))
             For intTry As Integer = 1 To 50
-                If File.Exists(strOpened) Then Exit For
+                If File.Exists(strOpened) AndAlso New FileInfo(strOpened).Length > 0 Then Exit For
                 Thread.Sleep(100)
             Next
             Assert.Equal("http://127.0.0.1/item?id=7&x=%22q%22", File.ReadAllText(strOpened).Trim)

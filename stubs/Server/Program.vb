@@ -56,6 +56,9 @@ Public Class StandInServer
         m_lstHandlers.Add(New SharedServicesHandler(objSettings))
         m_lstHandlers.Add(New JiraSoapHandler(objSettings))
         m_lstHandlers.Add(New BugTrackerNetHandler(objSettings))
+        m_lstHandlers.Add(New DoneDoneHandler(objSettings))
+        m_lstHandlers.Add(New JiraRestHandler(objSettings))
+        m_lstHandlers.Add(New YouTrackHandler(objSettings))
         m_lstHandlers.Add(New TwitPicHandler(objSettings))
     End Sub
 

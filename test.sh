@@ -10,4 +10,4 @@ if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command
 fi
 export MONO_IOMAP=all
 dotnet build MELVANIA.slnx -nologo -v q || exit 1
-xvfb-run -a dotnet test MELVANIA.slnx --no-build -nologo
+xvfb-run -a dotnet test MELVANIA.slnx --no-build -nologo -m:1

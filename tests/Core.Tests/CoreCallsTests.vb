@@ -209,7 +209,12 @@ Public Class CoreCallsTests
             End Sub)
         objUIThread.SetApartmentState(ApartmentState.STA)
         objUIThread.Start()
-        Assert.True(objUIThread.Join(30000))
+        ' Mono's X windows belong to the thread that made them first; this thread keeps its own messages going.
+        Dim datEnd As Date = Date.Now.AddSeconds(30)
+        While Not objUIThread.Join(10) AndAlso Date.Now < datEnd
+            Application.DoEvents()
+        End While
+        Assert.False(objUIThread.IsAlive)
         If objError IsNot Nothing Then Throw New Exception("Worker failed", objError)
     End Sub
 

@@ -59,6 +59,7 @@ Public Class StandInServer
         m_lstHandlers.Add(New DoneDoneHandler(objSettings))
         m_lstHandlers.Add(New JiraRestHandler(objSettings))
         m_lstHandlers.Add(New YouTrackHandler(objSettings))
+        m_lstHandlers.Add(New TwitPicHandler(objSettings))
         m_lstHandlers.Add(New GeminiHandler(objSettings))
     End Sub
 

@@ -22,14 +22,9 @@ Public Module AddInHost
                 LicenseManager.CurrentContext = New Design.DesigntimeLicenseContext()
                 ApplicationHelper.InitApplication(Nothing, New Version(1, 0), IO.Path.Combine(IO.Path.GetDirectoryName(GetType(AddInHost).Assembly.Location), "AppData") & IO.Path.DirectorySeparatorChar, String.Empty)
 
-                Dim objListener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-                objListener.Start()
-                Dim intPort As Integer = CType(objListener.LocalEndpoint, Net.IPEndPoint).Port
-                objListener.Stop()
                 Dim strData As String = IO.Path.Combine(IO.Path.GetTempPath, "melvania-server-" & Guid.NewGuid.ToString("N"))
-                Dim objServer As New StandInServer.StandInServer(New StandInServer.ServerSettings({"--port", CStr(intPort), "--data", strData, "--user", USER, "--password", PASSWORD}))
-                objServer.Start()
-                s_strBaseUrl = "http://127.0.0.1:" & intPort & "/"
+                Dim objServer As StandInServer.StandInServer = Nothing
+                s_strBaseUrl = StandIn.StartServer(strData, USER, PASSWORD, objServer) & "/"
                 ApplicationHelper.SHAREDSERVICES_URL = s_strBaseUrl & "SharedServices.asmx"
             End If
             Return s_strBaseUrl

@@ -15,23 +15,14 @@ Public Class CoreCallsTests
         m_strAppDataPath = BehindLicense.Enter()
     End Sub
 
-    Private Shared Function GetFreePort() As Integer
-        Dim objListener As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        objListener.Start()
-        Dim intPort As Integer = CType(objListener.LocalEndpoint, IPEndPoint).Port
-        objListener.Stop()
-        Return intPort
-    End Function
-
     <Fact>
     Public Sub Licence_StandInRefuses_DeactivationDeletesFile_GermanUnlockRequest()
         Dim strData As String = Path.Combine(m_strAppDataPath, "server-" & Guid.NewGuid.ToString("N"))
-        Dim objSettings As New StandInServer.ServerSettings({"--port", CStr(GetFreePort()), "--data", strData})
-        Dim objServer As New StandInServer.StandInServer(objSettings)
+        Dim objServer As StandInServer.StandInServer = Nothing
+        Dim strBaseUrl As String = StandIn.StartServer(strData, "user", "password", objServer)
         Dim strLanguage As String = LanguageRecources.Instance.CurrentLanguageID
-        objServer.Start()
         Try
-            ApplicationHelper.SHAREDSERVICES_URL = objSettings.BaseUrl & "SharedServices.asmx"
+            ApplicationHelper.SHAREDSERVICES_URL = strBaseUrl & "/SharedServices.asmx"
 
             Assert.Contains("<InstallationID>" & MessageFactory.MessageBuilder.GetInstallationID(False, True, False, False) & "p1</InstallationID>",
                             LicenseHelper.GetLicenseActivationMessage("Anna", "S-1", "p1"))

@@ -121,14 +121,10 @@ Public Class CoreDialogTests
     <Fact>
     Public Sub BugReport_SendArrivesAtTheServer()
         Dim strData As String = IO.Path.Combine(BehindLicense.Enter(), "server")
-        Dim objPortFinder As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        objPortFinder.Start()
-        Dim intPort As Integer = CType(objPortFinder.LocalEndpoint, Net.IPEndPoint).Port
-        objPortFinder.Stop()
-        Dim objServer As New StandInServer.StandInServer(New StandInServer.ServerSettings({"--port", CStr(intPort), "--data", strData}))
-        objServer.Start()
+        Dim objServer As StandInServer.StandInServer = Nothing
+        Dim strBaseUrl As String = StandIn.StartServer(strData, "user", "password", objServer)
         Try
-            ApplicationHelper.SHAREDSERVICES_URL = "http://127.0.0.1:" & intPort & "/SharedServices.asmx"
+            ApplicationHelper.SHAREDSERVICES_URL = strBaseUrl & "/SharedServices.asmx"
 
             Using Drive(Sub(objForm)
                             Find(objForm, "txtEmail").Text = "anna@example.test"

@@ -28,14 +28,8 @@ Public Class DoneDoneFixture
         ApplicationHelper.InitApplication(Nothing, New Version(1, 0), strAppDataPath, String.Empty)
         AddIn = OutputLoader.GetAddInList()(New Guid("848FE6E4-906B-4DA6-8B8B-3060B0EF7DD7"))
 
-        Dim objProbe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        objProbe.Start()
-        Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
-        objProbe.Stop()
         DataFolder = Path.Combine(strAppDataPath, "server")
-        m_objServer = New StandInServer.StandInServer(New StandInServer.ServerSettings({"--port", CStr(intPort), "--data", DataFolder, "--user", USER, "--password", TOKEN}))
-        m_objServer.Start()
-        BaseUrl = "http://127.0.0.1:" & intPort
+        BaseUrl = StandIn.StartServer(DataFolder, USER, TOKEN, m_objServer)
 
         Dim objReady As New ManualResetEvent(False)
         Dim objThread As New Thread(Sub()

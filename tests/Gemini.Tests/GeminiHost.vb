@@ -24,14 +24,8 @@ Public Class GeminiHost
             If objAddIn.Name = "Gemini" Then Me.AddIn = objAddIn
         Next
 
-        Dim objProbe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        objProbe.Start()
-        Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
-        objProbe.Stop()
         DataFolder = Path.Combine(Path.GetTempPath, "gemini-server-" & Guid.NewGuid.ToString("N"))
-        m_objServer = New StandInServer.StandInServer(New StandInServer.ServerSettings({"--port", CStr(intPort), "--data", DataFolder, "--user", USER, "--password", PASSWORD}))
-        m_objServer.Start()
-        URL = "http://127.0.0.1:" & intPort & "/gemini"
+        URL = StandIn.StartServer(DataFolder, USER, PASSWORD, m_objServer) & "/gemini"
 
         Dim objReady As New Threading.ManualResetEvent(False)
         Dim objUIThread As New Threading.Thread(Sub()

@@ -22,14 +22,8 @@ Public Class JiraFixture
         LicenseManager.CurrentContext = New Design.DesigntimeLicenseContext()
         ApplicationHelper.InitApplication(Nothing, New Version(1, 0), Path.Combine(Path.GetDirectoryName(GetType(JiraFixture).Assembly.Location), "AppData") & Path.DirectorySeparatorChar, String.Empty)
 
-        Dim objProbe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        objProbe.Start()
-        Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
-        objProbe.Stop()
         DataFolder = Path.Combine(Path.GetTempPath, "jira-tests-" & Guid.NewGuid.ToString("N"))
-        m_objServer = New Global.StandInServer.StandInServer(New Global.StandInServer.ServerSettings({"--port", CStr(intPort), "--data", DataFolder, "--user", USER, "--password", PASSWORD}))
-        m_objServer.Start()
-        BaseUrl = "http://127.0.0.1:" & intPort
+        BaseUrl = StandIn.StartServer(DataFolder, USER, PASSWORD, m_objServer)
 
         For Each objAddIn As MELVANIA.Output.V2.IOutputAddIn In OutputLoader.GetAddInList()
             If objAddIn.Name = "Jira" Then AddIn = objAddIn

@@ -14,10 +14,7 @@ Public Class StandInServerFixture
     Public ReadOnly Property BaseUrl As String
 
     Public Sub New()
-        Dim objProbe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        objProbe.Start()
-        Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
-        objProbe.Stop()
+        Dim intPort As Integer = StandIn.GetFreePort()
         m_strDataFolder = Path.Combine(Path.GetTempPath(), "standin-" & Guid.NewGuid().ToString("N"))
         Dim strExe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MELVANIA.StandInServer.exe")
         Dim strArgs As String = String.Format("--port {0} --data ""{1}"" --user {2} --password {3}", intPort, m_strDataFolder, USER, PASSWORD)

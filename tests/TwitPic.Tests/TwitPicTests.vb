@@ -29,13 +29,7 @@ Public Class TwitPicTests
             End If
         End SyncLock
 
-        Dim objProbe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        objProbe.Start()
-        Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
-        objProbe.Stop()
-        m_objServer = New StandInServer.StandInServer(New StandInServer.ServerSettings({"--port", CStr(intPort), "--data", m_strDataFolder, "--user", USER, "--password", PASSWORD}))
-        m_objServer.Start()
-        m_strBaseUrl = "http://127.0.0.1:" & intPort & "/"
+        m_strBaseUrl = StandIn.StartServer(m_strDataFolder, USER, PASSWORD, m_objServer) & "/"
         ' The service address is a setting: here it points at the stand-in server on this machine.
         s_objAddIn.OutputType.Assembly.GetType("MELVANIA.Output.TwitPic.TwitPicApi.TwitPicClient").GetField("API_URL").SetValue(Nothing, m_strBaseUrl & "twitpic/api/")
     End Sub

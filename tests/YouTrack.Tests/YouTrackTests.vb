@@ -47,14 +47,8 @@ Public Class YouTrackTests
         End SyncLock
         m_objAddIn = OutputLoader.GetAddInList()(New Guid("DC221EC5-04F5-483E-AFA3-5855A501CE8F"))
 
-        Dim objProbe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        objProbe.Start()
-        Dim intPort As Integer = CType(objProbe.LocalEndpoint, Net.IPEndPoint).Port
-        objProbe.Stop()
         m_strDataFolder = Path.Combine(Path.GetTempPath, "youtrack-server-" & Guid.NewGuid.ToString("N"))
-        m_objServer = New StandInServer.StandInServer(New ServerSettings({"--port", CStr(intPort), "--data", m_strDataFolder, "--user", USER, "--password", PASSWORD}))
-        m_objServer.Start()
-        m_strURL = "http://127.0.0.1:" & intPort & "/youtrack"
+        m_strURL = StandIn.StartServer(m_strDataFolder, USER, PASSWORD, m_objServer) & "/youtrack"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

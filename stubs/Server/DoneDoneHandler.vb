@@ -22,8 +22,7 @@ Public Class DoneDoneHandler
         Dim strPath As String = objContext.Request.Url.AbsolutePath.ToLowerInvariant
         If Not strPath.StartsWith(API_PATH) Then Return False
 
-        Dim strExpected As String = Convert.ToBase64String(Encoding.UTF8.GetBytes(Settings.User & ":" & Settings.Password))
-        If objContext.Request.Headers("Authorization") <> "Basic " & strExpected Then
+        If Not IsBasicAuthorized(objContext) Then
             objContext.Response.AddHeader("WWW-Authenticate", "Basic realm=""DoneDone""")
             Respond(objContext, 401, "text/plain", "Invalid user name or API token.")
             Return True
@@ -173,31 +172,16 @@ Public Class DoneDoneHandler
     End Function
 
     ''' <summary>
-    ''' Splits a multipart/form-data body into its text fields and its files (by file name). The body is read as
-    ''' Latin-1, which keeps every byte as one character, so the file bytes come back unchanged.
+    ''' Splits a multipart/form-data body into its text fields and its files (by file name).
     ''' </summary>
     Private Shared Sub ReadForm(ByVal objContext As HttpListenerContext, ByRef objFields As Dictionary(Of String, String), ByRef objFiles As Dictionary(Of String, Byte()))
         objFields = New Dictionary(Of String, String)
         objFiles = New Dictionary(Of String, Byte())
-        Dim strContentType As String = If(objContext.Request.ContentType, String.Empty)
-        Dim intBoundary As Integer = strContentType.IndexOf("boundary=")
-        If intBoundary < 0 Then Exit Sub
-
-        Dim objLatin1 As Encoding = Encoding.GetEncoding(28591)
-        Dim strBody As String = objLatin1.GetString(ReadBody(objContext))
-        For Each strPart As String In strBody.Split({"--" & strContentType.Substring(intBoundary + 9).Trim(""""c)}, StringSplitOptions.None)
-            Dim intHeaderEnd As Integer = strPart.IndexOf(vbCrLf & vbCrLf)
-            If intHeaderEnd < 0 Then Continue For
-            Dim strHeaders As String = strPart.Substring(0, intHeaderEnd)
-            Dim strContent As String = strPart.Substring(intHeaderEnd + 4)
-            If strContent.EndsWith(vbCrLf) Then strContent = strContent.Substring(0, strContent.Length - 2)
-
-            Dim objName As RegularExpressions.Match = RegularExpressions.Regex.Match(strHeaders, "\bname=""([^""]*)""")
-            Dim objFileName As RegularExpressions.Match = RegularExpressions.Regex.Match(strHeaders, "filename=""([^""]*)""")
-            If objFileName.Success Then
-                objFiles(Path.GetFileName(objFileName.Groups(1).Value)) = objLatin1.GetBytes(strContent)
-            ElseIf objName.Success Then
-                objFields(objName.Groups(1).Value) = Encoding.UTF8.GetString(objLatin1.GetBytes(strContent))
+        For Each objPart As FormPart In If(ReadMultipart(objContext), New List(Of FormPart))
+            If objPart.FileName IsNot Nothing Then
+                objFiles(Path.GetFileName(objPart.FileName)) = objPart.Content
+            ElseIf objPart.Name.Length > 0 Then
+                objFields(objPart.Name) = objPart.Text
             End If
         Next
     End Sub

@@ -35,7 +35,7 @@ Public Class GeminiHandler
         If strParts.Length > 1 AndAlso Integer.TryParse(strParts(1), intIssueID) Then strParts(1) = "N"
         Dim strCall As String = objContext.Request.HttpMethod & " " & String.Join("/", strParts)
 
-        If Not Authenticated(objContext.Request) Then
+        If Not IsBasicAuthorized(objContext) Then
             Fault(objContext, "Invalid user name or password.")
             Return True
         End If
@@ -81,12 +81,6 @@ Public Class GeminiHandler
                 Fault(objContext, "Unknown call: " & objContext.Request.HttpMethod & " " & strPath)
         End Select
         Return True
-    End Function
-
-    Private Function Authenticated(ByVal objRequest As HttpListenerRequest) As Boolean
-        Dim strHeader As String = objRequest.Headers("Authorization")
-        If strHeader Is Nothing OrElse Not strHeader.StartsWith("Basic ", StringComparison.OrdinalIgnoreCase) Then Return False
-        Return Encoding.UTF8.GetString(Convert.FromBase64String(strHeader.Substring(6).Trim)) = Settings.User & ":" & Settings.Password
     End Function
 
     Private Sub CreateIssue(ByVal objContext As HttpListenerContext, ByVal xelIssue As XElement)

@@ -29,7 +29,7 @@ Public Class JiraRestHandler
         End If
         If Not strPath.StartsWith(API_PATH) Then Return False
 
-        If Not Authenticated(objContext.Request) Then
+        If Not IsBasicAuthorized(objContext) Then
             objContext.Response.AddHeader("WWW-Authenticate", "Basic realm=""protected-area""")
             RespondError(objContext, 401, "You are not authenticated: the user name or password is wrong.", Nothing)
             Return True
@@ -52,17 +52,6 @@ Public Class JiraRestHandler
             RespondError(objContext, 404, "No such resource: " & objContext.Request.HttpMethod & " " & strPath, Nothing)
         End If
         Return True
-    End Function
-
-    Private Function Authenticated(ByVal objRequest As HttpListenerRequest) As Boolean
-        Dim strHeader As String = objRequest.Headers("Authorization")
-        If strHeader Is Nothing OrElse Not strHeader.StartsWith("Basic ") Then Return False
-        Try
-            Dim strCredentials As String = Encoding.ASCII.GetString(Convert.FromBase64String(strHeader.Substring(6).Trim()))
-            Return strCredentials = Settings.User & ":" & Settings.Password
-        Catch ex As FormatException
-            Return False
-        End Try
     End Function
 
     ''' <summary>
@@ -198,41 +187,25 @@ Public Class JiraRestHandler
         Dim objIssue As Dictionary(Of String, Object) = FindIssue(objContext, strIssue)
         If objIssue Is Nothing Then Return
 
-        Dim strContentType As String = objContext.Request.ContentType
-        Dim intBoundary As Integer = If(strContentType Is Nothing, -1, strContentType.IndexOf("boundary="))
-        If intBoundary < 0 OrElse Not strContentType.StartsWith("multipart/form-data") Then
+        Dim lstParts As List(Of FormPart) = ReadMultipart(objContext)
+        If lstParts Is Nothing Then
             RespondError(objContext, 415, "The attachments must be sent as multipart/form-data.", Nothing)
             Return
         End If
-        Dim bytDelimiter() As Byte = Encoding.ASCII.GetBytes("--" & strContentType.Substring(intBoundary + 9).Trim(""""c))
-        Dim bytBody() As Byte = ReadBody(objContext)
-        Dim bytHeaderEnd() As Byte = Encoding.ASCII.GetBytes(vbCrLf & vbCrLf)
         Dim lstNew As New List(Of Object)
-        Dim intStart As Integer = IndexOf(bytBody, bytDelimiter, 0)
-        While intStart >= 0
-            Dim intNext As Integer = IndexOf(bytBody, bytDelimiter, intStart + bytDelimiter.Length)
-            If intNext < 0 Then Exit While
-            Dim intHeaderEnd As Integer = IndexOf(bytBody, bytHeaderEnd, intStart)
-            If intHeaderEnd > 0 AndAlso intHeaderEnd < intNext Then
-                Dim strHeaders As String = Encoding.UTF8.GetString(bytBody, intStart, intHeaderEnd - intStart)
-                Dim strFileName As String = HeaderValue(strHeaders, "filename")
-                If HeaderValue(strHeaders, "name") = "file" AndAlso Not String.IsNullOrEmpty(strFileName) Then
-                    ' The part's content ends with the CRLF in front of the next delimiter.
-                    Dim bytContent(intNext - 2 - (intHeaderEnd + 4) - 1) As Byte
-                    Array.Copy(bytBody, intHeaderEnd + 4, bytContent, 0, bytContent.Length)
-                    strFileName = Path.GetFileName(strFileName)
-                    Save(Path.Combine("jira", CStr(objIssue("key"))), strFileName, bytContent)
-                    Dim strID As String = CStr(m_intNextID)
-                    m_intNextID += 1
-                    Dim intType As Integer = strHeaders.IndexOf("Content-Type:", StringComparison.OrdinalIgnoreCase)
-                    lstNew.Add(New Dictionary(Of String, Object) From {{"id", strID}, {"filename", strFileName}, {"size", bytContent.Length},
-                        {"mimeType", If(intType < 0, "application/octet-stream", strHeaders.Substring(intType + 13).Split(ChrW(13))(0).Trim())},
-                        {"author", New Dictionary(Of String, Object) From {{"name", Settings.User}}}, {"created", Date.Now.ToString("o")},
-                        {"content", objContext.Request.Url.GetLeftPart(UriPartial.Authority) & "/secure/attachment/" & strID & "/" & Uri.EscapeDataString(strFileName)}})
-                End If
+        For Each objPart As FormPart In lstParts
+            If objPart.Name = "file" AndAlso Not String.IsNullOrEmpty(objPart.FileName) Then
+                Dim strFileName As String = Path.GetFileName(objPart.FileName)
+                Save(Path.Combine("jira", CStr(objIssue("key"))), strFileName, objPart.Content)
+                Dim strID As String = CStr(m_intNextID)
+                m_intNextID += 1
+                Dim intType As Integer = objPart.Headers.IndexOf("Content-Type:", StringComparison.OrdinalIgnoreCase)
+                lstNew.Add(New Dictionary(Of String, Object) From {{"id", strID}, {"filename", strFileName}, {"size", objPart.Content.Length},
+                    {"mimeType", If(intType < 0, "application/octet-stream", objPart.Headers.Substring(intType + 13).Split(ChrW(13))(0).Trim())},
+                    {"author", New Dictionary(Of String, Object) From {{"name", Settings.User}}}, {"created", Date.Now.ToString("o")},
+                    {"content", objContext.Request.Url.GetLeftPart(UriPartial.Authority) & "/secure/attachment/" & strID & "/" & Uri.EscapeDataString(strFileName)}})
             End If
-            intStart = intNext
-        End While
+        Next
         If lstNew.Count = 0 Then
             RespondError(objContext, 400, "No file was sent in a part named ""file"".", Nothing)
             Return
@@ -290,22 +263,6 @@ Public Class JiraRestHandler
         Dim objValue As Object = Nothing
         objObject.TryGetValue(strName, objValue)
         Return objValue
-    End Function
-
-    Private Shared Function HeaderValue(ByVal strHeaders As String, ByVal strName As String) As String
-        Dim objMatch As RegularExpressions.Match = RegularExpressions.Regex.Match(strHeaders, "[; ]" & strName & "=""([^""]*)""")
-        Return If(objMatch.Success, objMatch.Groups(1).Value, Nothing)
-    End Function
-
-    Private Shared Function IndexOf(ByVal bytData() As Byte, ByVal bytPattern() As Byte, ByVal intStart As Integer) As Integer
-        For intIndex As Integer = intStart To bytData.Length - bytPattern.Length
-            Dim intMatch As Integer = 0
-            While intMatch < bytPattern.Length AndAlso bytData(intIndex + intMatch) = bytPattern(intMatch)
-                intMatch += 1
-            End While
-            If intMatch = bytPattern.Length Then Return intIndex
-        Next
-        Return -1
     End Function
 
     Private Sub Store(ByVal objIssue As Dictionary(Of String, Object))

@@ -130,6 +130,58 @@ Public MustInherit Class Handler
         Return Text.Encoding.UTF8.GetString(ReadBody(objContext))
     End Function
 
+    ''' <summary>
+    ''' True when the request carries Basic authentication with the user and password the server was started with.
+    ''' </summary>
+    Protected Function IsBasicAuthorized(objContext As HttpListenerContext) As Boolean
+        Dim strHeader As String = objContext.Request.Headers("Authorization")
+        If strHeader Is Nothing OrElse Not strHeader.StartsWith("Basic ") Then Return False
+        Try
+            Return Text.Encoding.UTF8.GetString(Convert.FromBase64String(strHeader.Substring(6).Trim)) = Settings.User & ":" & Settings.Password
+        Catch ex As FormatException
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' One part of a multipart/form-data body: a field, or a file when FileName is not Nothing.
+    ''' </summary>
+    Public Class FormPart
+        Public Name As String
+        Public FileName As String
+        Public Headers As String
+        Public Content As Byte()
+
+        Public ReadOnly Property Text As String
+            Get
+                Return System.Text.Encoding.UTF8.GetString(Content)
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>
+    ''' The parts of a multipart/form-data body; Nothing when the request is not one. The body is read as Latin-1,
+    ''' which keeps every byte as one character, so file bytes come back unchanged.
+    ''' </summary>
+    Public Shared Function ReadMultipart(objContext As HttpListenerContext) As List(Of FormPart)
+        Dim objBoundary As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(If(objContext.Request.ContentType, String.Empty), "^multipart/form-data;.*boundary=""?([^"";]+)")
+        If Not objBoundary.Success Then Return Nothing
+        Dim objLatin1 As Text.Encoding = Text.Encoding.GetEncoding(28591)
+        Dim lstParts As New List(Of FormPart)
+        For Each strPart As String In objLatin1.GetString(ReadBody(objContext)).Split({"--" & objBoundary.Groups(1).Value}, StringSplitOptions.None)
+            Dim intHeaderEnd As Integer = strPart.IndexOf(vbCrLf & vbCrLf)
+            If intHeaderEnd < 0 Then Continue For
+            Dim strHeaders As String = strPart.Substring(0, intHeaderEnd)
+            Dim strContent As String = strPart.Substring(intHeaderEnd + 4)
+            If strContent.EndsWith(vbCrLf) Then strContent = strContent.Substring(0, strContent.Length - 2)
+            Dim objFileName As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(strHeaders, "\bfilename=""([^""]*)""")
+            lstParts.Add(New FormPart With {.Name = Text.RegularExpressions.Regex.Match(strHeaders, "\bname=""([^""]*)""").Groups(1).Value,
+                                            .FileName = If(objFileName.Success, objFileName.Groups(1).Value, Nothing),
+                                            .Headers = strHeaders, .Content = objLatin1.GetBytes(strContent)})
+        Next
+        Return lstParts
+    End Function
+
     Public Shared Sub Respond(objContext As HttpListenerContext, intStatus As Integer, strContentType As String, strText As String)
         Respond(objContext, intStatus, strContentType, Text.Encoding.UTF8.GetBytes(strText))
     End Sub

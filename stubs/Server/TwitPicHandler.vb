@@ -39,43 +39,32 @@ Public Class TwitPicHandler
 
     Private Sub Upload(objContext As HttpListenerContext)
         Dim dicFields As New Dictionary(Of String, String)
-        Dim strMediaHeaders As String = Nothing
-        Dim bytMedia As Byte() = Nothing
+        Dim objMedia As FormPart = Nothing
 
-        ' ISO-8859-1 maps each byte to one character, so the body can be split as text and the image taken back
-        ' byte for byte.
-        Dim objLatin1 As Encoding = Encoding.GetEncoding(28591)
-        Dim strBoundary As String = "--" & Regex.Match(objContext.Request.ContentType, "boundary=""?([^"";]+)").Groups(1).Value
-        For Each strPart As String In objLatin1.GetString(ReadBody(objContext)).Split({strBoundary}, StringSplitOptions.None)
-            Dim intHeaderEnd As Integer = strPart.IndexOf(vbCrLf & vbCrLf)
-            If intHeaderEnd < 0 Then Continue For
-            Dim strHeaders As String = strPart.Substring(0, intHeaderEnd)
-            Dim strName As String = Regex.Match(strHeaders, "name=""([^""]*)""").Groups(1).Value
-            Dim bytValue As Byte() = objLatin1.GetBytes(strPart.Substring(intHeaderEnd + 4, strPart.Length - intHeaderEnd - 6))
-            If strName = "media" Then
-                strMediaHeaders = strHeaders
-                bytMedia = bytValue
+        For Each objPart As FormPart In If(ReadMultipart(objContext), New List(Of FormPart))
+            If objPart.Name = "media" Then
+                objMedia = objPart
             Else
-                dicFields(strName) = Encoding.UTF8.GetString(bytValue)
+                dicFields(objPart.Name) = objPart.Text
             End If
         Next
 
         If Not dicFields.ContainsKey("username") OrElse dicFields("username") <> Settings.User OrElse
            Not dicFields.ContainsKey("password") OrElse dicFields("password") <> Settings.Password Then
             Fail(objContext, 1001, "Invalid twitter username or password")
-        ElseIf bytMedia Is Nothing OrElse bytMedia.Length = 0 Then
+        ElseIf objMedia Is Nothing OrElse objMedia.Content.Length = 0 Then
             Fail(objContext, 1002, "Image not found")
-        ElseIf Not Regex.IsMatch(strMediaHeaders, "Content-Type:\s*image/", RegexOptions.IgnoreCase) Then
+        ElseIf Not Regex.IsMatch(objMedia.Headers, "Content-Type:\s*image/", RegexOptions.IgnoreCase) Then
             Fail(objContext, 1003, "Invalid image type")
-        ElseIf bytMedia.Length > MAX_IMAGE_SIZE Then
+        ElseIf objMedia.Content.Length > MAX_IMAGE_SIZE Then
             Fail(objContext, 1004, "Image larger than 4MB")
         Else
-            Dim strExtension As String = IO.Path.GetExtension(Regex.Match(strMediaHeaders, "filename=""([^""]*)""").Groups(1).Value)
+            Dim strExtension As String = IO.Path.GetExtension(objMedia.FileName)
             Dim strId As String
             SyncLock m_objLock
                 IO.Directory.CreateDirectory(Folder)
                 strId = (IO.Directory.GetFiles(Folder, "*.txt").Length + 1).ToString
-                Save("TwitPic", strId & strExtension, bytMedia)
+                Save("TwitPic", strId & strExtension, objMedia.Content)
                 Save("TwitPic", strId & ".txt", dicFields("username") & vbLf & If(dicFields.ContainsKey("message"), dicFields("message"), String.Empty))
             End SyncLock
             Dim xdocAnswer As New XDocument(New XElement("rsp", New XAttribute("status", "ok"),

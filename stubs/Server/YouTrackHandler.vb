@@ -92,51 +92,19 @@ Public Class YouTrackHandler
         If strMethod <> "POST" Then Return RespondError(objContext, 405, "Method not allowed.")
         Dim strID As String = Uri.UnescapeDataString(objMatch.Groups("id").Value).ToUpperInvariant
         If Not m_lstIssues.Contains(strID) Then Return RespondError(objContext, 404, "Issue not found.")
-        Dim strContentType As String = objContext.Request.ContentType
-        If strContentType Is Nothing OrElse Not strContentType.StartsWith("multipart/form-data") OrElse Not strContentType.Contains("boundary=") Then
-            Return RespondError(objContext, 400, "Files are expected as multipart/form-data.")
-        End If
-        Dim strBoundary As String = strContentType.Substring(strContentType.IndexOf("boundary=") + 9).Trim(""""c)
-        Dim intFiles As Integer = SaveFiles(ReadBody(objContext), strBoundary, Path.Combine("youtrack", strID))
+        Dim lstParts As List(Of FormPart) = ReadMultipart(objContext)
+        If lstParts Is Nothing Then Return RespondError(objContext, 400, "Files are expected as multipart/form-data.")
+        Dim intFiles As Integer = 0
+        For Each objPart As FormPart In lstParts
+            If Not String.IsNullOrEmpty(objPart.FileName) Then
+                Save(Path.Combine("youtrack", strID), objPart.FileName, objPart.Content)
+                intFiles += 1
+            End If
+        Next
         If intFiles = 0 Then Return RespondError(objContext, 400, "No file to attach.")
         Console.WriteLine("YouTrack: " & intFiles & " file(s) attached to " & strID)
         Respond(objContext, 201, "application/xml;charset=UTF-8", String.Empty)
         Return True
-    End Function
-
-    ''' <summary>
-    ''' Saves each part of a multipart body that carries a file name; returns how many there were.
-    ''' </summary>
-    Private Function SaveFiles(bytBody As Byte(), strBoundary As String, strFolder As String) As Integer
-        Dim bytDelimiter As Byte() = Encoding.ASCII.GetBytes("--" & strBoundary)
-        Dim intFiles As Integer = 0
-        Dim intPos As Integer = IndexOf(bytBody, bytDelimiter, 0)
-        Do While intPos >= 0
-            Dim intHeadStart As Integer = intPos + bytDelimiter.Length + 2
-            Dim intNext As Integer = IndexOf(bytBody, Encoding.ASCII.GetBytes(vbCrLf & "--" & strBoundary), intHeadStart)
-            Dim intHeadEnd As Integer = IndexOf(bytBody, Encoding.ASCII.GetBytes(vbCrLf & vbCrLf), intHeadStart)
-            If intNext < 0 OrElse intHeadEnd < 0 OrElse intHeadEnd > intNext Then Exit Do
-            Dim objName As Match = Regex.Match(Encoding.UTF8.GetString(bytBody, intHeadStart, intHeadEnd - intHeadStart), "filename=""(?<name>[^""]+)""")
-            If objName.Success Then
-                Dim bytFile(intNext - intHeadEnd - 4 - 1) As Byte
-                Array.Copy(bytBody, intHeadEnd + 4, bytFile, 0, bytFile.Length)
-                Save(strFolder, objName.Groups("name").Value, bytFile)
-                intFiles += 1
-            End If
-            intPos = intNext + 2
-        Loop
-        Return intFiles
-    End Function
-
-    Private Shared Function IndexOf(bytData As Byte(), bytFind As Byte(), intStart As Integer) As Integer
-        For intIndex As Integer = intStart To bytData.Length - bytFind.Length
-            Dim intMatch As Integer = 0
-            Do While intMatch < bytFind.Length AndAlso bytData(intIndex + intMatch) = bytFind(intMatch)
-                intMatch += 1
-            Loop
-            If intMatch = bytFind.Length Then Return intIndex
-        Next
-        Return -1
     End Function
 
     Private Shared Function Json(strText As String) As String

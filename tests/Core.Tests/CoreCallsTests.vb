@@ -151,6 +151,28 @@ Public Class CoreCallsTests
     End Sub
 
     <Fact>
+    Public Sub ImageHelper_FlipHorizontalyAndVerticaly_MirrorTheAreaOnly()
+        Using objImage As New Bitmap(60, 40)
+            Using objGraphics As Graphics = Graphics.FromImage(objImage)
+                objGraphics.Clear(Color.White)
+                objGraphics.FillRectangle(Brushes.Blue, 0, 0, 10, 40)
+                objGraphics.FillRectangle(Brushes.Red, 20, 10, 8, 8)
+            End Using
+            Dim objArea As New Rectangle(20, 10, 20, 20)
+            Dim objFlippedX As Bitmap = ImageHelper.FlipHorizontaly(objImage, objArea)
+            Dim objFlippedY As Bitmap = ImageHelper.FlipVerticaly(objImage, objArea)
+            For intX As Integer = 0 To 59
+                For intY As Integer = 0 To 39
+                    Dim blnInside As Boolean = objArea.Contains(intX, intY)
+                    Assert.Equal(objImage.GetPixel(If(blnInside, 59 - intX, intX), intY).ToArgb, objFlippedX.GetPixel(intX, intY).ToArgb)
+                    Assert.Equal(objImage.GetPixel(intX, If(blnInside, 39 - intY, intY)).ToArgb, objFlippedY.GetPixel(intX, intY).ToArgb)
+                Next
+            Next
+            Assert.Equal(Color.Red.ToArgb, objFlippedX.GetPixel(36, 13).ToArgb)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub GDIHelper_ListHelper_SizesColoursAndNumbering()
         Assert.Equal(New Size(50, 25), GDIHelper.FitSize(New Size(200, 100), New Size(50, 50)))
         Assert.Equal(New Size(25, 50), GDIHelper.FitSize(New Size(100, 200), New Size(50, 50)))

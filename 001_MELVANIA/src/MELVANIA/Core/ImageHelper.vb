@@ -302,10 +302,8 @@ Public Class ImageHelper
 		Using objBitmap As New Bitmap(objRectangle.Width, objRectangle.Height)
 
 			Using objTargetGraphics As Graphics = Graphics.FromImage(objBitmap)
-				objTargetGraphics.DrawImage(objImage, New Rectangle(0, 0, objBitmap.Width, objBitmap.Height), objRectangle, GraphicsUnit.Pixel)
+				objTargetGraphics.DrawImage(objImage, {New Point(0, objBitmap.Height), New Point(objBitmap.Width, objBitmap.Height), New Point(0, 0)}, objRectangle, GraphicsUnit.Pixel)
 			End Using
-
-			objBitmap.RotateFlip(RotateFlipType.RotateNoneFlipY)
 
 			Using objTargetGraphics As Graphics = Graphics.FromImage(objNewImage)
 				objTargetGraphics.DrawImage(objImage, 0, 0)
@@ -331,10 +329,8 @@ Public Class ImageHelper
 		Using objBitmap As New Bitmap(objRectangle.Width, objRectangle.Height)
 
 			Using objTargetGraphics As Graphics = Graphics.FromImage(objBitmap)
-				objTargetGraphics.DrawImage(objImage, New Rectangle(0, 0, objBitmap.Width, objBitmap.Height), objRectangle, GraphicsUnit.Pixel)
+				objTargetGraphics.DrawImage(objImage, {New Point(objBitmap.Width, 0), New Point(0, 0), New Point(objBitmap.Width, objBitmap.Height)}, objRectangle, GraphicsUnit.Pixel)
 			End Using
-
-			objBitmap.RotateFlip(RotateFlipType.RotateNoneFlipX)
 
 			Using objTargetGraphics As Graphics = Graphics.FromImage(objNewImage)
 				objTargetGraphics.DrawImage(objImage, 0, 0)

@@ -10,4 +10,4 @@ if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command
 fi
 export MONO_IOMAP=all
 dotnet build MELVANIA.slnx -nologo -v q || exit 1
-xvfb-run -a dotnet test MELVANIA.slnx --no-build -nologo -m:1
+xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" dotnet test MELVANIA.slnx --no-build -nologo -m:1

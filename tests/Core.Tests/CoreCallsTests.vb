@@ -275,6 +275,10 @@ Public Class CoreCallsTests
                     Next
                 Next
                 Process.Start("xdotool", "keyup shift keyup ctrl").WaitForExit()
+
+                ' A hot-key message with an id that is not in the table passes by.
+                Dim objForeign As Message = Message.Create(IntPtr.Zero, &H312, New IntPtr(4711), IntPtr.Zero)
+                Assert.False(objHotkey.PreFilterMessage(objForeign))
             End Sub)
         Assert.Equal({"Capture None", "Region Control, Shift"}, lstPressed)
     End Sub
@@ -284,6 +288,8 @@ Public Class CoreCallsTests
         Const strChoiceKey As String = "Software\Microsoft\Windows\Shell\Associations\UrlAssociations\http\UserChoice"
         Dim strProgId As String = "MelvaniaTest" & Guid.NewGuid.ToString("N")
         Dim strBrowser As String = Path.Combine(m_strAppDataPath, "test browser.sh")
+        Dim objHtmlFile As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("htmlfile\shell\open\command")
+        Dim objOldHtmlFile As Object = objHtmlFile.GetValue("")
         Dim strOpened As String = Path.Combine(m_strAppDataPath, "opened.txt")
         File.WriteAllText(strBrowser, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & strOpened & """" & vbLf)
         Process.Start("chmod", "+x """ & strBrowser & """").WaitForExit()
@@ -300,12 +306,24 @@ Public Class CoreCallsTests
             Next
             Assert.Equal("http://127.0.0.1/item?id=7&x=%22q%22", File.ReadAllText(strOpened).Trim)
 
+            ' A chosen browser without an open command: the htmlfile command opens the page.
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey(strChoiceKey).SetValue("Progid", strProgId & "NoCommand")
+            objHtmlFile.SetValue("", """" & strBrowser & """ %1")
+            Assert.True(BrowserHelper.OpenURLInDefaultBrowser("http://127.0.0.1/other", strMessage))
+            For intTry As Integer = 1 To 50
+                If File.ReadAllText(strOpened).Contains("other") Then Exit For
+                Thread.Sleep(100)
+            Next
+            Assert.Equal("http://127.0.0.1/other", File.ReadAllText(strOpened).Trim)
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey(strChoiceKey).SetValue("Progid", strProgId)
+
             objCommand.SetValue("", """" & strBrowser & ".missing"" ""%1""")
             Assert.False(BrowserHelper.OpenURLInDefaultBrowser("http://127.0.0.1/", strMessage))
             Assert.Equal(LanguageRecources.Instance.GetText("DefaultBrowserNotFound"), strMessage)
         Finally
             Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(strChoiceKey, False)
             Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(strProgId, False)
+            If objOldHtmlFile Is Nothing Then objHtmlFile.DeleteValue("", False) Else objHtmlFile.SetValue("", objOldHtmlFile)
         End Try
     End Sub
 

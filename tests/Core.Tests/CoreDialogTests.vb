@@ -59,6 +59,12 @@ Public Class CoreDialogTests
         End Using
         Assert.Equal(strFormText, strMessageCaption)
         Assert.True(blnStillOpen)
+
+        ' A stored login type that the output does not offer: the first one offered is selected.
+        Using Drive(Sub(objForm) objForm.AcceptButton.PerformClick())
+            Dim objStored As Object = Activator.CreateInstance(objAddIn.OutputType, enumLoginType.IntegratedAuthentication, False)
+            Assert.Equal(enumLoginType.OnDemand, CType(objAddIn.EditOutput(Nothing, objStored), IOutputCredentials).LoginType)
+        End Using
     End Sub
 
     <Fact>

@@ -91,6 +91,11 @@ Public Class DialogTestOutput
     Public Sub New()
     End Sub
 
+    Public Sub New(enuLoginType As enumLoginType, blnCanIntegratedAuthentication As Boolean)
+        LoginType = enuLoginType
+        CanIntegratedAuthentication = blnCanIntegratedAuthentication
+    End Sub
+
     Public Sub New(objForm As frmOutputEditDefault)
         Name = objForm.OutputName
         URL = objForm.URL

@@ -28,20 +28,26 @@ Public Class BrowserHelper
             Dim strDefaultBrowserName As String = objRegistryKey.GetValue("Progid", "")
             objRegistryKey.Close()
             objRegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(strDefaultBrowserName + "\shell\open\command")
-            strDefaultBrowserPath = objRegistryKey.GetValue("", "")
-            objRegistryKey.Close()
+            If IsNothing(objRegistryKey) = False Then
+                strDefaultBrowserPath = objRegistryKey.GetValue("", "")
+                objRegistryKey.Close()
+            End If
         End If
 
         If strDefaultBrowserPath.Length = 0 Then
-            strDefaultBrowserPath = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("htmlfile\shell\open\command").GetValue("", "")
+            objRegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("htmlfile\shell\open\command")
+            If IsNothing(objRegistryKey) = False Then
+                strDefaultBrowserPath = objRegistryKey.GetValue("", "")
+                objRegistryKey.Close()
+            End If
         End If
 
         ' Keeps only the executable from the command line. A quoted path ends at its closing
-        ' quote; otherwise the path ends at the first space.
+        ' quote; otherwise the path ends at the first space, or is the whole line without one.
         If strDefaultBrowserPath.Length > 0 Then
             If strDefaultBrowserPath.StartsWith("""") = True Then
                 strDefaultBrowserPath = strDefaultBrowserPath.Substring(1, strDefaultBrowserPath.IndexOf("""", 1) - 1)
-            Else
+            ElseIf strDefaultBrowserPath.IndexOf(" ", 1) > 0 Then
                 strDefaultBrowserPath = strDefaultBrowserPath.Substring(0, strDefaultBrowserPath.IndexOf(" ", 1))
             End If
         End If

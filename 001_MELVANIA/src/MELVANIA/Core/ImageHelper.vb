@@ -55,9 +55,9 @@ Public Class ImageHelper
     Public Shared Function Base64ToImage(ByVal strBase64 As String) As Image
 
         Dim bytImage As Byte() = Convert.FromBase64String(strBase64)
-        Using objMemoryStream As New System.IO.MemoryStream(bytImage)
-            Return Image.FromStream(objMemoryStream)
-        End Using
+        ' The image reads from its stream for as long as it lives, so the stream stays open.
+        Dim objMemoryStream As New System.IO.MemoryStream(bytImage)
+        Return Image.FromStream(objMemoryStream)
 
     End Function
 
@@ -159,7 +159,7 @@ Public Class ImageHelper
     ''' </summary>
     Private Shared Function GetJpegEncoderInfo(ByVal objFormat As ImageFormat) As ImageCodecInfo
 
-        Dim objInstalledImageEncoders() As ImageCodecInfo = ImageCodecInfo.GetImageDecoders
+        Dim objInstalledImageEncoders() As ImageCodecInfo = ImageCodecInfo.GetImageEncoders
         Dim objImageEncoder As ImageCodecInfo
         Dim intIndex As Integer
 
@@ -359,67 +359,70 @@ Public Class ImageHelper
 
 		Dim bmData As BitmapData = bmpImage.LockBits(New Rectangle(0, 0, bmpImage.Width, bmpImage.Height), ImageLockMode.ReadWrite, PixelFormat.Format32bppArgb)
 		Dim targetDt As BitmapData = objSourceImage.LockBits(New Rectangle(0, 0, objSourceImage.Width, objSourceImage.Height), ImageLockMode.ReadWrite, PixelFormat.Format32bppArgb)
-		Dim bmpPtr As IntPtr = bmData.Scan0
-		Dim resultPtr As IntPtr = targetDt.Scan0
-		Dim bytValues(bmpImage.Width * bmpImage.Height - 1) As Integer
-		Dim resultValues(bmpImage.Width * bmpImage.Height - 1) As Integer
+		Try
+			Dim bmpPtr As IntPtr = bmData.Scan0
+			Dim resultPtr As IntPtr = targetDt.Scan0
+			Dim bytValues(bmpImage.Width * bmpImage.Height - 1) As Integer
+			Dim resultValues(bmpImage.Width * bmpImage.Height - 1) As Integer
 
 
-		'Понеслась
-		Dim arrSum(3) As Single
-		Dim bias As Single = objMatrix.Offset / 9
-		Dim factor As Single
-		Dim targetPos As Integer
+			'Понеслась
+			Dim arrSum(3) As Single
+			Dim bias As Single = objMatrix.Offset / 9
+			Dim factor As Single
+			Dim targetPos As Integer
 
-		'Копируем значения цветовых каналов
-		Marshal.Copy(bmpPtr, bytValues, 0, bytValues.Length)
-		Marshal.Copy(resultPtr, resultValues, 0, resultValues.Length)
+			'Копируем значения цветовых каналов
+			Marshal.Copy(bmpPtr, bytValues, 0, bytValues.Length)
+			Marshal.Copy(resultPtr, resultValues, 0, resultValues.Length)
 
-		For offY As Integer = objRectangle.Y + 1 To objRectangle.Y + objRectangle.Height - 2
+			For offY As Integer = objRectangle.Y + 1 To objRectangle.Y + objRectangle.Height - 2
 
-			For offX As Integer = objRectangle.X + 1 To objRectangle.X + objRectangle.Width - 2
+				For offX As Integer = objRectangle.X + 1 To objRectangle.X + objRectangle.Width - 2
 
-				'Получаем сумму цветовых каналов, помноженную на соответствующий пиксель матрицы
-				'Смещаем msrnumA на -1 - чтобы это начало
-				For msrnumA As Integer = -1 To 1
+					'Получаем сумму цветовых каналов, помноженную на соответствующий пиксель матрицы
+					'Смещаем msrnumA на -1 - чтобы это начало
+					For msrnumA As Integer = -1 To 1
 
-					'Смещаем msrnumB на -1 - чтобы это начало
-					For msrnumB As Integer = -1 To 1
+						'Смещаем msrnumB на -1 - чтобы это начало
+						For msrnumB As Integer = -1 To 1
 
-						'Позиция пикселя в массиве
-						targetPos = (offY + msrnumA) * bmpImage.Width + offX + msrnumB
+							'Позиция пикселя в массиве
+							targetPos = (offY + msrnumA) * bmpImage.Width + offX + msrnumB
 
-						'Получаем фактор
-						factor = objMatrix.Kernel(CInt((msrnumA + 1) * 3 + (msrnumB + 1))) / objMatrix.Divisor
+							'Получаем фактор
+							factor = objMatrix.Kernel(CInt((msrnumA + 1) * 3 + (msrnumB + 1))) / objMatrix.Divisor
 
-						'Складываем каналы
-						arrSum(1) += ((resultValues(targetPos) >> 16) And 255) * factor + bias
-						arrSum(2) += ((resultValues(targetPos) >> 8) And 255) * factor + bias
-						arrSum(3) += (resultValues(targetPos) And 255) * factor + bias
+							'Складываем каналы
+							arrSum(1) += ((resultValues(targetPos) >> 16) And 255) * factor + bias
+							arrSum(2) += ((resultValues(targetPos) >> 8) And 255) * factor + bias
+							arrSum(3) += (resultValues(targetPos) And 255) * factor + bias
+
+						Next
 
 					Next
 
+					'Проверяем условия переполнения и корректируем
+					For iCount As Integer = 0 To 3
+						If arrSum(iCount) > 255 Then arrSum(iCount) = 255
+						If arrSum(iCount) < 0 Then arrSum(iCount) = 0
+					Next
+
+					bytValues(offY * bmpImage.Width + offX) = CInt((255) << 24) Or (CInt(arrSum(1)) << 16) Or (CInt(arrSum(2)) << 8) Or (CInt(arrSum(3)))
+
+					'Обнуляем
+					Array.Clear(arrSum, 0, 4)
+
 				Next
-
-				'Проверяем условия переполнения и корректируем
-				For iCount As Integer = 0 To 3
-					If arrSum(iCount) > 255 Then arrSum(iCount) = 255
-					If arrSum(iCount) < 0 Then arrSum(iCount) = 0
-				Next
-
-				bytValues(offY * bmpImage.Width + offX) = CInt((255) << 24) Or (CInt(arrSum(1)) << 16) Or (CInt(arrSum(2)) << 8) Or (CInt(arrSum(3)))
-
-				'Обнуляем
-				Array.Clear(arrSum, 0, 4)
-
 			Next
-		Next
 
-		'Рекопируем
-		Marshal.Copy(bytValues, 0, bmpPtr, bytValues.Length)
-
-		bmpImage.UnlockBits(bmData)
-		objSourceImage.UnlockBits(targetDt)
+			'Рекопируем
+			Marshal.Copy(bytValues, 0, bmpPtr, bytValues.Length)
+		Finally
+			bmpImage.UnlockBits(bmData)
+			objSourceImage.UnlockBits(targetDt)
+			objSourceImage.Dispose()
+		End Try
 
 		Return True
 

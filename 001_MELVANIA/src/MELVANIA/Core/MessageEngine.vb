@@ -40,6 +40,7 @@ Public Class MessageEngine
             m_UdpClient.Client.Bind(New IPEndPoint(Net.IPAddress.Any, intCommunicationPort))
         Catch ex As Exception
             'Creating UDP client has failed
+            If IsNothing(m_UdpClient) = False Then m_UdpClient.Close()
             m_UdpClient = Nothing
             ' On failure no thread starts, so SendMessage does nothing and MessageReceived never
             ' fires.

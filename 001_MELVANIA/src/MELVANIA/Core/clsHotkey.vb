@@ -46,12 +46,14 @@ Public Class clsHotkey
         ' Local entries keep id 0 and are matched by combination only.
         Dim intId As Integer = 0
         If (blnGlobal) Then
-            ' The atom serves as the hotkey id, which WM_HOTKEY returns in WParam. The result of
-            ' RegisterHotKey is not checked, so the entry is stored and True returned even if
-            ' Windows refuses the combination. intModifiers and intKey are passed as raw Win32
-            ' modifier flags and virtual-key code.
+            ' The atom serves as the hotkey id, which WM_HOTKEY returns in WParam. When Windows
+            ' refuses the combination, the atom is released and nothing is stored. intModifiers and
+            ' intKey are passed as raw Win32 modifier flags and virtual-key code.
             intId = GlobalAddAtom(strName)
-            RegisterHotKey(m_ownerHandle, intId, CType(intModifiers, Integer), CType(intKey, Integer))
+            If RegisterHotKey(m_ownerHandle, intId, CType(intModifiers, Integer), CType(intKey, Integer)) = 0 Then
+                GlobalDeleteAtom(intId)
+                Return False
+            End If
         End If
 
         m_Hotkeys.AddHotKey(strName, intKey, intModifiers, intId, blnGlobal)
@@ -110,7 +112,9 @@ Public Class clsHotkey
         Select Case (m.Msg)
             Case &H312 ' WM_HOTKEY
                 Dim objHotKey As HotKeyEntry = m_Hotkeys.FindById(m.WParam.ToInt32())
-                RaiseEvent HotKeyPressed(New clsHotKeyEventArgs(objHotKey.Name, objHotKey.GetKey(), objHotKey.GetModifiers(), objHotKey.IsGlobal()))
+                If IsNothing(objHotKey) = False Then
+                    RaiseEvent HotKeyPressed(New clsHotKeyEventArgs(objHotKey.Name, objHotKey.GetKey(), objHotKey.GetModifiers(), objHotKey.IsGlobal()))
+                End If
 
             Case &H100, &H104 ' WM_KEYDOWN, WM_SYSKEYDOWN
                 ' WParam is the virtual-key code without modifiers, so the modifier state is read
@@ -128,6 +132,7 @@ Public Class clsHotkey
 
     Public Sub Dispose() Implements IDisposable.Dispose
         RemoveHotKeys()
+        Application.RemoveMessageFilter(Me)
     End Sub
 
     ''' <summary>

@@ -137,7 +137,7 @@ Namespace MELVANIA.Core.Output
 
 			Dim objImageCodecInfo As ImageCodecInfo
 
-			For Each objImageCodecInfo In ImageCodecInfo.GetImageDecoders
+			For Each objImageCodecInfo In ImageCodecInfo.GetImageEncoders
 				If objImageCodecInfo.FormatID = objFormat.Guid Then
 					Return objImageCodecInfo
 				End If

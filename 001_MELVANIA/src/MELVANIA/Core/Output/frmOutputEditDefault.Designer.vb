@@ -361,7 +361,7 @@ Partial Class frmOutputEditDefault
         Me.numProxyPort.Enabled = False
         Me.numProxyPort.InputHorizontalAlignment = DevComponents.Editors.eHorizontalAlignment.Center
         Me.numProxyPort.Location = New System.Drawing.Point(104, 49)
-        Me.numProxyPort.MaxValue = 34464
+        Me.numProxyPort.MaxValue = 65535
         Me.numProxyPort.MinValue = 1
         Me.numProxyPort.Name = "numProxyPort"
         Me.numProxyPort.ShowUpDown = True

@@ -97,7 +97,7 @@ Public Class frmOutputEditDefault
                 End If
 
                 ' Selecting an item raises SelectedIndexChanged, which enables or disables the
-                ' credential fields. If the stored type is not in the list, nothing is selected.
+                ' credential fields. If the stored type is not in the list, the first one is selected.
                 ' For example, IntegratedAuthentication is not listed when
                 ' CanIntegratedAuthentication is False.
                 For Each objComboItem As LoginModes.LoginTypeText In cmbLoginType.Items
@@ -106,6 +106,7 @@ Public Class frmOutputEditDefault
                         Exit For
                     End If
                 Next
+                If IsNothing(cmbLoginType.SelectedItem) = True Then cmbLoginType.SelectedIndex = 0
 
                 txtUserName.Text = .UserName
                 txtPassword.Text = .Password

@@ -70,9 +70,8 @@ Public Class frmOutputLoginDomain
         ' Checks run only when the dialog was confirmed with OK; any other close skips them.
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             ' Trimming before the empty test means a user name of only spaces counts as empty. The
-            ' password is trimmed as well, so leading or trailing spaces in it are lost.
+            ' password is kept as typed.
             Me.txtUserName.Text = Me.txtUserName.Text.Trim
-            Me.txtPassword.Text = Me.txtPassword.Text.Trim
 
             If Me.txtUserName.Text = String.Empty Then
                 DevComponents.DotNetBar.MessageBoxEx.Show(Me, LanguageRecources.Instance.GetText("ERROR_USERNAME_NULL"), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)

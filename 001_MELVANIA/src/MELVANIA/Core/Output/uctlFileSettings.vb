@@ -74,6 +74,7 @@ Public Class uctlFileSettings
         If objImageFormat.ImageFormatSupportsBmp Then cmbFormat.Items.Add(New ImageFormatLabel(enumImageFormat.Bmp))
 
         'Fill quality
+        cmbQuality.Items.Clear()
         For i As Integer = 100 To 0 Step -5
             ' This gives 21 items: 100%, 95%, and so on down to 0%.
             cmbQuality.Items.Add(New QualityItem(i))

@@ -148,7 +148,7 @@ Partial Public Class JiraSoapServiceService
     
     '''<remarks/>
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Function addAttachmentsToIssue(ByVal in0 As String, ByVal in1 As String, ByVal in2 As String(), ByVal in3 As Byte()) As <System.Xml.Serialization.SoapElementAttribute("addAttachmentsToIssueReturn")> Boolean
+    Public Function addAttachmentsToIssue(ByVal in0 As String, ByVal in1 As String, ByVal in2 As String(), ByVal in3 As SByte()) As <System.Xml.Serialization.SoapElementAttribute("addAttachmentsToIssueReturn")> Boolean
         Dim results() As Object = Me.Invoke("addAttachmentsToIssue", New Object() {in0, in1, in2, in3})
         ' If the response carries no value, converting Nothing to Boolean gives False rather
         ' than throwing. A False here cannot be told apart from an explicit False from the
@@ -166,9 +166,8 @@ Partial Public Class JiraSoapServiceService
         If (Me.addAttachmentsToIssueOperationCompleted Is Nothing) Then
             Me.addAttachmentsToIssueOperationCompleted = AddressOf Me.OnaddAttachmentsToIssueOperationCompleted
         End If
-        ' The fourth value is passed as the SByte array this overload receives. The
-        ' synchronous overload serializes a Byte array instead, so the two paths do not share
-        ' one argument type.
+        ' The fourth value is passed as the SByte array this overload receives, the same
+        ' argument type as the synchronous overload.
         Me.InvokeAsync("addAttachmentsToIssue", New Object() {in0, in1, in2, in3}, Me.addAttachmentsToIssueOperationCompleted, userState)
     End Sub
     

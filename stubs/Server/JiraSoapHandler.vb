@@ -1,9 +1,10 @@
 ' Stand-in for a Jira server's SOAP service (rpc/soap/jirasoapservice-v2), as far as the Jira SOAP
-' client library (002) and its example call it: login, getServerInfo and getIssueTypes, in the
-' rpc/encoded form that the proxy's attributes ask for. login checks the user and password the
-' server was started with and hands out a random token; the other calls accept only such a token.
-' Anything else is answered with a SOAP fault. The issue types are kept in issuetypes.txt in the
-' data folder (written with a starting set when missing); each call is logged to jirasoap.log.
+' client library (002) and its example call it: login, getServerInfo, getIssueTypes and
+' addAttachmentsToIssue, in the rpc/encoded form that the proxy's attributes ask for. login checks
+' the user and password the server was started with and hands out a random token; the other calls
+' accept only such a token. Anything else is answered with a SOAP fault. The issue types are kept in
+' issuetypes.txt in the data folder (written with a starting set when missing), attachments under
+' jirasoap/<issue key>/; each call is logged to jirasoap.log.
 Public Class JiraSoapHandler
     Inherits Handler
 
@@ -44,9 +45,17 @@ Public Class JiraSoapHandler
                 Exit For
             End If
         Next
+        ' Arrays are sent apart from the call (multi-reference): an argument with href="#id" stands
+        ' for the body's element with that id.
         Dim lstArgs As New List(Of String)
+        Dim lstValues As New List(Of XmlElement)
         For Each objNode As XmlNode In objCall.ChildNodes
-            If TypeOf objNode Is XmlElement Then lstArgs.Add(objNode.InnerText)
+            If TypeOf objNode Is XmlElement Then
+                Dim objValue As XmlElement = CType(objNode, XmlElement)
+                If objValue.HasAttribute("href") Then objValue = CType(objRequest.SelectSingleNode("//*[@id='" & objValue.GetAttribute("href").TrimStart("#"c) & "']"), XmlElement)
+                lstValues.Add(objValue)
+                lstArgs.Add(objValue.InnerText)
+            End If
         Next
 
         Dim strOperation As String = objCall.LocalName
@@ -75,6 +84,12 @@ Public Class JiraSoapHandler
                     strReturn = ServerInfo(objContext.Request.Url)
                 Case "getIssueTypes"
                     strReturn = IssueTypes()
+                Case "addAttachmentsToIssue"
+                    strReturn = AddAttachment(lstValues)
+                    If strReturn Is Nothing Then
+                        WriteFault(objContext, strOperation, "The attachment must be an array of xsd:byte.")
+                        Return
+                    End If
                 Case Else
                     WriteFault(objContext, strOperation, "Operation '" & strOperation & "' is not supported by this server.")
                     Return
@@ -127,6 +142,20 @@ Public Class JiraSoapHandler
         Next
         Return "<getIssueTypesReturn xsi:type=""soapenc:Array"" soapenc:arrayType=""ns2:RemoteIssueType[" & lstItems.Count &
             "]"" xmlns:ns2=""" & BEANS_NAMESPACE & """>" & String.Join("", lstItems) & "</getIssueTypesReturn>"
+    End Function
+
+    ''' <summary>
+    ''' Keeps the file (in2's first name, in3's bytes) with the issue in1. Jira takes the bytes as an
+    ''' array of xsd:byte, Java's signed bytes; anything else gives Nothing.
+    ''' </summary>
+    Private Function AddAttachment(ByVal lstValues As List(Of XmlElement)) As String
+        If lstValues.Count < 4 OrElse Not lstValues(3).GetAttribute("arrayType", SOAP_ENCODING).StartsWith("xsd:byte[") Then Return Nothing
+        Dim lstBytes As New List(Of Byte)
+        For Each objItem As XmlNode In lstValues(3).ChildNodes
+            lstBytes.Add(CByte(CSByte(objItem.InnerText) And &HFF))
+        Next
+        Save(Path.Combine("jirasoap", Path.GetFileName(lstValues(1).InnerText)), lstValues(2).FirstChild.InnerText, lstBytes.ToArray())
+        Return Value("addAttachmentsToIssueReturn", "xsd:boolean", "true")
     End Function
 
     Private Shared Function Value(ByVal strName As String, ByVal strType As String, ByVal strValue As String) As String

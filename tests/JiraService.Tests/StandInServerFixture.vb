@@ -13,6 +13,12 @@ Public Class StandInServerFixture
 
     Public ReadOnly Property BaseUrl As String
 
+    Public ReadOnly Property DataFolder As String
+        Get
+            Return m_strDataFolder
+        End Get
+    End Property
+
     Public Sub New()
         Dim intPort As Integer = StandIn.GetFreePort()
         m_strDataFolder = Path.Combine(Path.GetTempPath(), "standin-" & Guid.NewGuid().ToString("N"))

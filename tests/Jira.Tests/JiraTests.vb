@@ -102,7 +102,8 @@ Public Class JiraTests
     <Fact>
     Public Sub CommentAndAttachment_ReachTheIssue()
         Dim strKey As String = m_objFixture.CreateIssue("DEMO", "Broken layout")
-        Dim objArgs() As Object = {m_objFixture.ApiUrl("issue/" & strKey & "/comment"), Nothing, JiraFixture.USER, JiraFixture.PASSWORD, strKey, "Looks wrong here.", Nothing, Nothing}
+        Dim strComment As String = "Looks wrong here." & vbLf & "Menu & toolbar \ ""Save"""
+        Dim objArgs() As Object = {m_objFixture.ApiUrl("issue/" & strKey & "/comment"), Nothing, JiraFixture.USER, JiraFixture.PASSWORD, strKey, strComment, Nothing, Nothing}
         m_objFixture.Client("AddComment", objArgs)
         Assert.Equal(m_objFixture.JiraResult("Success"), objArgs(6))
 
@@ -111,7 +112,8 @@ Public Class JiraTests
         m_objFixture.Client("UploadAttachment", objArgs)
         Assert.Equal(m_objFixture.JiraResult("Success"), objArgs(6))
 
-        Assert.Contains("Looks wrong here.", File.ReadAllText(Path.Combine(m_objFixture.DataFolder, "jira", strKey & ".json")))
+        Dim objStored As Object = New Web.Script.Serialization.JavaScriptSerializer().DeserializeObject(File.ReadAllText(Path.Combine(m_objFixture.DataFolder, "jira", strKey & ".json")))
+        Assert.Equal(strComment, objStored("comments")(0)("body"))
         Assert.Equal(objFile.ImageBytes, File.ReadAllBytes(Path.Combine(m_objFixture.DataFolder, "jira", strKey, "screen.png")))
     End Sub
 

@@ -37,6 +37,7 @@ Partial Friend Class JiraRestClient
                         intTestResult = JiraResult.Failed
                         strErrorMsg = objResponse.StatusDescription
                 End Select
+                objResponse.Close()
             Else
                 Throw
             End If
@@ -71,6 +72,7 @@ Partial Friend Class JiraRestClient
                         intTestResult = JiraResult.Failed
                         strErrorMsg = objResponse.StatusDescription
                 End Select
+                objResponse.Close()
             Else
                 Throw
             End If
@@ -94,9 +96,9 @@ Partial Friend Class JiraRestClient
             Dim issueUrl As String = BuildUrl(jurl, "issue")
 
             Dim jsonString As String = InputData(issueUrl, proxy, strLogin, strPassword, _
-                StringTable.ResourceStrings.GetString(15352) & HttpUtility.HtmlEncode(strProjectKey) & _
-                StringTable.ResourceStrings.GetString(15414) & HttpUtility.HtmlEncode(strSummary) & _
-                StringTable.ResourceStrings.GetString(15446) & HttpUtility.HtmlEncode(strDescription) & _
+                StringTable.ResourceStrings.GetString(15352) & HttpUtility.JavaScriptStringEncode(strProjectKey) & _
+                StringTable.ResourceStrings.GetString(15414) & HttpUtility.JavaScriptStringEncode(strSummary) & _
+                StringTable.ResourceStrings.GetString(15446) & HttpUtility.JavaScriptStringEncode(strDescription) & _
                 StringTable.ResourceStrings.GetString(15484) & CStr(intIssueTypeId) & _
                 StringTable.ResourceStrings.GetString(15532))
 
@@ -125,6 +127,7 @@ Partial Friend Class JiraRestClient
                         strErrorMsg = objResponse.StatusDescription
                         strKey = String.Empty
                 End Select
+                objResponse.Close()
             Else
                 Throw
             End If
@@ -148,7 +151,7 @@ Partial Friend Class JiraRestClient
             ' path segment.
             Dim issueUrl As String = BuildUrl(jurl, "issue/" & strIssueKey & "/comment")
             ' The body is a JSON object with one "body" field. The response text is discarded.
-            InputData(issueUrl, proxy, strLogin, strPassword, "{""body"":""" & HttpUtility.HtmlEncode(strComment) & """}")
+            InputData(issueUrl, proxy, strLogin, strPassword, "{""body"":""" & HttpUtility.JavaScriptStringEncode(strComment) & """}")
 
             intCommentStatus = JiraResult.Success
 
@@ -166,6 +169,7 @@ Partial Friend Class JiraRestClient
                         intCommentStatus = JiraResult.Failed
                         strErrorMsg = objResponse.StatusDescription
                 End Select
+                objResponse.Close()
             Else
                 Throw
             End If
@@ -203,6 +207,7 @@ Partial Friend Class JiraRestClient
                         intAttachmentStatus = JiraResult.Failed
                         strErrorMsg = objResponse.StatusDescription
                 End Select
+                objResponse.Close()
             Else
                 Throw
             End If

@@ -145,7 +145,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
 
                 Dim objLoginHelper As New LoginHelper(objOutput, objOutput)
                 ' This loop ends only in three ways: Login returns False (Cancel), the server
-                ' answers with "ok:" (success), or a WebException is thrown (failure). Any other
+                ' answers with "ok:" (success), or an exception is thrown (failure). Any other
                 ' outcome falls through to LoginFailed and signs in again.
                 Do
                     If objLoginHelper.Login = False Then
@@ -164,7 +164,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
 
                     Dim strParameters As String = "username=" & HttpUtility.UrlEncode(objLoginHelper.UserName) & "&password=" & HttpUtility.UrlEncode(objLoginHelper.Password) & "&description=" & HttpUtility.UrlEncode(strComment)
                     strParameters &= "&filemimetype=" & objOutputImageFormat.MimeType
-                    strParameters &= "&filename=" & objOutputImageFormat.FullFileName
+                    strParameters &= "&filename=" & HttpUtility.UrlEncode(objOutputImageFormat.FullFileName)
                     strParameters &= "&note=" & HttpUtility.UrlEncode(objSendOptions.Comment)
                     strParameters &= "&fileencoding=" & strImageBytesBase64    'Enthält die Base64-kodierten Bilddaten
                     ' The bugid is sent only when UseEnvisionAIProjectDescription is False.
@@ -198,7 +198,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
                                 If strResponse.ToLower.StartsWith("ok:") Then
                                     ' The text after the prefix is the bug id, e.g. "OK:42" gives
                                     ' 42. If it is not an integer, CInt throws and the general
-                                    ' catch below turns this into another login attempt.
+                                    ' catch below ends the send as failed.
                                     intBugID = CInt(strResponse.Substring(3))
                                     ' This stores the login that worked and the returned bug id as
                                     ' LastBugID in the saved settings.
@@ -215,11 +215,14 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
                         objSendResult.ResultMessage = ex.Message
                         Exit Sub
                     Catch ex As Exception
+                        LogHelper.WriteLog(ex)
+                        objSendResult.Result = enumSendResult.Failed
+                        objSendResult.ResultMessage = ex.Message
+                        Exit Sub
                     End Try
 
-                    ' Reached on a non-OK status, on a reply without "ok:", or on an exception
-                    ' that is not a WebException. The login is marked as failed before the next
-                    ' pass.
+                    ' Reached on a non-OK status or on a reply without "ok:". The login is marked
+                    ' as failed before the next pass.
                     objLoginHelper.LoginFailed()
                 Loop
 

@@ -32,6 +32,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
         If TypeOf webEx.Response Is HttpWebResponse Then
           Select Case CType(webEx.Response, HttpWebResponse).StatusCode
             Case HttpStatusCode.Unauthorized, HttpStatusCode.Forbidden
+              webEx.Response.Close()
               Return False
           End Select
         End If

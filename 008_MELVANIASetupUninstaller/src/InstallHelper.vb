@@ -249,9 +249,9 @@ Friend Class InstallHelper
     End Function
 
     Friend Shared Function IsValidInstallationPath(ByVal strPath As String) As Boolean
-        ' IsPathRooted also accepts "\Folder" and "C:Folder", which are not fully qualified
-        ' paths.
-        If System.IO.Path.IsPathRooted(strPath) Then
+        ' IsPathRooted also accepts "\Folder" and "C:Folder", which are not fully qualified: their
+        ' root is not the root of the full path they stand for, so they are refused.
+        If System.IO.Path.IsPathRooted(strPath) AndAlso System.IO.Path.GetPathRoot(strPath) = System.IO.Path.GetPathRoot(System.IO.Path.GetFullPath(strPath)) Then
             Return True
         End If
         Return False
@@ -288,6 +288,7 @@ Friend Class InstallHelper
         Dim sc As New Shortcut(Shortcut.LinkType.File)
         sc.SetPath(strLinkedFile)
         sc.Save(strShortcutFile)
+        sc.Release()
     End Sub
 
     Friend Shared Sub CreateInternetShortcut(ByVal strShortcutFile As String, ByVal strLinkedUrl As String)

@@ -9,21 +9,16 @@ Public Class StandInServerFixture
     Public Const PASSWORD As String = "secret"
 
     Private ReadOnly m_objProcess As Process
-    Private ReadOnly m_strDataFolder As String
 
     Public ReadOnly Property BaseUrl As String
 
     Public ReadOnly Property DataFolder As String
-        Get
-            Return m_strDataFolder
-        End Get
-    End Property
 
     Public Sub New()
         Dim intPort As Integer = StandIn.GetFreePort()
-        m_strDataFolder = Path.Combine(Path.GetTempPath(), "standin-" & Guid.NewGuid().ToString("N"))
+        DataFolder = Path.Combine(Path.GetTempPath(), "standin-" & Guid.NewGuid().ToString("N"))
         Dim strExe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MELVANIA.StandInServer.exe")
-        Dim strArgs As String = String.Format("--port {0} --data ""{1}"" --user {2} --password {3}", intPort, m_strDataFolder, USER, PASSWORD)
+        Dim strArgs As String = String.Format("--port {0} --data ""{1}"" --user {2} --password {3}", intPort, DataFolder, USER, PASSWORD)
         Dim objStart As New ProcessStartInfo(strExe, strArgs)
         If Type.GetType("Mono.Runtime") IsNot Nothing Then objStart = New ProcessStartInfo("mono", """" & strExe & """ " & strArgs)
         objStart.UseShellExecute = False
@@ -37,6 +32,6 @@ Public Class StandInServerFixture
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not m_objProcess.HasExited Then m_objProcess.Kill()
         m_objProcess.Dispose()
-        If Directory.Exists(m_strDataFolder) Then Directory.Delete(m_strDataFolder, True)
+        If Directory.Exists(DataFolder) Then Directory.Delete(DataFolder, True)
     End Sub
 End Class

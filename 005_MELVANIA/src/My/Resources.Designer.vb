@@ -1,9 +1,9 @@
-Namespace ResourceAccess
+Namespace My.Resources
 
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"), _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
-    Friend Module ResourceProxy
+    Friend Module Resources
 
         Private resourceMan As Global.System.Resources.ResourceManager
 
@@ -13,7 +13,7 @@ Namespace ResourceAccess
         Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
-                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Resources", GetType(ResourceProxy).Assembly)
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Resources", GetType(Resources).Assembly)
                     resourceMan = temp
                 End If
                 Return resourceMan

@@ -20,7 +20,7 @@ Friend Class InstallHelper
         ' 260 characters is the classic Windows MAX_PATH limit the shell call writes into.
         Dim strFolder As New StringBuilder(260)
 
-        Dim nResult As Integer = SHGetFolderPath(IntPtr.Zero, 23, IntPtr.Zero, 0, strFolder)
+        Dim nResult As Integer = SHGetFolderPath(IntPtr.Zero, Environment.SpecialFolder.CommonPrograms, IntPtr.Zero, 0, strFolder)
         ' SHGetFolderPath returns an HRESULT, so zero means success; any other result uses the
         ' fallback.
         If nResult = 0 Then
@@ -177,7 +177,7 @@ Friend Class InstallHelper
             End If
             ' A missing SP value reads as 0. Only a service pack level of exactly 1 returns
             ' True; any other level returns False.
-            If CInt(regKey.GetValue("SP", CStr(0))) = 1 Then
+            If CInt(regKey.GetValue("SP", "0")) = 1 Then
                 Return True
             End If
             Return False
@@ -237,7 +237,7 @@ Friend Class InstallHelper
         Return objDefaultValue
     End Function
 
-    Friend Shared Function CommandLineArgumentExits(ByVal strArgumentName As String) As Boolean
+    Friend Shared Function CommandLineArgumentExists(ByVal strArgumentName As String) As Boolean
         For Each strArgument As String In Environment.GetCommandLineArgs
             ' This is a prefix test without a terminator, so asking for "S" also matches
             ' "/SILENT" and "/S=1".

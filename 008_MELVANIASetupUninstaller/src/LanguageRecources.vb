@@ -134,7 +134,7 @@ Friend Class LanguageRecources
         Next
     End Sub
 
-    Public Sub OperTranslationCenter()
+    Public Sub OpenTranslationCenter()
         Process.Start("http://www.rallalin.example/Home/StartTranslate")
     End Sub
 

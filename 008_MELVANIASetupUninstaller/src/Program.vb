@@ -13,7 +13,7 @@ Friend Module Program
         objLanguage.SetLanguage(objLanguage.GetUILanguageID)
         Dim strInstallDir As String = InstallHelper.GetCommandLineValue(Of String)("PATH", String.Empty)
         Dim intProcessID As Integer = InstallHelper.GetCommandLineValue(Of Integer)("PID", 0)
-        Dim blnSilent As Boolean = InstallHelper.CommandLineArgumentExits("SILENT")
+        Dim blnSilent As Boolean = InstallHelper.CommandLineArgumentExists("SILENT")
 
         If Not InstallHelper.IsAdmin Then
             ShowMessage(blnSilent, objLanguage.GetText("Uninstall_NoAdmin"), MessageBoxIcon.Error)

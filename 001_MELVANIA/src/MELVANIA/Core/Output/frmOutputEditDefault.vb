@@ -89,18 +89,18 @@ Public Class frmOutputEditDefault
             With CType(objOutput, IOutputCredentials)
                 cmbLoginType.Items.Clear()
 
-                cmbLoginType.Items.Add(New LoginModes.LoginTypeText(enumLoginType.OnDemand))
-                cmbLoginType.Items.Add(New LoginModes.LoginTypeText(enumLoginType.FixedCredentials))
+                cmbLoginType.Items.Add(New LoginTypeText(enumLoginType.OnDemand))
+                cmbLoginType.Items.Add(New LoginTypeText(enumLoginType.FixedCredentials))
 
                 If CType(objOutput, IOutputCredentials).CanIntegratedAuthentication = True Then
-                    cmbLoginType.Items.Add(New LoginModes.LoginTypeText(enumLoginType.IntegratedAuthentication))
+                    cmbLoginType.Items.Add(New LoginTypeText(enumLoginType.IntegratedAuthentication))
                 End If
 
                 ' Selecting an item raises SelectedIndexChanged, which enables or disables the
                 ' credential fields. If the stored type is not in the list, the first one is selected.
                 ' For example, IntegratedAuthentication is not listed when
                 ' CanIntegratedAuthentication is False.
-                For Each objComboItem As LoginModes.LoginTypeText In cmbLoginType.Items
+                For Each objComboItem As LoginTypeText In cmbLoginType.Items
                     If objComboItem.LoginType() = .LoginType Then
                         cmbLoginType.SelectedItem = objComboItem
                         Exit For
@@ -164,24 +164,24 @@ Public Class frmOutputEditDefault
 
             With CType(objOutput, IOutputImageFormat)
                 If .ImageFormatSupportsPng = True Then
-                    cmbImageFormat.Items.Add(New ImageFormatLabels.ImageFormatLabel(enumImageFormat.Png))
+                    cmbImageFormat.Items.Add(New ImageFormatLabel(enumImageFormat.Png))
                 End If
 
                 If .ImageFormatSupportsJpeg = True Then
-                    cmbImageFormat.Items.Add(New ImageFormatLabels.ImageFormatLabel(enumImageFormat.Jpeg))
+                    cmbImageFormat.Items.Add(New ImageFormatLabel(enumImageFormat.Jpeg))
                 End If
 
                 If .ImageFormatSupportsGif = True Then
-                    cmbImageFormat.Items.Add(New ImageFormatLabels.ImageFormatLabel(enumImageFormat.Gif))
+                    cmbImageFormat.Items.Add(New ImageFormatLabel(enumImageFormat.Gif))
                 End If
 
                 If .ImageFormatSupportsBmp = True Then
-                    cmbImageFormat.Items.Add(New ImageFormatLabels.ImageFormatLabel(enumImageFormat.Bmp))
+                    cmbImageFormat.Items.Add(New ImageFormatLabel(enumImageFormat.Bmp))
                 End If
 
                 ' Selecting a non-JPEG item makes the change handler set quality to 100. The
                 ' stored quality is assigned afterwards and replaces that value.
-                For Each objComboItem As ImageFormatLabels.ImageFormatLabel In cmbImageFormat.Items
+                For Each objComboItem As ImageFormatLabel In cmbImageFormat.Items
                     If objComboItem.GetFormat() = .ImageFormat Then
                         cmbImageFormat.SelectedItem = objComboItem
                         Exit For
@@ -279,7 +279,7 @@ Public Class frmOutputEditDefault
         Get
             ' Needs a selected item. The list is filled only when the output implements
             ' IOutputCredentials.
-            Return CType(cmbLoginType.SelectedItem, LoginModes.LoginTypeText).LoginType()
+            Return CType(cmbLoginType.SelectedItem, LoginTypeText).LoginType()
         End Get
     End Property
 
@@ -314,7 +314,7 @@ Public Class frmOutputEditDefault
         Get
             ' Needs a selected item. The list holds only the formats the output reports as
             ' supported.
-            Return CType(cmbImageFormat.SelectedItem, ImageFormatLabels.ImageFormatLabel).GetFormat()
+            Return CType(cmbImageFormat.SelectedItem, ImageFormatLabel).GetFormat()
         End Get
     End Property
 
@@ -622,7 +622,7 @@ Public Class frmOutputEditDefault
                 sldImageQuality.Enabled = False
                 lblImageQuality.Enabled = False
             Else
-                With CType(cmbImageFormat.SelectedItem, ImageFormatLabels.ImageFormatLabel)
+                With CType(cmbImageFormat.SelectedItem, ImageFormatLabel)
                     Select Case .GetFormat()
                         ' These formats take no quality setting, so the slider is reset to 100 and
                         ' locked.

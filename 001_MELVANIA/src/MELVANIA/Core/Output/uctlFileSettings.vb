@@ -1,7 +1,5 @@
 Imports MELVANIA.Output
 Imports MELVANIA.Output.Format
-Imports ImageFormatLabels
-Imports Quality
 
 Namespace MELVANIA.Core.Output
 Public Class uctlFileSettings
@@ -122,9 +120,7 @@ Public Class uctlFileSettings
     End Sub
 
 End Class
-End Namespace
 
-Namespace Quality
 Friend Class QualityItem
 
     Private m_intQuality As Integer

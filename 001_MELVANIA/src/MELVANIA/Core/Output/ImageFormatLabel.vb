@@ -1,4 +1,4 @@
-Namespace ImageFormatLabels
+Namespace MELVANIA.Core.Output
 
     ''' <summary>
     ''' Wraps a format for display. ToString gives the lowercase label.

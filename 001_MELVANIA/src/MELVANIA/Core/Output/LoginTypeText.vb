@@ -1,4 +1,4 @@
-Namespace LoginModes
+Namespace MELVANIA.Core.Output
 
     ''' <summary>
     ''' Pairs a login mode with its translated display text, returned by ToString.

@@ -54,7 +54,7 @@ Namespace Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend Function GetBitmapPrimary() As System.Drawing.Bitmap
+        Friend Function GetAdvancedBitmap() As System.Drawing.Bitmap
             ' A missing resource returns Nothing. A resource named "advanced" that is not a Bitmap makes
             ' CType throw InvalidCastException.
             Dim obj As Object = Manager.GetObject("advanced", resourceCulture)
@@ -74,8 +74,8 @@ Namespace Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend Function GetBitmapSecondary() As System.Drawing.Bitmap
-            ' Same rules as GetBitmapPrimary, for the resource named "os-windows".
+        Friend Function GetOsWindowsBitmap() As System.Drawing.Bitmap
+            ' Same rules as GetAdvancedBitmap, for the resource named "os-windows".
             Dim obj As Object = Manager.GetObject("os-windows", resourceCulture)
             Return CType(obj, System.Drawing.Bitmap)
         End Function

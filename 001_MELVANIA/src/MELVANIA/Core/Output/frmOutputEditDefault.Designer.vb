@@ -709,7 +709,7 @@ Partial Class frmOutputEditDefault
         '
         Me.cmdAdvanced.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.cmdAdvanced.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueOrb
-        Me.cmdAdvanced.Image = Global.Resources.ResourceStrings.GetBitmapPrimary()
+        Me.cmdAdvanced.Image = Global.Resources.ResourceStrings.GetAdvancedBitmap()
         Me.cmdAdvanced.ImagePosition = DevComponents.DotNetBar.eImagePosition.Right
         Me.cmdAdvanced.ImageTextSpacing = 10
         Me.cmdAdvanced.Location = New System.Drawing.Point(10, 10)

@@ -2,7 +2,6 @@ Imports MELVANIA.Core
 
 Namespace Dialogs
 Friend Class TextViewForm
-    Private Ex As Exception
 
     ''' <summary>
     ''' Shows strInfoText in a read-only multiline box; Close returns Cancel.

@@ -78,8 +78,7 @@ Public Class CryptHelper
 			objMemoryStream.Position = 0
 			objMemoryStream.Read(bytResult, 0, bytResult.Length)
 
-			Dim strResult As String = Convert.ToBase64String(bytResult)
-			Return strResult
+			Return Convert.ToBase64String(bytResult)
 
 		Catch ex As Exception
 			LogHelper.ErrorHandler(ex)

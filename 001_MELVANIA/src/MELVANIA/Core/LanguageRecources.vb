@@ -184,7 +184,7 @@ Namespace MELVANIA.Core
         Public Function GetFontImage(intStyle As FontStyle) As Image
             ' The caller owns the returned bitmap and must dispose it.
             Dim objBitmap As New Bitmap(16, 16)
-            Using objFormat As New StringFormat(StringFormatFlags.NoWrap), objGraphic = Graphics.FromImage(CType(objBitmap, Image))
+            Using objFormat As New StringFormat(StringFormatFlags.NoWrap), objGraphic = Graphics.FromImage(objBitmap)
                 objFormat.LineAlignment = StringAlignment.Center
                 objFormat.Alignment = StringAlignment.Center
                 objGraphic.TextRenderingHint = TextRenderingHint.AntiAlias

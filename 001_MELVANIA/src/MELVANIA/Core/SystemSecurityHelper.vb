@@ -23,7 +23,7 @@ Namespace MELVANIA.Core
     ''' Only changes the button image. It neither elevates nor changes what the click does.
     ''' </summary>
     Public Shared Sub AddShieldToButton(objButton As ButtonX)
-        objButton.Image = CType(Resources.ResourceStrings.security_high_16, System.Drawing.Image)
+        objButton.Image = Resources.ResourceStrings.security_high_16
     End Sub
 
 End Class

@@ -59,7 +59,7 @@ Public Class frmOutputEditDefault
         If TypeOf objOutput Is IOutputURL Then
             With CType(objOutput, IOutputURL)
 
-                txtURL.Text = CType(objOutput, IOutputURL).URL
+                txtURL.Text = .URL
 
                 If strURLExample.Equals(String.Empty) = True Then
                     Me.lblURLExampleLabel.Visible = False
@@ -79,7 +79,7 @@ Public Class frmOutputEditDefault
 
         If TypeOf objOutput Is IOutputAccountName Then
             With CType(objOutput, IOutputAccountName)
-                txtAccountName.Text = CType(objOutput, IOutputAccountName).AccountName
+                txtAccountName.Text = .AccountName
 
                 blnShowAccountName = True
             End With
@@ -92,7 +92,7 @@ Public Class frmOutputEditDefault
                 cmbLoginType.Items.Add(New LoginTypeText(enumLoginType.OnDemand))
                 cmbLoginType.Items.Add(New LoginTypeText(enumLoginType.FixedCredentials))
 
-                If CType(objOutput, IOutputCredentials).CanIntegratedAuthentication = True Then
+                If .CanIntegratedAuthentication = True Then
                     cmbLoginType.Items.Add(New LoginTypeText(enumLoginType.IntegratedAuthentication))
                 End If
 
@@ -654,8 +654,6 @@ Public Class frmOutputEditDefault
 
     Private Sub cmdFileNameType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFileNameType.Click
         Try
-            Dim objOutput As IOutputImageFormat = CType(Me.Output, IOutputImageFormat)
-
             ' The dialog works on copies of the current values. They are taken over only on OK, so
             ' Cancel keeps the previous pattern.
             Using objfrmFileNameType As New frmImageFileNameType(_enmFileNameType, _strFileNameValue)

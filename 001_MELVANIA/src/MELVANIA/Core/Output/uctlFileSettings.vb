@@ -1,5 +1,4 @@
 Imports MELVANIA.Output
-Imports MELVANIA.Output.Format
 
 Namespace MELVANIA.Core.Output
 Public Class uctlFileSettings

@@ -66,7 +66,7 @@ Public Class frmOutputLoginDomain
 #End Region
 
 #Region "   EVENT SET"
-    Private Sub OnClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmOutputLoginDomain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Checks run only when the dialog was confirmed with OK; any other close skips them.
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
             ' Trimming before the empty test means a user name of only spaces counts as empty. The

@@ -137,7 +137,7 @@ Public Class ImageHelper
 			Case enumImageFormat.Jpeg
 				Dim objEncParams As New EncoderParameters(1)
 				objEncParams.Param(0) = New EncoderParameter(Encoder.Quality, intImageQuality)
-				Dim objImageCodecInfo = GetJpegEncoderInfo(ImageFormat.Jpeg)
+				Dim objImageCodecInfo = GetEncoderInfo(ImageFormat.Jpeg)
 				objImage.Save(objStream, objImageCodecInfo, objEncParams)
 
 			Case enumImageFormat.Gif
@@ -157,7 +157,7 @@ Public Class ImageHelper
     ''' <summary>
     ''' Возвращает кодировщик для конкретного формата картинки
     ''' </summary>
-    Private Shared Function GetJpegEncoderInfo(ByVal objFormat As ImageFormat) As ImageCodecInfo
+    Private Shared Function GetEncoderInfo(ByVal objFormat As ImageFormat) As ImageCodecInfo
 
         Dim objInstalledImageEncoders() As ImageCodecInfo = ImageCodecInfo.GetImageEncoders
         Dim objImageEncoder As ImageCodecInfo
@@ -381,17 +381,17 @@ Public Class ImageHelper
 				For offX As Integer = objRectangle.X + 1 To objRectangle.X + objRectangle.Width - 2
 
 					'Получаем сумму цветовых каналов, помноженную на соответствующий пиксель матрицы
-					'Смещаем msrnumA на -1 - чтобы это начало
-					For msrnumA As Integer = -1 To 1
+					'Смещаем kernelY на -1 - чтобы это начало
+					For kernelY As Integer = -1 To 1
 
-						'Смещаем msrnumB на -1 - чтобы это начало
-						For msrnumB As Integer = -1 To 1
+						'Смещаем kernelX на -1 - чтобы это начало
+						For kernelX As Integer = -1 To 1
 
 							'Позиция пикселя в массиве
-							targetPos = (offY + msrnumA) * bmpImage.Width + offX + msrnumB
+							targetPos = (offY + kernelY) * bmpImage.Width + offX + kernelX
 
 							'Получаем фактор
-							factor = objMatrix.Kernel(CInt((msrnumA + 1) * 3 + (msrnumB + 1))) / objMatrix.Divisor
+							factor = objMatrix.Kernel(CInt((kernelY + 1) * 3 + (kernelX + 1))) / objMatrix.Divisor
 
 							'Складываем каналы
 							arrSum(1) += ((resultValues(targetPos) >> 16) And 255) * factor + bias

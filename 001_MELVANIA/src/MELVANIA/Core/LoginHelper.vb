@@ -117,16 +117,16 @@ Public Class LoginHelper
 
     ' The previous entries and the failure flag prefill the dialog, so after a failure the user
     ' name remains but the password is empty.
-    Using frmSend As New Output.frmOutputLogin(Me.m_objOutput, m_strUserName, m_strPassword, m_blnRememberUser, m_blnLoginFailed, m_objOutputCredentials.CanIntegratedAuthentication, m_blnUseNTLM)
+    Using frmLogin As New Output.frmOutputLogin(Me.m_objOutput, m_strUserName, m_strPassword, m_blnRememberUser, m_blnLoginFailed, m_objOutputCredentials.CanIntegratedAuthentication, m_blnUseNTLM)
 
       ' Cancelling leaves the stored user name, password and flags untouched.
-      If frmSend.ShowDialog <> Windows.Forms.DialogResult.OK Then Return False
+      If frmLogin.ShowDialog <> Windows.Forms.DialogResult.OK Then Return False
 
-      m_strUserName = frmSend.UserName
-      m_strPassword = frmSend.Password
-      m_blnUseNTLM = frmSend.UseIntegratedAuthentication
+      m_strUserName = frmLogin.UserName
+      m_strPassword = frmLogin.Password
+      m_blnUseNTLM = frmLogin.UseIntegratedAuthentication
 
-      m_blnRememberUser = frmSend.RememberUser
+      m_blnRememberUser = frmLogin.RememberUser
 
     End Using
 
@@ -152,7 +152,7 @@ Public Class LoginCredentials
   Implements IOutputCredentials
 
 #Region "Member"
-  Private m_fixLoginType As enumLoginType
+  Private m_intLoginType As enumLoginType
   Private m_strUserName As String
   Private m_strPassword As String
 
@@ -160,7 +160,7 @@ Public Class LoginCredentials
 
 #Region "Ctor"
   Public Sub New(ByVal intLoginType As enumLoginType, ByVal strUserName As String, ByVal strPassword As String)
-    m_fixLoginType = intLoginType
+    m_intLoginType = intLoginType
     m_strUserName = strUserName
     m_strPassword = strPassword
   End Sub
@@ -175,7 +175,7 @@ Public Class LoginCredentials
 
   Public ReadOnly Property LoginType() As enumLoginType Implements IOutputCredentials.LoginType
     Get
-      Return m_fixLoginType
+      Return m_intLoginType
     End Get
   End Property
 

@@ -104,7 +104,7 @@ Public Class MessageEngine
     ''' <summary>
     ''' Sends message as datagram into net.
     ''' </summary>
-    Public Sub SendMessage(ByVal stmAddress As String, ByVal intPort As Integer, ByVal objMessage As MessageSend)
+    Public Sub SendMessage(ByVal strAddress As String, ByVal intPort As Integer, ByVal objMessage As MessageSend)
         If IsNothing(m_UdpClient) = False Then
             'Obtain xml message
             Dim bteBuffer As Byte()
@@ -123,7 +123,7 @@ Public Class MessageEngine
             'Send message to network
             Try
                 ' Send failures are ignored, and UDP gives no delivery confirmation either.
-                m_UdpClient.Send(bteBuffer, bteBuffer.Length, stmAddress, intPort)
+                m_UdpClient.Send(bteBuffer, bteBuffer.Length, strAddress, intPort)
             Catch ex As Exception
 
             End Try

@@ -6,8 +6,8 @@ Imports DevComponents.DotNetBar
 Namespace MELVANIA.Core
  Public Class SystemSecurityHelper
 
-    Private Declare Auto Function SendMessage Lib "user32.dll" (ByVal p0 As IntPtr, ByVal p1 As Integer, _
-                  ByVal p2 As Integer, ByVal p3 As Integer) As Integer
+    Private Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal Msg As Integer, _
+                  ByVal wParam As Integer, ByVal lParam As Integer) As Integer
 
     ''' <summary>
     ''' True only when the current token holds the Administrators role. Under UAC, an administrator

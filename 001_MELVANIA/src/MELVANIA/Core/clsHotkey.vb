@@ -142,16 +142,16 @@ Public Class clsHotkey
     Private Function GetModifier() As enumModifiers
         Dim Modifiers As enumModifiers = enumModifiers.None
 
-        If (GetKeyState(16) < 0) Then ' VK_SHIFT
+        If (GetKeyState(Keys.ShiftKey) < 0) Then
             Modifiers = Modifiers Or enumModifiers.Shift
         End If
-        If (GetKeyState(17) < 0) Then ' VK_CONTROL
+        If (GetKeyState(Keys.ControlKey) < 0) Then
             Modifiers = Modifiers Or enumModifiers.Control
         End If
-        If (GetKeyState(18) < 0) Then ' VK_MENU
+        If (GetKeyState(Keys.Menu) < 0) Then
             Modifiers = Modifiers Or enumModifiers.Alt
         End If
-        If (GetKeyState(91) < 0) Then ' VK_LWIN
+        If (GetKeyState(Keys.LWin) < 0) Then
             Modifiers = Modifiers Or enumModifiers.Win
         End If
 
@@ -272,13 +272,13 @@ Public Class clsHotkey
     '''''''''''''''''''''''''''''
     ' HOTKEY-Support
     <DllImport("user32.dll", EntryPoint:="GetKeyState")>
-    Private Shared Function GetKeyState(ByVal p0 As Integer) As Short
+    Private Shared Function GetKeyState(ByVal nVirtKey As Integer) As Short
     End Function
 
-    Private Declare Function RegisterHotKey Lib "user32" Alias "RegisterHotKey" (ByVal p0 As IntPtr, ByVal p1 As Integer, ByVal p2 As Integer, ByVal p3 As Integer) As UInt32
-    Private Declare Function UnregisterHotKey Lib "user32" Alias "UnregisterHotKey" (ByVal p0 As IntPtr, ByVal p1 As Integer) As Boolean
-    Private Declare Auto Function GlobalAddAtom Lib "kernel32" Alias "GlobalAddAtom" (ByVal p0 As String) As Integer
-    Private Declare Auto Function GlobalDeleteAtom Lib "kernel32" Alias "GlobalDeleteAtom" (ByVal p0 As Integer) As Boolean
+    Private Declare Function RegisterHotKey Lib "user32" Alias "RegisterHotKey" (ByVal hWnd As IntPtr, ByVal id As Integer, ByVal fsModifiers As Integer, ByVal vk As Integer) As UInt32
+    Private Declare Function UnregisterHotKey Lib "user32" Alias "UnregisterHotKey" (ByVal hWnd As IntPtr, ByVal id As Integer) As Boolean
+    Private Declare Auto Function GlobalAddAtom Lib "kernel32" Alias "GlobalAddAtom" (ByVal lpString As String) As Integer
+    Private Declare Auto Function GlobalDeleteAtom Lib "kernel32" Alias "GlobalDeleteAtom" (ByVal nAtom As Integer) As Boolean
 #End Region
 
 End Class

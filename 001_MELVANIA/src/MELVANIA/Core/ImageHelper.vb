@@ -252,30 +252,30 @@ Public Class ImageHelper
 			Dim objBitmapData = objBitmap.LockBits(New Rectangle(0, 0, objBitmap.Width, objBitmap.Height), ImageLockMode.ReadWrite, PixelFormat.Format32bppArgb)
 
 			Dim objScanPtr As IntPtr = objBitmapData.Scan0
-			Dim bytValues(objBitmap.Width * objBitmap.Height - 1) As Integer
+			Dim intValues(objBitmap.Width * objBitmap.Height - 1) As Integer
 
 			'Получаем байты и RGB-компонентами
-			Marshal.Copy(objScanPtr, bytValues, 0, bytValues.Length)
+			Marshal.Copy(objScanPtr, intValues, 0, intValues.Length)
 
 			Dim alpha As Integer
 			Dim red As Integer
 			Dim green As Integer
 			Dim blue As Integer
-			Dim pixLen As Integer = bytValues.Length
+			Dim pixLen As Integer = intValues.Length
 			Dim pix As Integer
 
 			For pix = 0 To pixLen - 1
-				alpha = (bytValues(pix) >> 24) And 255
-				red = (bytValues(pix) >> 16) And 255
-				green = (bytValues(pix) >> 8) And 255
-				blue = bytValues(pix) And 255
+				alpha = (intValues(pix) >> 24) And 255
+				red = (intValues(pix) >> 16) And 255
+				green = (intValues(pix) >> 8) And 255
+				blue = intValues(pix) And 255
 
 				Dim gray As Integer = Convert.ToInt32(0.299 * red + 0.587 * green + 0.114 * blue)
-				bytValues(pix) = CInt(alpha << 24) Or (gray << 16) Or (gray << 8) Or gray
+				intValues(pix) = CInt(alpha << 24) Or (gray << 16) Or (gray << 8) Or gray
 			Next pix
 
 			'Рекопируем
-			Marshal.Copy(bytValues, 0, objScanPtr, bytValues.Length)
+			Marshal.Copy(intValues, 0, objScanPtr, intValues.Length)
 			objBitmap.UnlockBits(objBitmapData)
 
 			'Переносим изменения на оригинальную картинку
@@ -362,7 +362,7 @@ Public Class ImageHelper
 		Try
 			Dim bmpPtr As IntPtr = bmData.Scan0
 			Dim resultPtr As IntPtr = targetDt.Scan0
-			Dim bytValues(bmpImage.Width * bmpImage.Height - 1) As Integer
+			Dim intValues(bmpImage.Width * bmpImage.Height - 1) As Integer
 			Dim resultValues(bmpImage.Width * bmpImage.Height - 1) As Integer
 
 
@@ -373,7 +373,7 @@ Public Class ImageHelper
 			Dim targetPos As Integer
 
 			'Копируем значения цветовых каналов
-			Marshal.Copy(bmpPtr, bytValues, 0, bytValues.Length)
+			Marshal.Copy(bmpPtr, intValues, 0, intValues.Length)
 			Marshal.Copy(resultPtr, resultValues, 0, resultValues.Length)
 
 			For offY As Integer = objRectangle.Y + 1 To objRectangle.Y + objRectangle.Height - 2
@@ -408,7 +408,7 @@ Public Class ImageHelper
 						If arrSum(iCount) < 0 Then arrSum(iCount) = 0
 					Next
 
-					bytValues(offY * bmpImage.Width + offX) = CInt((255) << 24) Or (CInt(arrSum(1)) << 16) Or (CInt(arrSum(2)) << 8) Or (CInt(arrSum(3)))
+					intValues(offY * bmpImage.Width + offX) = CInt((255) << 24) Or (CInt(arrSum(1)) << 16) Or (CInt(arrSum(2)) << 8) Or (CInt(arrSum(3)))
 
 					'Обнуляем
 					Array.Clear(arrSum, 0, 4)
@@ -417,7 +417,7 @@ Public Class ImageHelper
 			Next
 
 			'Рекопируем
-			Marshal.Copy(bytValues, 0, bmpPtr, bytValues.Length)
+			Marshal.Copy(intValues, 0, bmpPtr, intValues.Length)
 		Finally
 			bmpImage.UnlockBits(bmData)
 			objSourceImage.UnlockBits(targetDt)

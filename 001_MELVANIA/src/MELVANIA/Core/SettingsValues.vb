@@ -62,16 +62,16 @@ Public Class SettingsValues
     Public Shared Function LoadFromXML(ByVal strXML As String) As SettingsValues
 
         Dim objSettings As New SettingsValues
-        Dim obiXML As New XmlDocument
+        Dim objXML As New XmlDocument
         ' Setting the resolver to Nothing stops external DTDs and entities from being fetched
         ' while parsing.
-        obiXML.XmlResolver = Nothing
-        obiXML.LoadXml(strXML)
+        objXML.XmlResolver = Nothing
+        objXML.LoadXml(strXML)
 
         ' A missing settings element throws here, which LoadFromFile treats as a corrupt file.
         ' Only two levels are read, the section element and then the setting element. The
         ' __version attribute is not read back.
-        For Each nodeSection As XmlNode In obiXML.GetElementsByTagName("settings").Item(0).ChildNodes
+        For Each nodeSection As XmlNode In objXML.GetElementsByTagName("settings").Item(0).ChildNodes
             For Each nodeSetting As XmlNode In nodeSection.ChildNodes
                 ' If a setting name appears twice in a section, the later value wins.
                 objSettings.SetSetting(nodeSection.Name, nodeSetting.Name, nodeSetting.InnerText)

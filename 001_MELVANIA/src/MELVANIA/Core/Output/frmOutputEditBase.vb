@@ -18,7 +18,7 @@ Public Class frmOutputEditBase
 
         Dim objAddIn As MELVANIA.Output.V2.IOutputAddIn = OutputLoader.GetAddInList.Item(mobjOutput)
 
-        picPicture.Image = OutputLoader.GetAddInList.Item(mobjOutput).Image64x32
+        picPicture.Image = objAddIn.Image64x32
 
         lblOutputName.Text = objAddIn.Name
 

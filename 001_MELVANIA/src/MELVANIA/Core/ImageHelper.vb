@@ -137,7 +137,7 @@ Public Class ImageHelper
 			Case enumImageFormat.Jpeg
 				Dim objEncParams As New EncoderParameters(1)
 				objEncParams.Param(0) = New EncoderParameter(Encoder.Quality, intImageQuality)
-				Dim objImageCodecInfo = GetJpegEncoderInfo(ImageFormat.Jpeg)
+				Dim objImageCodecInfo = GetEncoderInfo(ImageFormat.Jpeg)
 				objImage.Save(objStream, objImageCodecInfo, objEncParams)
 
 			Case enumImageFormat.Gif
@@ -157,7 +157,7 @@ Public Class ImageHelper
     ''' <summary>
     ''' Возвращает кодировщик для конкретного формата картинки
     ''' </summary>
-    Private Shared Function GetJpegEncoderInfo(ByVal objFormat As ImageFormat) As ImageCodecInfo
+    Private Shared Function GetEncoderInfo(ByVal objFormat As ImageFormat) As ImageCodecInfo
 
         Dim objInstalledImageEncoders() As ImageCodecInfo = ImageCodecInfo.GetImageEncoders
         Dim objImageEncoder As ImageCodecInfo
@@ -252,30 +252,30 @@ Public Class ImageHelper
 			Dim objBitmapData = objBitmap.LockBits(New Rectangle(0, 0, objBitmap.Width, objBitmap.Height), ImageLockMode.ReadWrite, PixelFormat.Format32bppArgb)
 
 			Dim objScanPtr As IntPtr = objBitmapData.Scan0
-			Dim bytValues(objBitmap.Width * objBitmap.Height - 1) As Integer
+			Dim intValues(objBitmap.Width * objBitmap.Height - 1) As Integer
 
 			'Получаем байты и RGB-компонентами
-			Marshal.Copy(objScanPtr, bytValues, 0, bytValues.Length)
+			Marshal.Copy(objScanPtr, intValues, 0, intValues.Length)
 
 			Dim alpha As Integer
 			Dim red As Integer
 			Dim green As Integer
 			Dim blue As Integer
-			Dim pixLen As Integer = bytValues.Length
+			Dim pixLen As Integer = intValues.Length
 			Dim pix As Integer
 
 			For pix = 0 To pixLen - 1
-				alpha = (bytValues(pix) >> 24) And 255
-				red = (bytValues(pix) >> 16) And 255
-				green = (bytValues(pix) >> 8) And 255
-				blue = bytValues(pix) And 255
+				alpha = (intValues(pix) >> 24) And 255
+				red = (intValues(pix) >> 16) And 255
+				green = (intValues(pix) >> 8) And 255
+				blue = intValues(pix) And 255
 
 				Dim gray As Integer = Convert.ToInt32(0.299 * red + 0.587 * green + 0.114 * blue)
-				bytValues(pix) = CInt(alpha << 24) Or (gray << 16) Or (gray << 8) Or gray
+				intValues(pix) = CInt(alpha << 24) Or (gray << 16) Or (gray << 8) Or gray
 			Next pix
 
 			'Рекопируем
-			Marshal.Copy(bytValues, 0, objScanPtr, bytValues.Length)
+			Marshal.Copy(intValues, 0, objScanPtr, intValues.Length)
 			objBitmap.UnlockBits(objBitmapData)
 
 			'Переносим изменения на оригинальную картинку
@@ -362,7 +362,7 @@ Public Class ImageHelper
 		Try
 			Dim bmpPtr As IntPtr = bmData.Scan0
 			Dim resultPtr As IntPtr = targetDt.Scan0
-			Dim bytValues(bmpImage.Width * bmpImage.Height - 1) As Integer
+			Dim intValues(bmpImage.Width * bmpImage.Height - 1) As Integer
 			Dim resultValues(bmpImage.Width * bmpImage.Height - 1) As Integer
 
 
@@ -373,7 +373,7 @@ Public Class ImageHelper
 			Dim targetPos As Integer
 
 			'Копируем значения цветовых каналов
-			Marshal.Copy(bmpPtr, bytValues, 0, bytValues.Length)
+			Marshal.Copy(bmpPtr, intValues, 0, intValues.Length)
 			Marshal.Copy(resultPtr, resultValues, 0, resultValues.Length)
 
 			For offY As Integer = objRectangle.Y + 1 To objRectangle.Y + objRectangle.Height - 2
@@ -381,17 +381,17 @@ Public Class ImageHelper
 				For offX As Integer = objRectangle.X + 1 To objRectangle.X + objRectangle.Width - 2
 
 					'Получаем сумму цветовых каналов, помноженную на соответствующий пиксель матрицы
-					'Смещаем msrnumA на -1 - чтобы это начало
-					For msrnumA As Integer = -1 To 1
+					'Смещаем kernelY на -1 - чтобы это начало
+					For kernelY As Integer = -1 To 1
 
-						'Смещаем msrnumB на -1 - чтобы это начало
-						For msrnumB As Integer = -1 To 1
+						'Смещаем kernelX на -1 - чтобы это начало
+						For kernelX As Integer = -1 To 1
 
 							'Позиция пикселя в массиве
-							targetPos = (offY + msrnumA) * bmpImage.Width + offX + msrnumB
+							targetPos = (offY + kernelY) * bmpImage.Width + offX + kernelX
 
 							'Получаем фактор
-							factor = objMatrix.Kernel(CInt((msrnumA + 1) * 3 + (msrnumB + 1))) / objMatrix.Divisor
+							factor = objMatrix.Kernel(CInt((kernelY + 1) * 3 + (kernelX + 1))) / objMatrix.Divisor
 
 							'Складываем каналы
 							arrSum(1) += ((resultValues(targetPos) >> 16) And 255) * factor + bias
@@ -408,7 +408,7 @@ Public Class ImageHelper
 						If arrSum(iCount) < 0 Then arrSum(iCount) = 0
 					Next
 
-					bytValues(offY * bmpImage.Width + offX) = CInt((255) << 24) Or (CInt(arrSum(1)) << 16) Or (CInt(arrSum(2)) << 8) Or (CInt(arrSum(3)))
+					intValues(offY * bmpImage.Width + offX) = CInt((255) << 24) Or (CInt(arrSum(1)) << 16) Or (CInt(arrSum(2)) << 8) Or (CInt(arrSum(3)))
 
 					'Обнуляем
 					Array.Clear(arrSum, 0, 4)
@@ -417,7 +417,7 @@ Public Class ImageHelper
 			Next
 
 			'Рекопируем
-			Marshal.Copy(bytValues, 0, bmpPtr, bytValues.Length)
+			Marshal.Copy(intValues, 0, bmpPtr, intValues.Length)
 		Finally
 			bmpImage.UnlockBits(bmData)
 			objSourceImage.UnlockBits(targetDt)

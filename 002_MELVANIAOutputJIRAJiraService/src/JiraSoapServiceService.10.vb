@@ -6,10 +6,10 @@ Partial Public Class JiraSoapServiceService
     '''<remarks/>
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
     Public Function updateGroup(ByVal in0 As String, ByVal in1 As RemoteGroup) As <System.Xml.Serialization.SoapElementAttribute("updateGroupReturn")> RemoteGroup
-        ' The operation key passed to eiuFsnbOHB must match the one in updateGroupAsync. If
+        ' The operation key passed to GetString must match the one in updateGroupAsync. If
         ' the two drift apart, the synchronous and asynchronous paths would name different
         ' server operations.
-        Dim results() As Object = Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(5906), New Object() {in0, in1})
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(5906), New Object() {in0, in1})
         ' Invoke returns the deserialized reply parts in order, and this operation has one
         ' return part, at index 0. Invoke throws a SOAP fault as a SoapException before this
         ' line runs.
@@ -24,7 +24,7 @@ Partial Public Class JiraSoapServiceService
         ' InvokeAsync returns at once. The base class runs the callback through the
         ' synchronization context captured at this call. In a Windows Forms app, a call
         ' started on the UI thread raises the Completed event on that thread.
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(5882), New Object() {in0, in1}, Me.deleteUserOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(5882), New Object() {in0, in1}, Me.deleteUserOperationCompleted, userState)
     End Sub
 
     Private Sub OndeleteUserOperationCompleted(ByVal e As Object)
@@ -54,7 +54,7 @@ Partial Public Class JiraSoapServiceService
         If (Me.updateGroupOperationCompleted Is Nothing) Then
             Me.updateGroupOperationCompleted = AddressOf Me.OnupdateGroupOperationCompleted
         End If
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(5906), New Object() {in0, in1}, Me.updateGroupOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(5906), New Object() {in0, in1}, Me.updateGroupOperationCompleted, userState)
     End Sub
 
     Private Sub OnupdateGroupOperationCompleted(ByVal e As Object)
@@ -71,7 +71,7 @@ Partial Public Class JiraSoapServiceService
     Public Sub deleteGroup(ByVal in0 As String, ByVal in1 As String, ByVal in2 As String)
         ' Nothing is returned, so success is signalled only by Invoke returning without an
         ' exception.
-        Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(5932), New Object() {in0, in1, in2})
+        Me.Invoke(Localization.StringTable.GetString(5932), New Object() {in0, in1, in2})
     End Sub
 
     '''<remarks/>
@@ -86,7 +86,7 @@ Partial Public Class JiraSoapServiceService
         End If
         ' This uses the same key and the same three-string argument array as deleteGroup.
         ' Change both together.
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(5932), New Object() {in0, in1, in2}, Me.deleteGroupOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(5932), New Object() {in0, in1, in2}, Me.deleteGroupOperationCompleted, userState)
     End Sub
 
     Private Sub OndeleteGroupOperationCompleted(ByVal e As Object)
@@ -103,7 +103,7 @@ Partial Public Class JiraSoapServiceService
     Public Sub refreshCustomFields(ByVal in0 As String)
         ' This follows the deleteGroup pattern: no value comes back, and a failure shows up
         ' only as an exception.
-        Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(5958), New Object() {in0})
+        Me.Invoke(Localization.StringTable.GetString(5958), New Object() {in0})
     End Sub
 
     '''<remarks/>
@@ -116,7 +116,7 @@ Partial Public Class JiraSoapServiceService
         If (Me.refreshCustomFieldsOperationCompleted Is Nothing) Then
             Me.refreshCustomFieldsOperationCompleted = AddressOf Me.OnrefreshCustomFieldsOperationCompleted
         End If
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(5958), New Object() {in0}, Me.refreshCustomFieldsOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(5958), New Object() {in0}, Me.refreshCustomFieldsOperationCompleted, userState)
     End Sub
 
     Private Sub OnrefreshCustomFieldsOperationCompleted(ByVal e As Object)
@@ -131,7 +131,7 @@ Partial Public Class JiraSoapServiceService
     '''<remarks/>
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
     Public Function getProjectsNoSchemes(ByVal in0 As String) As <System.Xml.Serialization.SoapElementAttribute("getProjectsNoSchemesReturn")> RemoteProject()
-        Dim results() As Object = Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6000), New Object() {in0})
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(6000), New Object() {in0})
         ' If results(0) is Nothing, the cast yields Nothing instead of throwing. Callers
         ' should handle both Nothing and an empty array.
         Return CType(results(0),RemoteProject())
@@ -149,7 +149,7 @@ Partial Public Class JiraSoapServiceService
             ' to the same handler method, so either assignment gives the same behaviour.
             Me.getProjectsNoSchemesOperationCompleted = AddressOf Me.OngetProjectsNoSchemesOperationCompleted
         End If
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6000), New Object() {in0}, Me.getProjectsNoSchemesOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(6000), New Object() {in0}, Me.getProjectsNoSchemesOperationCompleted, userState)
     End Sub
 
     Private Sub OngetProjectsNoSchemesOperationCompleted(ByVal e As Object)
@@ -162,7 +162,7 @@ Partial Public Class JiraSoapServiceService
     '''<remarks/>
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
     Public Function addVersion(ByVal in0 As String, ByVal in1 As String, ByVal in2 As RemoteVersion) As <System.Xml.Serialization.SoapElementAttribute("addVersionReturn")> RemoteVersion
-        Dim results() As Object = Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6044), New Object() {in0, in1, in2})
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(6044), New Object() {in0, in1, in2})
         ' If the reply carries no version, the cast yields Nothing instead of throwing.
         Return CType(results(0),RemoteVersion)
     End Function
@@ -179,7 +179,7 @@ Partial Public Class JiraSoapServiceService
         End If
         ' The key and argument order match addVersion, so a change to one must be made to
         ' both.
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6044), New Object() {in0, in1, in2}, Me.addVersionOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(6044), New Object() {in0, in1, in2}, Me.addVersionOperationCompleted, userState)
     End Sub
 
     Private Sub OnaddVersionOperationCompleted(ByVal e As Object)
@@ -192,7 +192,7 @@ Partial Public Class JiraSoapServiceService
     '''<remarks/>
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
     Public Function getSavedFilters(ByVal in0 As String) As <System.Xml.Serialization.SoapElementAttribute("getSavedFiltersReturn")> RemoteFilter()
-        Dim results() As Object = Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6068), New Object() {in0})
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(6068), New Object() {in0})
         ' A reply with no filters may come back as Nothing or as an empty array. Check for
         ' both.
         Return CType(results(0),RemoteFilter())
@@ -208,7 +208,7 @@ Partial Public Class JiraSoapServiceService
         If (Me.getSavedFiltersOperationCompleted Is Nothing) Then
             Me.getSavedFiltersOperationCompleted = AddressOf Me.OngetSavedFiltersOperationCompleted
         End If
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6068), New Object() {in0}, Me.getSavedFiltersOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(6068), New Object() {in0}, Me.getSavedFiltersOperationCompleted, userState)
     End Sub
 
     Private Sub OngetSavedFiltersOperationCompleted(ByVal e As Object)
@@ -222,7 +222,7 @@ Partial Public Class JiraSoapServiceService
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
     Public Function addBase64EncodedAttachmentsToIssue(ByVal in0 As String, ByVal in1 As String, ByVal in2 As String(), ByVal in3 As String()) As <System.Xml.Serialization.SoapElementAttribute("addBase64EncodedAttachmentsToIssueReturn")> Boolean
         ' Both string arrays are sent unchanged. Their lengths are not compared on this side.
-        Dim results() As Object = Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6102), New Object() {in0, in1, in2, in3})
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(6102), New Object() {in0, in1, in2, in3})
         ' CType turns Nothing into False for a Boolean. A reply with no value therefore reads
         ' the same as a server answer of False.
         Return CType(results(0),Boolean)
@@ -241,7 +241,7 @@ Partial Public Class JiraSoapServiceService
         ' The four arguments must stay in the same order as in the synchronous method.
         ' InvokeAsync maps the array by position onto the parameters of the method named by
         ' the key.
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6102), New Object() {in0, in1, in2, in3}, Me.addBase64EncodedAttachmentsToIssueOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(6102), New Object() {in0, in1, in2, in3}, Me.addBase64EncodedAttachmentsToIssueOperationCompleted, userState)
     End Sub
 
     Private Sub OnaddBase64EncodedAttachmentsToIssueOperationCompleted(ByVal e As Object)
@@ -256,7 +256,7 @@ Partial Public Class JiraSoapServiceService
     '''<remarks/>
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
     Public Function createProjectFromObject(ByVal in0 As String, ByVal in1 As RemoteProject) As <System.Xml.Serialization.SoapElementAttribute("createProjectFromObjectReturn")> RemoteProject
-        Dim results() As Object = Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6174), New Object() {in0, in1})
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(6174), New Object() {in0, in1})
         ' If results(0) is Nothing, the cast yields Nothing instead of throwing.
         Return CType(results(0),RemoteProject)
     End Function
@@ -272,7 +272,7 @@ Partial Public Class JiraSoapServiceService
             Me.createProjectFromObjectOperationCompleted = AddressOf Me.OncreateProjectFromObjectOperationCompleted
         End If
         ' This uses the same key as createProjectFromObject. Keep the two calls in step.
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6174), New Object() {in0, in1}, Me.createProjectFromObjectOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(6174), New Object() {in0, in1}, Me.createProjectFromObjectOperationCompleted, userState)
     End Sub
 
     Private Sub OncreateProjectFromObjectOperationCompleted(ByVal e As Object)
@@ -285,7 +285,7 @@ Partial Public Class JiraSoapServiceService
     '''<remarks/>
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
     Public Function getSecuritySchemes(ByVal in0 As String) As <System.Xml.Serialization.SoapElementAttribute("getSecuritySchemesReturn")> RemoteScheme()
-        Dim results() As Object = Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6224), New Object() {in0})
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(6224), New Object() {in0})
         ' An empty or missing list of schemes comes back as a zero-length array or as Nothing,
         ' and callers must handle both.
         Return CType(results(0),RemoteScheme())
@@ -301,7 +301,7 @@ Partial Public Class JiraSoapServiceService
         If (Me.getSecuritySchemesOperationCompleted Is Nothing) Then
             Me.getSecuritySchemesOperationCompleted = AddressOf Me.OngetSecuritySchemesOperationCompleted
         End If
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6224), New Object() {in0}, Me.getSecuritySchemesOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(6224), New Object() {in0}, Me.getSecuritySchemesOperationCompleted, userState)
     End Sub
 
     Private Sub OngetSecuritySchemesOperationCompleted(ByVal e As Object)
@@ -314,7 +314,7 @@ Partial Public Class JiraSoapServiceService
     '''<remarks/>
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
     Public Function getIssuesFromFilter(ByVal in0 As String, ByVal in1 As String) As <System.Xml.Serialization.SoapElementAttribute("getIssuesFromFilterReturn")> RemoteIssue()
-        Dim results() As Object = Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6264), New Object() {in0, in1})
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(6264), New Object() {in0, in1})
         ' A missing reply casts to Nothing, and an empty filter result casts to a zero-length
         ' array.
         Return CType(results(0),RemoteIssue())
@@ -331,7 +331,7 @@ Partial Public Class JiraSoapServiceService
             Me.getIssuesFromFilterOperationCompleted = AddressOf Me.OngetIssuesFromFilterOperationCompleted
         End If
         ' This uses the same key and argument order as getIssuesFromFilter.
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6264), New Object() {in0, in1}, Me.getIssuesFromFilterOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(6264), New Object() {in0, in1}, Me.getIssuesFromFilterOperationCompleted, userState)
     End Sub
 
     Private Sub OngetIssuesFromFilterOperationCompleted(ByVal e As Object)
@@ -346,7 +346,7 @@ Partial Public Class JiraSoapServiceService
     Public Function getIssuesFromFilterWithLimit(ByVal in0 As String, ByVal in1 As String, ByVal in2 As Integer, ByVal in3 As Integer) As <System.Xml.Serialization.SoapElementAttribute("getIssuesFromFilterWithLimitReturn")> RemoteIssue()
         ' in2 and in3 go to the server as given. No range check is done here, so zero or
         ' negative values reach the server unchanged.
-        Dim results() As Object = Me.Invoke(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6306), New Object() {in0, in1, in2, in3})
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(6306), New Object() {in0, in1, in2, in3})
         ' If results(0) is Nothing, the cast yields Nothing instead of throwing.
         Return CType(results(0),RemoteIssue())
     End Function
@@ -363,7 +363,7 @@ Partial Public Class JiraSoapServiceService
         End If
         ' This uses the same key as getIssuesFromFilterWithLimit, and the four arguments keep
         ' the synchronous order.
-        Me.InvokeAsync(c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq.eiuFsnbOHB(6306), New Object() {in0, in1, in2, in3}, Me.getIssuesFromFilterWithLimitOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(6306), New Object() {in0, in1, in2, in3}, Me.getIssuesFromFilterWithLimitOperationCompleted, userState)
     End Sub
 
     Private Sub OngetIssuesFromFilterWithLimitOperationCompleted(ByVal e As Object)

@@ -1,5 +1,5 @@
-' Stand-in for the hidden-string tables the code looks its texts up in: Localization.StringTable (001),
-' StringTable.ResourceStrings (007) and c3XiaWhsO99xaq5naY.TwkoxJ3IGi8iUJ0PYq (002). The tables themselves are not
+' Stand-in for the hidden-string tables the code looks its texts up in: Localization.StringTable (001 and 002)
+' and StringTable.ResourceStrings (007). The tables themselves are not
 ' part of the code and are not decoded here: each lookup returns its own number as text, so every lookup stays
 ' distinct.
 
@@ -21,16 +21,6 @@ Namespace StringTable
         End Function
 
         Public Shared Function l56H0eyG2U(intID As Integer) As String
-            Return CStr(intID)
-        End Function
-    End Class
-
-End Namespace
-
-Namespace c3XiaWhsO99xaq5naY
-
-    Public NotInheritable Class TwkoxJ3IGi8iUJ0PYq
-        Public Shared Function eiuFsnbOHB(intID As Integer) As String
             Return CStr(intID)
         End Function
     End Class

@@ -11,18 +11,6 @@ Partial Public Class JiraSoapServiceService
     Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
     
     ''' <summary>
-    ''' This holds the completion delegate once it has been created, so that repeated async
-    ''' calls do not allocate a new one.
-    ''' </summary>
-    Private getIssuesFromTextSearchWithLimitOperationCompleted As System.Threading.SendOrPostCallback
-    
-    ''' <summary>
-    ''' This is raised once per completed, failed or cancelled background call, and only when at
-    ''' least one handler is attached.
-    ''' </summary>
-    Public Event getIssuesFromTextSearchWithLimitCompleted As getIssuesFromTextSearchWithLimitCompletedEventHandler
-    
-    ''' <summary>
     ''' The request and response use different namespaces. The serializer writes the request and
     ''' expects the response wrapper under these exact names, so changing either one stops the
     ''' call from matching the service.
@@ -72,35 +60,6 @@ Partial Public Class JiraSoapServiceService
         End If
     End Sub
     
-    ''' <summary>
-    ''' Pass the same userState object that was given to the Async call. A different object
-    ''' cancels nothing.
-    ''' </summary>
-    Public Shadows Sub CancelAsync(ByVal userState As Object)
-        MyBase.CancelAsync(userState)
-    End Sub
-    
-    ''' <summary>
-    ''' This returns True only for a port of 1024 or above together with a host equal to the
-    ''' fixed name, compared case-insensitively. Nothing returns False before parsing.
-    ''' </summary>
-    Private Function IsLocalFileSystemWebService(ByVal url As String) As Boolean
-        If ((url Is Nothing)  _
-                    OrElse (url Is [String].Empty)) Then
-            Return false
-        End If
-        ' A relative or malformed URL throws UriFormatException here instead of returning
-        ' False.
-        Dim wsUri As System.Uri = New System.Uri(url)
-        ' A URL without an explicit port takes the scheme default, for example 80 for http.
-        ' That is below 1024, so it yields False even when the host matches.
-        If ((wsUri.Port >= 1024)  _
-                    AndAlso (String.Compare(wsUri.Host, "HOST_PLACEHOLDER", System.StringComparison.OrdinalIgnoreCase) = 0)) Then
-            Return true
-        Else
-            Return false
-        End If
-    End Function
 End Class
 
 ''' <summary>

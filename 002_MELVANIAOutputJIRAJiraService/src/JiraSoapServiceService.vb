@@ -23,8 +23,8 @@ Partial Public Class JiraSoapServiceService
     
     ''' <summary>
     ''' Holds one SendOrPostCallback per web method, named after that method. Each is paired
-    ''' with the Completed event of the same name further down. Adding or renaming a method
-    ''' means keeping field, event and handler type names in step.
+    ''' with the Completed event of the same name in JiraSoapServiceService.Events.vb. Adding or
+    ''' renaming a method means keeping field, event and handler type names in step.
     ''' </summary>
     Private getCommentOperationCompleted As System.Threading.SendOrPostCallback
     
@@ -225,6 +225,12 @@ Partial Public Class JiraSoapServiceService
     Private getIssuesFromFilterWithLimitOperationCompleted As System.Threading.SendOrPostCallback
     
     ''' <summary>
+    ''' This holds the completion delegate once it has been created, so that repeated async
+    ''' calls do not allocate a new one.
+    ''' </summary>
+    Private getIssuesFromTextSearchWithLimitOperationCompleted As System.Threading.SendOrPostCallback
+    
+    ''' <summary>
     ''' False only while UseDefaultCredentials holds the automatic value chosen in the
     ''' constructor for a local-file address. Any assignment through the public
     ''' UseDefaultCredentials property sets it to true for good, since nothing shown sets it
@@ -302,58 +308,33 @@ Partial Public Class JiraSoapServiceService
     End Property
     
     ''' <summary>
-    ''' There is one public event per web method, typed with a handler named after that method.
-    ''' Subscribers are matched by these names, so renaming one breaks the code that attaches to
-    ''' it.
+    ''' Pass the same userState object that was given to the Async call. A different object
+    ''' cancels nothing.
     ''' </summary>
-    Public Event getCommentCompleted As getCommentCompletedEventHandler
+    Public Shadows Sub CancelAsync(ByVal userState As Object)
+        MyBase.CancelAsync(userState)
+    End Sub
     
-    Public Event createGroupCompleted As createGroupCompletedEventHandler
-    
-    Public Event getServerInfoCompleted As getServerInfoCompletedEventHandler
-    
-    Public Event getGroupCompleted As getGroupCompletedEventHandler
-    
-    Public Event loginCompleted As loginCompletedEventHandler
-    
-    Public Event getUserCompleted As getUserCompletedEventHandler
-    
-    Public Event createUserCompleted As createUserCompletedEventHandler
-    
-    Public Event getIssueCompleted As getIssueCompletedEventHandler
-    
-    Public Event createIssueCompleted As createIssueCompletedEventHandler
-    
-    Public Event getAvailableActionsCompleted As getAvailableActionsCompletedEventHandler
-    
-    Public Event updateIssueCompleted As updateIssueCompletedEventHandler
-    
-    Public Event getConfigurationCompleted As getConfigurationCompletedEventHandler
-    
-    Public Event getComponentsCompleted As getComponentsCompletedEventHandler
-    
-    Public Event getSecurityLevelCompleted As getSecurityLevelCompletedEventHandler
-    
-    Public Event updateProjectCompleted As updateProjectCompletedEventHandler
-    
-    Public Event getProjectByKeyCompleted As getProjectByKeyCompletedEventHandler
-    
-    Public Event getPrioritiesCompleted As getPrioritiesCompletedEventHandler
-    
-    Public Event getResolutionsCompleted As getResolutionsCompletedEventHandler
-    
-    Public Event getIssueTypesCompleted As getIssueTypesCompletedEventHandler
-    
-    Public Event getStatusesCompleted As getStatusesCompletedEventHandler
-    
-    Public Event getSubTaskIssueTypesCompleted As getSubTaskIssueTypesCompletedEventHandler
-    
-    Public Event getProjectRolesCompleted As getProjectRolesCompletedEventHandler
-    
-    Public Event getProjectRoleCompleted As getProjectRoleCompletedEventHandler
-    
-    Public Event getProjectRoleActorsCompleted As getProjectRoleActorsCompletedEventHandler
-    
-    Public Event getDefaultRoleActorsCompleted As getDefaultRoleActorsCompletedEventHandler
+    ''' <summary>
+    ''' This returns True only for a port of 1024 or above together with a host equal to the
+    ''' fixed name, compared case-insensitively. Nothing returns False before parsing.
+    ''' </summary>
+    Private Function IsLocalFileSystemWebService(ByVal url As String) As Boolean
+        If ((url Is Nothing)  _
+                    OrElse (url Is [String].Empty)) Then
+            Return false
+        End If
+        ' A relative or malformed URL throws UriFormatException here instead of returning
+        ' False.
+        Dim wsUri As System.Uri = New System.Uri(url)
+        ' A URL without an explicit port takes the scheme default, for example 80 for http.
+        ' That is below 1024, so it yields False even when the host matches.
+        If ((wsUri.Port >= 1024)  _
+                    AndAlso (String.Compare(wsUri.Host, "HOST_PLACEHOLDER", System.StringComparison.OrdinalIgnoreCase) = 0)) Then
+            Return true
+        Else
+            Return false
+        End If
+    End Function
     
 End Class

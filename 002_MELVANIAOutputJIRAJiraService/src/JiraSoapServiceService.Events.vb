@@ -10,6 +10,61 @@ Partial Public Class JiraSoapServiceService
     Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
     
     ''' <summary>
+    ''' There is one public event per web method, typed with a handler named after that method.
+    ''' Subscribers are matched by these names, so renaming one breaks the code that attaches to
+    ''' it.
+    ''' </summary>
+    Public Event getCommentCompleted As getCommentCompletedEventHandler
+    
+    Public Event createGroupCompleted As createGroupCompletedEventHandler
+    
+    Public Event getServerInfoCompleted As getServerInfoCompletedEventHandler
+    
+    Public Event getGroupCompleted As getGroupCompletedEventHandler
+    
+    Public Event loginCompleted As loginCompletedEventHandler
+    
+    Public Event getUserCompleted As getUserCompletedEventHandler
+    
+    Public Event createUserCompleted As createUserCompletedEventHandler
+    
+    Public Event getIssueCompleted As getIssueCompletedEventHandler
+    
+    Public Event createIssueCompleted As createIssueCompletedEventHandler
+    
+    Public Event getAvailableActionsCompleted As getAvailableActionsCompletedEventHandler
+    
+    Public Event updateIssueCompleted As updateIssueCompletedEventHandler
+    
+    Public Event getConfigurationCompleted As getConfigurationCompletedEventHandler
+    
+    Public Event getComponentsCompleted As getComponentsCompletedEventHandler
+    
+    Public Event getSecurityLevelCompleted As getSecurityLevelCompletedEventHandler
+    
+    Public Event updateProjectCompleted As updateProjectCompletedEventHandler
+    
+    Public Event getProjectByKeyCompleted As getProjectByKeyCompletedEventHandler
+    
+    Public Event getPrioritiesCompleted As getPrioritiesCompletedEventHandler
+    
+    Public Event getResolutionsCompleted As getResolutionsCompletedEventHandler
+    
+    Public Event getIssueTypesCompleted As getIssueTypesCompletedEventHandler
+    
+    Public Event getStatusesCompleted As getStatusesCompletedEventHandler
+    
+    Public Event getSubTaskIssueTypesCompleted As getSubTaskIssueTypesCompletedEventHandler
+    
+    Public Event getProjectRolesCompleted As getProjectRolesCompletedEventHandler
+    
+    Public Event getProjectRoleCompleted As getProjectRoleCompletedEventHandler
+    
+    Public Event getProjectRoleActorsCompleted As getProjectRoleActorsCompletedEventHandler
+    
+    Public Event getDefaultRoleActorsCompleted As getDefaultRoleActorsCompletedEventHandler
+    
+    ''' <summary>
     ''' Only code inside this class, in any of its partial files, can raise these events.
     ''' Callers subscribe with AddHandler or with a WithEvents field and a Handles clause.
     ''' </summary>
@@ -128,5 +183,83 @@ Partial Public Class JiraSoapServiceService
     Public Event getWorklogsCompleted As getWorklogsCompletedEventHandler
     
     Public Event hasPermissionToCreateWorklogCompleted As hasPermissionToCreateWorklogCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event hasPermissionToDeleteWorklogCompleted As hasPermissionToDeleteWorklogCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event hasPermissionToUpdateWorklogCompleted As hasPermissionToUpdateWorklogCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getNotificationSchemesCompleted As getNotificationSchemesCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getPermissionSchemesCompleted As getPermissionSchemesCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event createPermissionSchemeCompleted As createPermissionSchemeCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event deletePermissionSchemeCompleted As deletePermissionSchemeCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event addPermissionToCompleted As addPermissionToCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event deletePermissionFromCompleted As deletePermissionFromCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getAllPermissionsCompleted As getAllPermissionsCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getIssueCountForFilterCompleted As getIssueCountForFilterCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getIssuesFromTextSearchCompleted As getIssuesFromTextSearchCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getIssuesFromTextSearchWithProjectCompleted As getIssuesFromTextSearchWithProjectCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event deleteUserCompleted As deleteUserCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event updateGroupCompleted As updateGroupCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event deleteGroupCompleted As deleteGroupCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event refreshCustomFieldsCompleted As refreshCustomFieldsCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getProjectsNoSchemesCompleted As getProjectsNoSchemesCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event addVersionCompleted As addVersionCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getSavedFiltersCompleted As getSavedFiltersCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event addBase64EncodedAttachmentsToIssueCompleted As addBase64EncodedAttachmentsToIssueCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event createProjectFromObjectCompleted As createProjectFromObjectCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getSecuritySchemesCompleted As getSecuritySchemesCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getIssuesFromFilterCompleted As getIssuesFromFilterCompletedEventHandler
+    
+    '''<remarks/>
+    Public Event getIssuesFromFilterWithLimitCompleted As getIssuesFromFilterWithLimitCompletedEventHandler
+    
+    ''' <summary>
+    ''' This is raised once per completed, failed or cancelled background call, and only when at
+    ''' least one handler is attached.
+    ''' </summary>
+    Public Event getIssuesFromTextSearchWithLimitCompleted As getIssuesFromTextSearchWithLimitCompletedEventHandler
     
 End Class

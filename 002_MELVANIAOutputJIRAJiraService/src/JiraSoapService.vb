@@ -7,61 +7,6 @@ Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
 
-Partial Public Class JiraSoapServiceService
-    Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
-    
-    ''' <summary>
-    ''' The request and response use different namespaces. The serializer writes the request and
-    ''' expects the response wrapper under these exact names, so changing either one stops the
-    ''' call from matching the service.
-    ''' </summary>
-    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Function getIssuesFromTextSearchWithLimit(ByVal in0 As String, ByVal in1 As String, ByVal in2 As Integer, ByVal in3 As Integer) As <System.Xml.Serialization.SoapElementAttribute("getIssuesFromTextSearchWithLimitReturn")> RemoteIssue()
-        ' The string must match this method's own name, because Invoke finds the method's SOAP
-        ' metadata by that name. The array must keep the order in0, in1, in2, in3, because it
-        ' is sent positionally as the RPC parameters.
-        Dim results() As Object = Me.Invoke("getIssuesFromTextSearchWithLimit", New Object() {in0, in1, in2, in3})
-        ' results(0) is the single return part. A reply that does not deserialize to a
-        ' RemoteIssue array fails at this cast and not at the caller.
-        Return CType(results(0),RemoteIssue())
-    End Function
-    
-    ''' <summary>
-    ''' This overload always passes Nothing as the state, so only one call started this way can
-    ''' be pending at once.
-    ''' </summary>
-    Public Overloads Sub getIssuesFromTextSearchWithLimitAsync(ByVal in0 As String, ByVal in1 As String, ByVal in2 As Integer, ByVal in3 As Integer)
-        Me.getIssuesFromTextSearchWithLimitAsync(in0, in1, in2, in3, Nothing)
-    End Sub
-    
-    ''' <summary>
-    ''' Each call that is outstanding at the same time needs its own userState object, because
-    ''' the base class tracks pending calls by that object. Reusing one state before its call
-    ''' completes throws an ArgumentException.
-    ''' </summary>
-    Public Overloads Sub getIssuesFromTextSearchWithLimitAsync(ByVal in0 As String, ByVal in1 As String, ByVal in2 As Integer, ByVal in3 As Integer, ByVal userState As Object)
-        ' The delegate is created on first use and then reused for every later call from this
-        ' instance.
-        If (Me.getIssuesFromTextSearchWithLimitOperationCompleted Is Nothing) Then
-            Me.getIssuesFromTextSearchWithLimitOperationCompleted = AddressOf Me.OngetIssuesFromTextSearchWithLimitOperationCompleted
-        End If
-        ' The completion callback is posted through the synchronization context captured here.
-        ' When the call starts on a Windows Forms UI thread, the event is raised on that
-        ' thread and handlers may touch controls directly.
-        Me.InvokeAsync("getIssuesFromTextSearchWithLimit", New Object() {in0, in1, in2, in3}, Me.getIssuesFromTextSearchWithLimitOperationCompleted, userState)
-    End Sub
-    
-    Private Sub OngetIssuesFromTextSearchWithLimitOperationCompleted(ByVal arg As Object)
-        ' If no handler is attached, the completion is dropped, and that includes any Error
-        ' the call produced. Failures of a background call are seen only by subscribers.
-        If (Not (Me.getIssuesFromTextSearchWithLimitCompletedEvent) Is Nothing) Then
-            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-            RaiseEvent getIssuesFromTextSearchWithLimitCompleted(Me, New getIssuesFromTextSearchWithLimitCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-        End If
-    End Sub
-    
-End Class
-
 ''' <summary>
 ''' This is a SOAP-encoded record in the beans namespace. Each property name is the element name
 ''' on the wire, so renaming a property breaks the mapping unless an element name is set.

@@ -11,57 +11,70 @@ Imports System.Xml.Serialization
 Partial Public Class JiraSoapServiceService
     Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
     
-    ''' <summary>
-    ''' The empty first argument sends no SOAPAction value, and the request and response
-    ''' namespaces differ, so both must match what the server uses or the call fails to
-    ''' serialize or to read the reply.
-    ''' </summary>
-    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Function hasPermissionToUpdateWorklog(ByVal in0 As String, ByVal in1 As String) As <System.Xml.Serialization.SoapElementAttribute("hasPermissionToUpdateWorklogReturn")> Boolean
-        ' Arguments go into the envelope in array order, so in0 and in1 must stay in this
-        ' order to match the service's parameter order.
-        Dim results() As Object = Me.Invoke("hasPermissionToUpdateWorklog", New Object() {in0, in1})
-        ' Invoke returns one slot per return or out value, and this method has only the
-        ' return, so slot 0 holds it; it blocks the calling thread until the reply arrives and
-        ' turns a server fault into an exception.
-        Return CType(results(0),Boolean)
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining),  _
+     System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapserv"& _ 
+        "ice-v2")>  _
+    Public Function getAssociatedNotificationSchemes(ByVal in0 As String, ByVal in1 As RemoteProjectRole) As <System.Xml.Serialization.SoapElementAttribute("getAssociatedNotificationSchemesReturn")> RemoteScheme()
+        ' CType passes Nothing through unchanged. If the reply carries no array, this returns
+        ' Nothing rather than an empty array, so callers that loop over the result need to
+        ' allow for that.
+        Dim results() As Object = Me.Invoke("getAssociatedNotificationSchemes", New Object() {in0, in1})
+        Return CType(results(0),RemoteScheme())
     End Function
     
-    Public Overloads Sub hasPermissionToUpdateWorklogAsync(ByVal in0 As String, ByVal in1 As String)
-        ' Passing Nothing as userState leaves the caller no value to tell this call apart from
-        ' others when the event fires.
-        Me.hasPermissionToUpdateWorklogAsync(in0, in1, Nothing)
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub getAssociatedNotificationSchemesAsync(ByVal in0 As String, ByVal in1 As RemoteProjectRole)
+        Me.getAssociatedNotificationSchemesAsync(in0, in1, Nothing)
     End Sub
     
-    ''' <summary>
-    ''' userState is handed back in the completion arguments, which lets a handler tell
-    ''' overlapping calls apart and lets CancelAsync target one call.
-    ''' </summary>
-    Public Overloads Sub hasPermissionToUpdateWorklogAsync(ByVal in0 As String, ByVal in1 As String, ByVal userState As Object)
-        ' The callback delegate is created on the first async call and then reused, so
-        ' repeated calls allocate nothing new.
-        If (Me.hasPermissionToUpdateWorklogOperationCompleted Is Nothing) Then
-            Me.hasPermissionToUpdateWorklogOperationCompleted = AddressOf Me.OnhasPermissionToUpdateWorklogOperationCompleted
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub getAssociatedNotificationSchemesAsync(ByVal in0 As String, ByVal in1 As RemoteProjectRole, ByVal userState As Object)
+        If (Me.getAssociatedNotificationSchemesOperationCompleted Is Nothing) Then
+            Me.getAssociatedNotificationSchemesOperationCompleted = AddressOf Me.OngetAssociatedNotificationSchemesOperationCompleted
         End If
-        ' InvokeAsync returns at once, and the completion callback runs through the
-        ' synchronization context captured here, so on a Windows Forms UI thread the handler
-        ' runs on that thread.
-        Me.InvokeAsync("hasPermissionToUpdateWorklog", New Object() {in0, in1}, Me.hasPermissionToUpdateWorklogOperationCompleted, userState)
+        Me.InvokeAsync("getAssociatedNotificationSchemes", New Object() {in0, in1}, Me.getAssociatedNotificationSchemesOperationCompleted, userState)
     End Sub
     
-    ''' <summary>
-    ''' The argument is always the InvokeCompletedEventArgs built by InvokeAsync, so the CType
-    ''' below cannot fail for calls started by this class.
-    ''' </summary>
-    Private Sub OnhasPermissionToUpdateWorklogOperationCompleted(ByVal arg As Object)
-        ' This tests the event's hidden backing field, so when no handler is attached the
-        ' result is dropped without building event arguments.
-        If (Not (Me.hasPermissionToUpdateWorklogCompletedEvent) Is Nothing) Then
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Private Sub OngetAssociatedNotificationSchemesOperationCompleted(ByVal arg As Object)
+        If (Not (Me.getAssociatedNotificationSchemesCompletedEvent) Is Nothing) Then
             Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-            ' The raw results array, the error, the cancelled flag and the caller's userState
-            ' pass through unchanged, so a failed call still raises the event and carries its
-            ' exception in Error.
-            RaiseEvent hasPermissionToUpdateWorklogCompleted(Me, New hasPermissionToUpdateWorklogCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            ' Results is forwarded so the typed arguments can expose the RemoteScheme array.
+            ' After an error or cancellation that array is not valid.
+            RaiseEvent getAssociatedNotificationSchemesCompleted(Me, New getAssociatedNotificationSchemesCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining),  _
+     System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapserv"& _ 
+        "ice-v2")>  _
+    Public Function getAssociatedPermissionSchemes(ByVal in0 As String, ByVal in1 As RemoteProjectRole) As <System.Xml.Serialization.SoapElementAttribute("getAssociatedPermissionSchemesReturn")> RemoteScheme()
+        ' Same request shape as getAssociatedNotificationSchemes. The two differ only in
+        ' operation name and in which schemes the service returns.
+        Dim results() As Object = Me.Invoke("getAssociatedPermissionSchemes", New Object() {in0, in1})
+        ' As with the notification schemes, a reply without an array comes back as Nothing
+        ' here.
+        Return CType(results(0),RemoteScheme())
+    End Function
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub getAssociatedPermissionSchemesAsync(ByVal in0 As String, ByVal in1 As RemoteProjectRole)
+        Me.getAssociatedPermissionSchemesAsync(in0, in1, Nothing)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub getAssociatedPermissionSchemesAsync(ByVal in0 As String, ByVal in1 As RemoteProjectRole, ByVal userState As Object)
+        If (Me.getAssociatedPermissionSchemesOperationCompleted Is Nothing) Then
+            Me.getAssociatedPermissionSchemesOperationCompleted = AddressOf Me.OngetAssociatedPermissionSchemesOperationCompleted
+        End If
+        Me.InvokeAsync("getAssociatedPermissionSchemes", New Object() {in0, in1}, Me.getAssociatedPermissionSchemesOperationCompleted, userState)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Private Sub OngetAssociatedPermissionSchemesOperationCompleted(ByVal arg As Object)
+        If (Not (Me.getAssociatedPermissionSchemesCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent getAssociatedPermissionSchemesCompleted(Me, New getAssociatedPermissionSchemesCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
         End If
     End Sub
     
@@ -254,105 +267,33 @@ Partial Public Class JiraSoapServiceService
         End If
     End Sub
     
+    '''<remarks/>
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Function getIssueCountForFilter(ByVal in0 As String, ByVal in1 As String) As <System.Xml.Serialization.SoapElementAttribute("getIssueCountForFilterReturn")> Long
-        Dim results() As Object = Me.Invoke("getIssueCountForFilter", New Object() {in0, in1})
-        ' CType unboxes the value from slot 0, and with Option Strict Off a Nothing there
-        ' becomes 0 instead of raising an error.
-        Return CType(results(0),Long)
+    Public Function getSecuritySchemes(ByVal in0 As String) As <System.Xml.Serialization.SoapElementAttribute("getSecuritySchemesReturn")> RemoteScheme()
+        Dim results() As Object = Me.Invoke(Localization.StringTable.GetString(6224), New Object() {in0})
+        ' An empty or missing list of schemes comes back as a zero-length array or as Nothing,
+        ' and callers must handle both.
+        Return CType(results(0),RemoteScheme())
     End Function
     
-    Public Overloads Sub getIssueCountForFilterAsync(ByVal in0 As String, ByVal in1 As String)
-        Me.getIssueCountForFilterAsync(in0, in1, Nothing)
+    '''<remarks/>
+    Public Overloads Sub getSecuritySchemesAsync(ByVal in0 As String)
+        Me.getSecuritySchemesAsync(in0, Nothing)
     End Sub
     
-    Public Overloads Sub getIssueCountForFilterAsync(ByVal in0 As String, ByVal in1 As String, ByVal userState As Object)
-        If (Me.getIssueCountForFilterOperationCompleted Is Nothing) Then
-            Me.getIssueCountForFilterOperationCompleted = AddressOf Me.OngetIssueCountForFilterOperationCompleted
+    '''<remarks/>
+    Public Overloads Sub getSecuritySchemesAsync(ByVal in0 As String, ByVal userState As Object)
+        If (Me.getSecuritySchemesOperationCompleted Is Nothing) Then
+            Me.getSecuritySchemesOperationCompleted = AddressOf Me.OngetSecuritySchemesOperationCompleted
         End If
-        ' The argument order is the same as in the synchronous count call, and the Long result
-        ' reaches the handler inside the results array.
-        Me.InvokeAsync("getIssueCountForFilter", New Object() {in0, in1}, Me.getIssueCountForFilterOperationCompleted, userState)
+        Me.InvokeAsync(Localization.StringTable.GetString(6224), New Object() {in0}, Me.getSecuritySchemesOperationCompleted, userState)
     End Sub
     
-    Private Sub OngetIssueCountForFilterOperationCompleted(ByVal arg As Object)
-        If (Not (Me.getIssueCountForFilterCompletedEvent) Is Nothing) Then
-            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-            RaiseEvent getIssueCountForFilterCompleted(Me, New getIssueCountForFilterCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+    Private Sub OngetSecuritySchemesOperationCompleted(ByVal e As Object)
+        If (Not (Me.getSecuritySchemesCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(e,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent getSecuritySchemesCompleted(Me, New getSecuritySchemesCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
         End If
-    End Sub
-    
-    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Function getIssuesFromTextSearch(ByVal in0 As String, ByVal in1 As String) As <System.Xml.Serialization.SoapElementAttribute("getIssuesFromTextSearchReturn")> RemoteIssue()
-        Dim results() As Object = Me.Invoke("getIssuesFromTextSearch", New Object() {in0, in1})
-        ' The issue array is returned as deserialized, with no filtering or sorting in this
-        ' method.
-        Return CType(results(0),RemoteIssue())
-    End Function
-    
-    Public Overloads Sub getIssuesFromTextSearchAsync(ByVal in0 As String, ByVal in1 As String)
-        Me.getIssuesFromTextSearchAsync(in0, in1, Nothing)
-    End Sub
-    
-    Public Overloads Sub getIssuesFromTextSearchAsync(ByVal in0 As String, ByVal in1 As String, ByVal userState As Object)
-        If (Me.getIssuesFromTextSearchOperationCompleted Is Nothing) Then
-            Me.getIssuesFromTextSearchOperationCompleted = AddressOf Me.OngetIssuesFromTextSearchOperationCompleted
-        End If
-        Me.InvokeAsync("getIssuesFromTextSearch", New Object() {in0, in1}, Me.getIssuesFromTextSearchOperationCompleted, userState)
-    End Sub
-    
-    Private Sub OngetIssuesFromTextSearchOperationCompleted(ByVal arg As Object)
-        If (Not (Me.getIssuesFromTextSearchCompletedEvent) Is Nothing) Then
-            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-            RaiseEvent getIssuesFromTextSearchCompleted(Me, New getIssuesFromTextSearchCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-        End If
-    End Sub
-    
-    ''' <summary>
-    ''' in1 is a String array sent as a SOAP array, and in3 is an Integer, so the four
-    ''' parameters must keep this order and these types.
-    ''' </summary>
-    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Function getIssuesFromTextSearchWithProject(ByVal in0 As String, ByVal in1() As String, ByVal in2 As String, ByVal in3 As Integer) As <System.Xml.Serialization.SoapElementAttribute("getIssuesFromTextSearchWithProjectReturn")> RemoteIssue()
-        ' The whole in1 array is placed in one slot of the argument array, and the serializer
-        ' turns it into one array parameter.
-        Dim results() As Object = Me.Invoke("getIssuesFromTextSearchWithProject", New Object() {in0, in1, in2, in3})
-        Return CType(results(0),RemoteIssue())
-    End Function
-    
-    Public Overloads Sub getIssuesFromTextSearchWithProjectAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As String, ByVal in3 As Integer)
-        Me.getIssuesFromTextSearchWithProjectAsync(in0, in1, in2, in3, Nothing)
-    End Sub
-    
-    Public Overloads Sub getIssuesFromTextSearchWithProjectAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As String, ByVal in3 As Integer, ByVal userState As Object)
-        If (Me.getIssuesFromTextSearchWithProjectOperationCompleted Is Nothing) Then
-            Me.getIssuesFromTextSearchWithProjectOperationCompleted = AddressOf Me.OngetIssuesFromTextSearchWithProjectOperationCompleted
-        End If
-        ' The project array is passed by reference in the argument array, so changing it
-        ' before the request is serialized changes what is sent.
-        Me.InvokeAsync("getIssuesFromTextSearchWithProject", New Object() {in0, in1, in2, in3}, Me.getIssuesFromTextSearchWithProjectOperationCompleted, userState)
-    End Sub
-    
-    Private Sub OngetIssuesFromTextSearchWithProjectOperationCompleted(ByVal arg As Object)
-        If (Not (Me.getIssuesFromTextSearchWithProjectCompletedEvent) Is Nothing) Then
-            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-            RaiseEvent getIssuesFromTextSearchWithProjectCompleted(Me, New getIssuesFromTextSearchWithProjectCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-        End If
-    End Sub
-    
-    ''' <summary>
-    ''' No value is returned, so completion without an exception is the only sign the call
-    ''' succeeded.
-    ''' </summary>
-    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Sub deleteUser(ByVal in0 As String, ByVal in1 As String)
-        Me.Invoke("deleteUser", New Object() {in0, in1})
-    End Sub
-    
-    Public Overloads Sub deleteUserAsync(ByVal in0 As String, ByVal in1 As String)
-        ' This overload passes Nothing as userState, the same as the other short async
-        ' overloads.
-        Me.deleteUserAsync(in0, in1, Nothing)
     End Sub
     
 End Class

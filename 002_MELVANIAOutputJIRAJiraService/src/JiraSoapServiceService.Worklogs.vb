@@ -11,6 +11,30 @@ Imports System.Xml.Serialization
 Partial Public Class JiraSoapServiceService
     Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
     
+    '''<remarks/>
+    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
+    Public Function addWorklogWithNewRemainingEstimate(ByVal in0 As String, ByVal in1 As String, ByVal in2 As RemoteWorklog, ByVal in3 As String) As <System.Xml.Serialization.SoapElementAttribute("addWorklogWithNewRemainingEstimateReturn")> RemoteWorklog
+        ' in3 travels as a plain string next to the worklog. Its format is checked only by the
+        ' server, so a value the server rejects comes back as a SoapException.
+        Dim results() As Object = Me.Invoke("addWorklogWithNewRemainingEstimate", New Object() {in0, in1, in2, in3})
+        Return CType(results(0),RemoteWorklog)
+    End Function
+    
+    '''<remarks/>
+    Public Overloads Sub addWorklogWithNewRemainingEstimateAsync(ByVal in0 As String, ByVal in1 As String, ByVal in2 As RemoteWorklog, ByVal in3 As String)
+        Me.addWorklogWithNewRemainingEstimateAsync(in0, in1, in2, in3, Nothing)
+    End Sub
+    
+    '''<remarks/>
+    Public Overloads Sub addWorklogWithNewRemainingEstimateAsync(ByVal in0 As String, ByVal in1 As String, ByVal in2 As RemoteWorklog, ByVal in3 As String, ByVal userState As Object)
+        If (Me.addWorklogWithNewRemainingEstimateOperationCompleted Is Nothing) Then
+            Me.addWorklogWithNewRemainingEstimateOperationCompleted = AddressOf Me.OnaddWorklogWithNewRemainingEstimateOperationCompleted
+        End If
+        ' This starts the call in the same way as the other asynchronous methods, so the
+        ' unique-userState rule and the captured synchronization context apply here too.
+        Me.InvokeAsync("addWorklogWithNewRemainingEstimate", New Object() {in0, in1, in2, in3}, Me.addWorklogWithNewRemainingEstimateOperationCompleted, userState)
+    End Sub
+    
     Private Sub OnaddWorklogWithNewRemainingEstimateOperationCompleted(ByVal arg As Object)
         ' This tests the event's hidden backing field, so the event args are built only when a
         ' handler is attached. With no subscriber the result is dropped and any error passes
@@ -347,6 +371,60 @@ Partial Public Class JiraSoapServiceService
             ' The handler receives the Boolean through the event args. When Error is set, no
             ' usable result exists.
             RaiseEvent hasPermissionToDeleteWorklogCompleted(Me, New hasPermissionToDeleteWorklogCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    ''' <summary>
+    ''' The empty first argument sends no SOAPAction value, and the request and response
+    ''' namespaces differ, so both must match what the server uses or the call fails to
+    ''' serialize or to read the reply.
+    ''' </summary>
+    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
+    Public Function hasPermissionToUpdateWorklog(ByVal in0 As String, ByVal in1 As String) As <System.Xml.Serialization.SoapElementAttribute("hasPermissionToUpdateWorklogReturn")> Boolean
+        ' Arguments go into the envelope in array order, so in0 and in1 must stay in this
+        ' order to match the service's parameter order.
+        Dim results() As Object = Me.Invoke("hasPermissionToUpdateWorklog", New Object() {in0, in1})
+        ' Invoke returns one slot per return or out value, and this method has only the
+        ' return, so slot 0 holds it; it blocks the calling thread until the reply arrives and
+        ' turns a server fault into an exception.
+        Return CType(results(0),Boolean)
+    End Function
+    
+    Public Overloads Sub hasPermissionToUpdateWorklogAsync(ByVal in0 As String, ByVal in1 As String)
+        ' Passing Nothing as userState leaves the caller no value to tell this call apart from
+        ' others when the event fires.
+        Me.hasPermissionToUpdateWorklogAsync(in0, in1, Nothing)
+    End Sub
+    
+    ''' <summary>
+    ''' userState is handed back in the completion arguments, which lets a handler tell
+    ''' overlapping calls apart and lets CancelAsync target one call.
+    ''' </summary>
+    Public Overloads Sub hasPermissionToUpdateWorklogAsync(ByVal in0 As String, ByVal in1 As String, ByVal userState As Object)
+        ' The callback delegate is created on the first async call and then reused, so
+        ' repeated calls allocate nothing new.
+        If (Me.hasPermissionToUpdateWorklogOperationCompleted Is Nothing) Then
+            Me.hasPermissionToUpdateWorklogOperationCompleted = AddressOf Me.OnhasPermissionToUpdateWorklogOperationCompleted
+        End If
+        ' InvokeAsync returns at once, and the completion callback runs through the
+        ' synchronization context captured here, so on a Windows Forms UI thread the handler
+        ' runs on that thread.
+        Me.InvokeAsync("hasPermissionToUpdateWorklog", New Object() {in0, in1}, Me.hasPermissionToUpdateWorklogOperationCompleted, userState)
+    End Sub
+    
+    ''' <summary>
+    ''' The argument is always the InvokeCompletedEventArgs built by InvokeAsync, so the CType
+    ''' below cannot fail for calls started by this class.
+    ''' </summary>
+    Private Sub OnhasPermissionToUpdateWorklogOperationCompleted(ByVal arg As Object)
+        ' This tests the event's hidden backing field, so when no handler is attached the
+        ' result is dropped without building event arguments.
+        If (Not (Me.hasPermissionToUpdateWorklogCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            ' The raw results array, the error, the cancelled flag and the caller's userState
+            ' pass through unchanged, so a failed call still raises the event and carries its
+            ' exception in Error.
+            RaiseEvent hasPermissionToUpdateWorklogCompleted(Me, New hasPermissionToUpdateWorklogCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
         End If
     End Sub
     

@@ -11,112 +11,6 @@ Imports System.Xml.Serialization
 Partial Public Class JiraSoapServiceService
     Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
     
-    ''' <summary>
-    ''' With RPC encoding the parameter names become element names in the request, so renaming
-    ''' in0 changes the message on the wire. The empty string sends an empty SOAPAction header.
-    ''' Replies are read in ResponseNamespace, which differs from RequestNamespace, and both
-    ''' must stay as the server uses them.
-    ''' </summary>
-    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Function getIssueTypes(ByVal in0 As String) As <System.Xml.Serialization.SoapElementAttribute("getIssueTypesReturn")> RemoteIssueType()
-        ' Invoke finds the operation by this name among the class's own methods, so the string
-        ' must stay equal to the method name. The array is sent positionally, so its order
-        ' must match the declared parameters. A server fault or a transport failure surfaces
-        ' here as an exception on the calling thread, which stays blocked until the reply
-        ' arrives.
-        Dim results() As Object = Me.Invoke("getIssueTypes", New Object() {in0})
-        ' Invoke returns the reply values with the return value at index 0. CType passes
-        ' Nothing through unchanged, so a null reply reaches the caller as Nothing rather than
-        ' as an empty array.
-        Return CType(results(0), RemoteIssueType())
-    End Function
-    
-    ''' <summary>
-    ''' Passing no state object means handlers cannot tell two overlapping calls to this
-    ''' operation apart. Only one such call can be pending at a time.
-    ''' </summary>
-    Public Overloads Sub getIssueTypesAsync(ByVal in0 As String)
-        Me.getIssueTypesAsync(in0, Nothing)
-    End Sub
-    
-    Public Overloads Sub getIssueTypesAsync(ByVal in0 As String, ByVal userState As Object)
-        ' The delegate is built once, on the first asynchronous call to this operation, and
-        ' every later call reuses it.
-        If (Me.getIssueTypesOperationCompleted Is Nothing) Then
-            Me.getIssueTypesOperationCompleted = AddressOf Me.OngetIssueTypesOperationCompleted
-        End If
-        ' Overlapping calls each need their own userState value, because the base class
-        ' rejects a state object that a pending call still holds. CancelAsync also finds a
-        ' call by this value. The completion is posted through the synchronization context
-        ' captured here, so under Windows Forms the event is raised on the thread that started
-        ' the call, usually the UI thread.
-        Me.InvokeAsync("getIssueTypes", New Object() {in0}, Me.getIssueTypesOperationCompleted, userState)
-    End Sub
-    
-    Private Sub OngetIssueTypesOperationCompleted(ByVal arg As Object)
-        ' With no handler attached, the result and any error are dropped without notice.
-        ' Attach the handler before starting the call.
-        If (Not (Me.getIssueTypesCompletedEvent) Is Nothing) Then
-            ' InvokeAsync hands this callback an InvokeCompletedEventArgs, so the cast matches
-            ' what the base class passes.
-            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-            ' The typed arguments receive the whole Results array, with the return value at
-            ' index 0. They are raised even when Error is set or the call was cancelled, so
-            ' handlers must check those flags first.
-            RaiseEvent getIssueTypesCompleted(Me, New getIssueTypesCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-        End If
-    End Sub
-    
-    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Function getStatuses(ByVal in0 As String) As <System.Xml.Serialization.SoapElementAttribute("getStatusesReturn")> RemoteStatus()
-        Dim results() As Object = Me.Invoke("getStatuses", New Object() {in0})
-        Return CType(results(0), RemoteStatus())
-    End Function
-    
-    Public Overloads Sub getStatusesAsync(ByVal in0 As String)
-        Me.getStatusesAsync(in0, Nothing)
-    End Sub
-    
-    Public Overloads Sub getStatusesAsync(ByVal in0 As String, ByVal userState As Object)
-        If (Me.getStatusesOperationCompleted Is Nothing) Then
-            Me.getStatusesOperationCompleted = AddressOf Me.OngetStatusesOperationCompleted
-        End If
-        Me.InvokeAsync("getStatuses", New Object() {in0}, Me.getStatusesOperationCompleted, userState)
-    End Sub
-    
-    Private Sub OngetStatusesOperationCompleted(ByVal arg As Object)
-        If (Not (Me.getStatusesCompletedEvent) Is Nothing) Then
-            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-            RaiseEvent getStatusesCompleted(Me, New getStatusesCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-        End If
-    End Sub
-    
-    <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
-    Public Function getSubTaskIssueTypes(ByVal in0 As String) As <System.Xml.Serialization.SoapElementAttribute("getSubTaskIssueTypesReturn")> RemoteIssueType()
-        ' This operation returns the same element type as getIssueTypes, so both lists can go
-        ' through the same handling code.
-        Dim results() As Object = Me.Invoke("getSubTaskIssueTypes", New Object() {in0})
-        Return CType(results(0), RemoteIssueType())
-    End Function
-    
-    Public Overloads Sub getSubTaskIssueTypesAsync(ByVal in0 As String)
-        Me.getSubTaskIssueTypesAsync(in0, Nothing)
-    End Sub
-    
-    Public Overloads Sub getSubTaskIssueTypesAsync(ByVal in0 As String, ByVal userState As Object)
-        If (Me.getSubTaskIssueTypesOperationCompleted Is Nothing) Then
-            Me.getSubTaskIssueTypesOperationCompleted = AddressOf Me.OngetSubTaskIssueTypesOperationCompleted
-        End If
-        Me.InvokeAsync("getSubTaskIssueTypes", New Object() {in0}, Me.getSubTaskIssueTypesOperationCompleted, userState)
-    End Sub
-    
-    Private Sub OngetSubTaskIssueTypesOperationCompleted(ByVal arg As Object)
-        If (Not (Me.getSubTaskIssueTypesCompletedEvent) Is Nothing) Then
-            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-            RaiseEvent getSubTaskIssueTypesCompleted(Me, New getSubTaskIssueTypesCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-        End If
-    End Sub
-    
     <System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapservice-v2")>  _
     Public Function getProjectRoles(ByVal in0 As String) As <System.Xml.Serialization.SoapElementAttribute("getProjectRolesReturn")> RemoteProjectRole()
         Dim results() As Object = Me.Invoke("getProjectRoles", New Object() {in0})
@@ -335,6 +229,198 @@ Partial Public Class JiraSoapServiceService
         If (Not (Me.createProjectRoleCompletedEvent) Is Nothing) Then
             Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
             RaiseEvent createProjectRoleCompleted(Me, New createProjectRoleCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    ''' <summary>
+    ''' This is an RPC-style call. RequestNamespace qualifies the outgoing message element, and
+    ''' ResponseNamespace is the one the serializer expects on the reply. Either must match what
+    ''' the service actually reads and writes, or the call fails.
+    ''' </summary>
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining),  _
+     System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapserv"& _ 
+        "ice-v2")>  _
+    Public Function isProjectRoleNameUnique(ByVal in0 As String, ByVal in1 As String) As <System.Xml.Serialization.SoapElementAttribute("isProjectRoleNameUniqueReturn")> Boolean
+        ' The Object array is sent positionally as in0, in1, so its order must match the
+        ' parameter list exactly. A SOAP fault from the server is thrown here as an exception
+        ' rather than returned as a value.
+        Dim results() As Object = Me.Invoke("isProjectRoleNameUnique", New Object() {in0, in1})
+        ' The single return value sits at index 0 of the results array.
+        Return CType(results(0),Boolean)
+    End Function
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub isProjectRoleNameUniqueAsync(ByVal in0 As String, ByVal in1 As String)
+        ' Passing Nothing as userState means this call cannot be singled out later by
+        ' CancelAsync.
+        Me.isProjectRoleNameUniqueAsync(in0, in1, Nothing)
+    End Sub
+    
+    ''' <summary>
+    ''' The base class tracks and cancels pending calls by a non-null userState. Such a value
+    ''' must therefore differ from the userState of any other call on this proxy that is still
+    ''' running.
+    ''' </summary>
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub isProjectRoleNameUniqueAsync(ByVal in0 As String, ByVal in1 As String, ByVal userState As Object)
+        ' Only the first asynchronous call builds the callback; later calls reuse the cached
+        ' delegate.
+        If (Me.isProjectRoleNameUniqueOperationCompleted Is Nothing) Then
+            Me.isProjectRoleNameUniqueOperationCompleted = AddressOf Me.OnisProjectRoleNameUniqueOperationCompleted
+        End If
+        ' This returns at once. The outcome, including any error, arrives only through
+        ' isProjectRoleNameUniqueCompleted, never as an exception thrown from this call.
+        Me.InvokeAsync("isProjectRoleNameUnique", New Object() {in0, in1}, Me.isProjectRoleNameUniqueOperationCompleted, userState)
+    End Sub
+    
+    ''' <summary>
+    ''' Runs when InvokeAsync finishes, whether the call ended with a result, an error or a
+    ''' cancellation.
+    ''' </summary>
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Private Sub OnisProjectRoleNameUniqueOperationCompleted(ByVal arg As Object)
+        ' isProjectRoleNameUniqueCompletedEvent is the backing field Visual Basic declares for
+        ' the event. When it is Nothing, nobody has subscribed, so the outcome is dropped
+        ' without building event arguments.
+        If (Not (Me.isProjectRoleNameUniqueCompletedEvent) Is Nothing) Then
+            ' InvokeAsync hands this callback an InvokeCompletedEventArgs, so the cast holds
+            ' for calls started by the overload above.
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            ' Results is passed through so the typed arguments can expose the Boolean. A
+            ' handler should check Error and Cancelled before relying on that value, because
+            ' Results carries no valid answer after a failure.
+            RaiseEvent isProjectRoleNameUniqueCompleted(Me, New isProjectRoleNameUniqueCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining),  _
+     System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapserv"& _ 
+        "ice-v2")>  _
+    Public Sub addActorsToProjectRole(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As RemoteProject, ByVal in4 As String)
+        ' The operation returns nothing and the results array is ignored. Success is known
+        ' only by the absence of an exception.
+        Me.Invoke("addActorsToProjectRole", New Object() {in0, in1, in2, in3, in4})
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub addActorsToProjectRoleAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As RemoteProject, ByVal in4 As String)
+        Me.addActorsToProjectRoleAsync(in0, in1, in2, in3, in4, Nothing)
+    End Sub
+    
+    ''' <summary>
+    ''' Asynchronous form of addActorsToProjectRole. The userState rules of the other async
+    ''' overloads apply here too.
+    ''' </summary>
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub addActorsToProjectRoleAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As RemoteProject, ByVal in4 As String, ByVal userState As Object)
+        If (Me.addActorsToProjectRoleOperationCompleted Is Nothing) Then
+            Me.addActorsToProjectRoleOperationCompleted = AddressOf Me.OnaddActorsToProjectRoleOperationCompleted
+        End If
+        ' All five arguments go in signature order, with in1 sent as a string array.
+        ' Reordering them would send values under the wrong parameter names.
+        Me.InvokeAsync("addActorsToProjectRole", New Object() {in0, in1, in2, in3, in4}, Me.addActorsToProjectRoleOperationCompleted, userState)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Private Sub OnaddActorsToProjectRoleOperationCompleted(ByVal arg As Object)
+        If (Not (Me.addActorsToProjectRoleCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            ' Operations without a return value have no result to carry. They raise plain
+            ' AsyncCompletedEventArgs, and the Results array is dropped.
+            RaiseEvent addActorsToProjectRoleCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining),  _
+     System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapserv"& _ 
+        "ice-v2")>  _
+    Public Sub removeActorsFromProjectRole(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As RemoteProject, ByVal in4 As String)
+        ' This has the same five-argument shape as addActorsToProjectRole; only the operation
+        ' name differs. A mistyped name here would apply the opposite change on the server
+        ' without any compile-time error.
+        Me.Invoke("removeActorsFromProjectRole", New Object() {in0, in1, in2, in3, in4})
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub removeActorsFromProjectRoleAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As RemoteProject, ByVal in4 As String)
+        Me.removeActorsFromProjectRoleAsync(in0, in1, in2, in3, in4, Nothing)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub removeActorsFromProjectRoleAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As RemoteProject, ByVal in4 As String, ByVal userState As Object)
+        If (Me.removeActorsFromProjectRoleOperationCompleted Is Nothing) Then
+            Me.removeActorsFromProjectRoleOperationCompleted = AddressOf Me.OnremoveActorsFromProjectRoleOperationCompleted
+        End If
+        Me.InvokeAsync("removeActorsFromProjectRole", New Object() {in0, in1, in2, in3, in4}, Me.removeActorsFromProjectRoleOperationCompleted, userState)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Private Sub OnremoveActorsFromProjectRoleOperationCompleted(ByVal arg As Object)
+        If (Not (Me.removeActorsFromProjectRoleCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            ' Only Error, Cancelled and UserState reach the handler, so Error is the sole way
+            ' to learn that the removal failed.
+            RaiseEvent removeActorsFromProjectRoleCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining),  _
+     System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapserv"& _ 
+        "ice-v2")>  _
+    Public Sub addDefaultActorsToProjectRole(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As String)
+        ' The default-actor operations take no RemoteProject and send four arguments. They
+        ' cannot share the argument layout of the per-project calls.
+        Me.Invoke("addDefaultActorsToProjectRole", New Object() {in0, in1, in2, in3})
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub addDefaultActorsToProjectRoleAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As String)
+        Me.addDefaultActorsToProjectRoleAsync(in0, in1, in2, in3, Nothing)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub addDefaultActorsToProjectRoleAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As String, ByVal userState As Object)
+        If (Me.addDefaultActorsToProjectRoleOperationCompleted Is Nothing) Then
+            Me.addDefaultActorsToProjectRoleOperationCompleted = AddressOf Me.OnaddDefaultActorsToProjectRoleOperationCompleted
+        End If
+        Me.InvokeAsync("addDefaultActorsToProjectRole", New Object() {in0, in1, in2, in3}, Me.addDefaultActorsToProjectRoleOperationCompleted, userState)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Private Sub OnaddDefaultActorsToProjectRoleOperationCompleted(ByVal arg As Object)
+        If (Not (Me.addDefaultActorsToProjectRoleCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent addDefaultActorsToProjectRoleCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+        End If
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining),  _
+     System.Web.Services.Protocols.SoapRpcMethodAttribute("", RequestNamespace:="http://soap.rpc.jira.atlassian.com", ResponseNamespace:="http://192.168.109.130:8080/rpc/soap/jirasoapserv"& _ 
+        "ice-v2")>  _
+    Public Sub removeDefaultActorsFromProjectRole(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As String)
+        ' Mirrors addDefaultActorsToProjectRole with the same four arguments in the same
+        ' order.
+        Me.Invoke("removeDefaultActorsFromProjectRole", New Object() {in0, in1, in2, in3})
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub removeDefaultActorsFromProjectRoleAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As String)
+        Me.removeDefaultActorsFromProjectRoleAsync(in0, in1, in2, in3, Nothing)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Public Overloads Sub removeDefaultActorsFromProjectRoleAsync(ByVal in0 As String, ByVal in1() As String, ByVal in2 As RemoteProjectRole, ByVal in3 As String, ByVal userState As Object)
+        If (Me.removeDefaultActorsFromProjectRoleOperationCompleted Is Nothing) Then
+            Me.removeDefaultActorsFromProjectRoleOperationCompleted = AddressOf Me.OnremoveDefaultActorsFromProjectRoleOperationCompleted
+        End If
+        Me.InvokeAsync("removeDefaultActorsFromProjectRole", New Object() {in0, in1, in2, in3}, Me.removeDefaultActorsFromProjectRoleOperationCompleted, userState)
+    End Sub
+    
+    <System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>  _
+    Private Sub OnremoveDefaultActorsFromProjectRoleOperationCompleted(ByVal arg As Object)
+        If (Not (Me.removeDefaultActorsFromProjectRoleCompletedEvent) Is Nothing) Then
+            Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+            RaiseEvent removeDefaultActorsFromProjectRoleCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
         End If
     End Sub
     

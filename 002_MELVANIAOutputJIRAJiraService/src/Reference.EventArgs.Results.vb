@@ -6,6 +6,9 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
+' The argument classes of the operations from getWorklogs on, with their results and Result; their
+' constructors are in Reference.EventArgs.Constructors.vb.
+
 '''<remarks/>
 <System.Diagnostics.DebuggerStepThroughAttribute(),  _
  System.ComponentModel.DesignerCategoryAttribute("code"),  _

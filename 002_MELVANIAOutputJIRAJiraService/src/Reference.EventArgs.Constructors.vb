@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-' The constructors of the argument classes in JiraService.vb. The proxy builds each one when its
-' call completes, from the call's results, error, cancel flag and user state.
+' The constructors of the argument classes in Reference.EventArgs.Results.vb. The proxy builds each
+' one when its call completes, from the call's results, error, cancel flag and user state.
 
 Partial Public Class getWorklogsCompletedEventArgs
     

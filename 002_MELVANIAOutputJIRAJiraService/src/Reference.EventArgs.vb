@@ -1,4 +1,141 @@
 ''' <summary>
+''' getCommentCompletedEventArgs delivers the outcome of the asynchronous getComment call to its
+''' completion handler.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Public Class getCommentCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    ''' <summary>
+    ''' The constructor is Friend, so only code in this assembly builds these arguments. The
+    ''' results array is what the SOAP call returned, with the method's return value at index 0.
+    ''' Exception, cancellation and user state are kept by the base class.
+    ''' </summary>
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+    
+    Public ReadOnly Property Result() As RemoteComment
+        Get
+            ' This throws when the call failed or was cancelled: a failure surfaces as a
+            ' TargetInvocationException wrapping Error, and cancellation as an
+            ' InvalidOperationException. Check Error and Cancelled in the handler before
+            ' reading Result.
+            Me.RaiseExceptionIfNecessary
+            ' CType of Nothing gives Nothing, so a nil return value comes back as Nothing
+            ' rather than an exception. An object of any other type in slot 0 throws
+            ' InvalidCastException.
+            Return CType(Me.results(0),RemoteComment)
+        End Get
+    End Property
+End Class
+
+''' <summary>
+''' createGroupCompletedEventArgs follows the same pattern, with a RemoteGroup result.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Public Class createGroupCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+    
+    Public ReadOnly Property Result() As RemoteGroup
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' Reading Result before checking Error throws if group creation failed on the
+            ' server.
+            Return CType(Me.results(0),RemoteGroup)
+        End Get
+    End Property
+End Class
+
+''' <summary>
+''' getServerInfoCompletedEventArgs follows the same pattern, with a RemoteServerInfo result.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Public Class getServerInfoCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+    
+    Public ReadOnly Property Result() As RemoteServerInfo
+        Get
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),RemoteServerInfo)
+        End Get
+    End Property
+End Class
+
+''' <summary>
+''' getGroupCompletedEventArgs shares the RemoteGroup result type with
+''' createGroupCompletedEventArgs.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Public Class getGroupCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+    
+    Public ReadOnly Property Result() As RemoteGroup
+        Get
+            Me.RaiseExceptionIfNecessary
+            Return CType(Me.results(0),RemoteGroup)
+        End Get
+    End Property
+End Class
+
+''' <summary>
+''' loginCompletedEventArgs follows the same pattern, with a String result.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code")>  _
+Public Class loginCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+    
+    Private results() As Object
+    
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+    
+    Public ReadOnly Property Result() As String
+        Get
+            Me.RaiseExceptionIfNecessary
+            ' A nil string from the service comes back as Nothing, not as an empty string.
+            Return CType(Me.results(0),String)
+        End Get
+    End Property
+End Class
+
+''' <summary>
 ''' Carries the outcome of an asynchronous getUser call to its completed handler. GeneratedCode
 ''' marks this as tool output, so edits here are lost when the web reference is regenerated.
 ''' DebuggerStepThrough makes the debugger step over these members, and DesignerCategory("code")

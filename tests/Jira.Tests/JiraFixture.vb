@@ -71,12 +71,12 @@ Public Class JiraFixture
     ''' Calls one of the add-in's JiraRestClient methods; its ByRef results come back in objArgs.
     ''' </summary>
     Public Function Client(ByVal strMethod As String, ByVal objArgs() As Object) As Object
-        Dim objType As Type = AddIn.OutputType.Assembly.GetType("Jira.JiraRestClient")
+        Dim objType As Type = AddIn.OutputType.Assembly.GetType("MELVANIA.Output.Outputs.Jira.JiraRestClient")
         Return objType.GetMethod(strMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, objArgs)
     End Function
 
     Public Function JiraResult(ByVal strName As String) As Object
-        Return [Enum].Parse(AddIn.OutputType.Assembly.GetType("Jira.JiraRestClient+JiraResult"), strName)
+        Return [Enum].Parse(AddIn.OutputType.Assembly.GetType("MELVANIA.Output.Outputs.Jira.JiraRestClient+JiraResult"), strName)
     End Function
 
     ''' <summary>

@@ -1,7 +1,6 @@
 Imports MELVANIA.Core
 Imports MELVANIA.Core.Output
 Imports MELVANIA.Output.V2
-Imports Jira
 Imports Models
 Imports Dialogs
 Imports Icons

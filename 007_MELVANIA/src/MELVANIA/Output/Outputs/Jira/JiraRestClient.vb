@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Text
 Imports System.Web
 
-Namespace Jira
+Namespace MELVANIA.Output.Outputs.Jira
 Partial Friend Class JiraRestClient
 
     ''' <summary>

@@ -1,4 +1,4 @@
-Namespace Jira
+Namespace MELVANIA.Output.Outputs.Jira
 Partial Friend Class JiraRestClient
 
     ''' <summary>

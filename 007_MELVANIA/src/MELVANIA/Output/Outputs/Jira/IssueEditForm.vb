@@ -11,10 +11,10 @@ Namespace MELVANIA.Output.Outputs.Jira
     ''' </summary>
     Friend Class IssueEditForm
 
-        Private mobjProjectsResponse As Dialogs.JiraProjectsResponse
+        Private mobjProjectsResponse As JiraProjectsResponse
         Private mintLastIssueTypeID As Integer
 
-        Public Sub New(ByVal objOutput As OutputJira, ByVal objImageData As ImageData, ByVal objProjects As List(Of JiraRestProject), ByVal objProjectsResponse As Dialogs.JiraProjectsResponse)
+        Public Sub New(ByVal objOutput As OutputJira, ByVal objImageData As ImageData, ByVal objProjects As List(Of JiraRestProject), ByVal objProjectsResponse As JiraProjectsResponse)
             MyBase.New(objOutput)
 
             Me.InitializeComponent()
@@ -117,7 +117,7 @@ Namespace MELVANIA.Output.Outputs.Jira
             If Not IsNothing(Me.cmbIssueType.SelectedItem) Then intIssueTypeID = GetIssueTypeID()
             Me.cmbIssueType.Items.Clear()
             If IsNothing(mobjProjectsResponse) OrElse IsNothing(mobjProjectsResponse.Projects) Then Return
-            For Each objProject As JiraProjectMetadata.JiraProjectIssueTypes In mobjProjectsResponse.Projects
+            For Each objProject As JiraProjectIssueTypes In mobjProjectsResponse.Projects
                 If objProject.Key <> GetProjectKey() OrElse IsNothing(objProject.IssueTypes) Then Continue For
                 For Each objIssueType As JiraRestIssueType In objProject.IssueTypes
                     If objIssueType.SubTask Then Continue For

@@ -52,14 +52,14 @@ Partial Friend Class JiraRestClient
     ''' </summary>
     Friend Shared Function GetProjectList(ByVal jurl As String, ByVal proxy As WebProxy, ByVal strLogin As String, _
                                                       ByVal strPassword As String, ByRef intTestResult As JiraResult, _
-                                                      ByRef strErrorMsg As String) As Dialogs.JiraProjectsResponse
-        Dim objIssueTypesData As Dialogs.JiraProjectsResponse = Nothing
+                                                      ByRef strErrorMsg As String) As JiraProjectsResponse
+        Dim objIssueTypesData As JiraProjectsResponse = Nothing
         Try
             Dim issueUrl As String = BuildUrl(jurl, "issue/createmeta?expand=projects.issuetypes.fields")
             Dim jsonString As String = GetOutputData(issueUrl, proxy, strLogin, strPassword)
 
             intTestResult = JiraResult.Success
-            objIssueTypesData = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of Dialogs.JiraProjectsResponse)(jsonString)
+            objIssueTypesData = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of JiraProjectsResponse)(jsonString)
 
         Catch webEx As Net.WebException
             If TypeOf (webEx.Response) Is HttpWebResponse Then

@@ -1,5 +1,4 @@
 Imports Models
-Imports Dialogs
 
 Namespace MELVANIA.Output.Outputs.Jira
 

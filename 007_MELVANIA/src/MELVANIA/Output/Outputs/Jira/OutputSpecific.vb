@@ -2,7 +2,6 @@ Imports MELVANIA.Core
 Imports MELVANIA.Core.Output
 Imports MELVANIA.Output.V2
 Imports Models
-Imports Dialogs
 Imports Icons
 
 Namespace MELVANIA.Output.Outputs.Jira

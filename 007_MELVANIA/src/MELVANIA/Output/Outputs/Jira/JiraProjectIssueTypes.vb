@@ -1,4 +1,4 @@
-Namespace JiraProjectMetadata
+Namespace MELVANIA.Output.Outputs.Jira
     ''' <summary>
     ''' Maps an issue tracker project entry: the project "key" and its list of issue types.
     ''' </summary>

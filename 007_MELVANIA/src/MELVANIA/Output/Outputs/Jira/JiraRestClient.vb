@@ -105,7 +105,7 @@ Partial Friend Class JiraRestClient
             intTestResult = JiraResult.Success
 
             ' Only Key is read from the response.
-            Dim objNewIssueInfo As ApiKeys.ApiKeyResult = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ApiKeys.ApiKeyResult)(jsonString)
+            Dim objNewIssueInfo As CreatedIssueResponse = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of CreatedIssueResponse)(jsonString)
 
             strKey = objNewIssueInfo.Key
         Catch webEx As Net.WebException
@@ -119,7 +119,7 @@ Partial Friend Class JiraRestClient
                     ' strErrorMsg.
                     Case Net.HttpStatusCode.BadRequest
                         intTestResult = JiraResult.Failed
-                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorReporting.ErrorResponse)(objResponse).GetAllMessages()
+                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorResponse)(objResponse).GetAllMessages()
                         strKey = String.Empty
                     Case Else
                         MELVANIA.Core.LogHelper.WriteLog(webEx)
@@ -163,7 +163,7 @@ Partial Friend Class JiraRestClient
                         intCommentStatus = JiraResult.InvalidUsernameOrPassword
                     Case Net.HttpStatusCode.BadRequest
                         intCommentStatus = JiraResult.Failed
-                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorReporting.ErrorResponse)(objResponse).GetAllMessages()
+                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorResponse)(objResponse).GetAllMessages()
                     Case Else
                         MELVANIA.Core.LogHelper.WriteLog(webEx)
                         intCommentStatus = JiraResult.Failed
@@ -198,10 +198,10 @@ Partial Friend Class JiraRestClient
                         intAttachmentStatus = JiraResult.InvalidUsernameOrPassword
                     Case Net.HttpStatusCode.Forbidden
                         intAttachmentStatus = JiraResult.Failed
-                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorReporting.ErrorResponse)(objResponse).GetAllMessages()
+                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorResponse)(objResponse).GetAllMessages()
                     Case Net.HttpStatusCode.NotFound
                         intAttachmentStatus = JiraResult.Failed
-                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorReporting.ErrorResponse)(objResponse).GetAllMessages()
+                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorResponse)(objResponse).GetAllMessages()
                     Case Else
                         MELVANIA.Core.LogHelper.WriteLog(webEx)
                         intAttachmentStatus = JiraResult.Failed

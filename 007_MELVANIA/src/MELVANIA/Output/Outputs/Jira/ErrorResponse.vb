@@ -1,4 +1,4 @@
-Namespace ErrorReporting
+Namespace MELVANIA.Output.Outputs.Jira
     <System.Runtime.Serialization.DataContract()> _
     Friend Class ErrorResponse
         <System.Runtime.Serialization.DataMember(Name:="errorMessages")> _

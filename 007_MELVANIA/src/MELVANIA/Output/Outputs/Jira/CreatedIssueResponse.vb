@@ -1,9 +1,9 @@
-Namespace ApiKeys
+Namespace MELVANIA.Output.Outputs.Jira
     ''' <summary>
     ''' Only the "key" field is read; any other fields in the reply are ignored.
     ''' </summary>
     <System.Runtime.Serialization.DataContract()> _
-    Friend Class ApiKeyResult
+    Friend Class CreatedIssueResponse
         <System.Runtime.Serialization.DataMember(Name:="key")> _
         Public Property Key() As String
     End Class

@@ -79,18 +79,18 @@ Public Class JiraTests
         Assert.Equal("Web site|Task|7|True|Bug,New Feature,Task,Improvement", strPresets)
         Assert.True(CBool(objResult))
         Dim objOptions As Object = objEditArgs(4)
-        Assert.Equal(blnNewIssue, objOptions.IsEnabled())
+        Assert.Equal(blnNewIssue, objOptions.IsNewIssue())
         If blnNewIssue Then
-            Assert.Equal("DEMO", objOptions.GetName())
-            Assert.Equal(1, objOptions.GetPriority())
+            Assert.Equal("DEMO", objOptions.GetProjectKey())
+            Assert.Equal(1, objOptions.GetIssueTypeID())
             Assert.Equal("Crash on start", objOptions.Summary)
             Assert.Equal("See the screenshot.", objOptions.Description)
         Else
-            Assert.Equal("WEB", objOptions.GetName())
+            Assert.Equal("WEB", objOptions.GetProjectKey())
             Assert.Equal(12, objOptions.IssueID)
             Assert.Equal("Still there.", objOptions.Comment)
         End If
-        Assert.Equal("screen", objOptions.GetUrl())
+        Assert.Equal("screen", objOptions.GetFileName())
         Assert.Equal(enumImageFormat.Jpeg, objOptions.ImageFormat)
         Assert.Equal(80, objOptions.ImageQuality)
         Assert.False(objOptions.OpenItemInBrowser)

@@ -1,4 +1,3 @@
-Imports Models
 
 Namespace MELVANIA.Output.Outputs.Jira
 

@@ -1,7 +1,6 @@
 Imports MELVANIA.Core
 Imports MELVANIA.Core.Output
 Imports MELVANIA.Output.V2
-Imports Models
 Imports Icons
 
 Namespace MELVANIA.Output.Outputs.Jira
@@ -233,18 +232,18 @@ Namespace MELVANIA.Output.Outputs.Jira
                     'get options
                     Dim objOptions As IssueSendOptions = CType(objData(4), IssueSendOptions)
                     ' This value is saved as the last project key after a successful send.
-                    strProjectKey = objOptions.GetName()
+                    strProjectKey = objOptions.GetProjectKey()
 
                     blnOpenItemInBrowser = objOptions.OpenItemInBrowser
-                    Dim objImageFormatOptions As New OutputImageFormat(objImageData.Image, objOptions.GetUrl(), objOptions.ImageFormat, objOptions.ImageQuality)
+                    Dim objImageFormatOptions As New OutputImageFormat(objImageData.Image, objOptions.GetFileName(), objOptions.ImageFormat, objOptions.ImageQuality)
 
-                    ' IsEnabled chooses between creating a new issue and adding to the existing
+                    ' IsNewIssue chooses between creating a new issue and adding to the existing
                     ' issue chosen in the form.
-                    If objOptions.IsEnabled() Then
+                    If objOptions.IsNewIssue() Then
                         'CREATE NEW ISSUE
-                        intIssueTypeID = objOptions.GetPriority()
+                        intIssueTypeID = objOptions.GetIssueTypeID()
 
-                        strIssueID = JiraRestClient.CreateIssue(objOutput.URL, objProxy, objLoginHelper.UserName, objLoginHelper.Password, objOptions.GetName(), intIssueTypeID, objOptions.Summary, objOptions.Description, objResult, strErrorMessage)
+                        strIssueID = JiraRestClient.CreateIssue(objOutput.URL, objProxy, objLoginHelper.UserName, objLoginHelper.Password, objOptions.GetProjectKey(), intIssueTypeID, objOptions.Summary, objOptions.Description, objResult, strErrorMessage)
 
                         Select Case objResult
                             Case JiraRestClient.JiraResult.Success
@@ -262,9 +261,9 @@ Namespace MELVANIA.Output.Outputs.Jira
                     Else
                         'SET EXISTING ISSUE INFOS
                         intIssueTypeID = objOutput.LastIssueTypeID
-                        ' The key is the GetName value, then JiraSeparator, then the issue number.
+                        ' The key is the project key, then JiraSeparator, then the issue number.
                         ' The number is later recovered by splitting this key on '-'.
-                        strIssueID = objOptions.GetName() & JiraSeparator & CStr(objOptions.IssueID)
+                        strIssueID = objOptions.GetProjectKey() & JiraSeparator & CStr(objOptions.IssueID)
 
                         'ADD COMMENT
                         If Not String.IsNullOrEmpty(objOptions.Comment) Then

@@ -19,10 +19,6 @@ Namespace StringTable
         Public Shared Function GetString(intID As Integer) As String
             Return CStr(intID)
         End Function
-
-        Public Shared Function l56H0eyG2U(intID As Integer) As String
-            Return CStr(intID)
-        End Function
     End Class
 
 End Namespace

@@ -15,7 +15,7 @@ Namespace MELVANIA.Output.Outputs.Jira
             lstErrors.AddRange(ErrorMessages)
             lstErrors.AddRange(Errors.Values)
 
-            Return String.Join(StringTable.ResourceStrings.l56H0eyG2U(354), lstErrors)
+            Return String.Join(StringTable.ResourceStrings.GetString(354), lstErrors)
         End Function
     End Class
 End Namespace

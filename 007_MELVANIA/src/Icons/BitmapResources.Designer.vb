@@ -123,7 +123,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap09() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetBugTrackerNetBitmap16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(17238), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -133,7 +133,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap10() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetBugTrackerNetBitmap64x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(17280), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -183,7 +183,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap15() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetDoneDoneBitmap16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(17454), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -193,7 +193,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap16() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetDoneDoneBitmap64x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(17486), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -343,7 +343,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap31() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetJiraBitmap16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(17894), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -353,7 +353,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap32() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetJiraBitmap64x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(17918), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -463,7 +463,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap43() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetTwitPicBitmap16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(18230), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -473,7 +473,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap44() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetTwitPicBitmap64x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(18260), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -523,7 +523,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap49() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetYouTrackBitmap16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(18402), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
@@ -533,7 +533,7 @@ Namespace Icons
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property GetBitmap50() As System.Drawing.Bitmap
+        Friend ReadOnly Property GetYouTrackBitmap64x32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject(StringTable.ResourceStrings.GetString(18434), resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)

@@ -37,13 +37,13 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
 
         Protected Overrides ReadOnly Property Image64x32 As Image
             Get
-                Return Icons.BitmapResources.GetBitmap10()
+                Return Icons.BitmapResources.GetBugTrackerNetBitmap64x32()
             End Get
         End Property
 
         Protected Overrides ReadOnly Property Image16x16 As System.Drawing.Image
             Get
-                Return Icons.BitmapResources.GetBitmap09()
+                Return Icons.BitmapResources.GetBugTrackerNetBitmap16x16()
             End Get
         End Property
 

@@ -46,13 +46,13 @@ Partial Public Class OutputAddInDoneDone
 
     Protected Overrides ReadOnly Property Image64x32() As Image
         Get
-            Return Icons.BitmapResources.GetBitmap16()
+            Return Icons.BitmapResources.GetDoneDoneBitmap64x32()
         End Get
     End Property
 
     Protected Overrides ReadOnly Property Image16x16() As Image
         Get
-            Return Icons.BitmapResources.GetBitmap15()
+            Return Icons.BitmapResources.GetDoneDoneBitmap16x16()
         End Get
     End Property
 

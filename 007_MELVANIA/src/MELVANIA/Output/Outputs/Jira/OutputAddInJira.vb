@@ -39,13 +39,13 @@ Namespace MELVANIA.Output.Outputs.Jira
 
         Protected Overrides ReadOnly Property Image64x32 As Image
             Get
-                Return BitmapResources.GetBitmap32()
+                Return BitmapResources.GetJiraBitmap64x32()
             End Get
         End Property
 
         Protected Overrides ReadOnly Property Image16x16 As Image
             Get
-                Return BitmapResources.GetBitmap31()
+                Return BitmapResources.GetJiraBitmap16x16()
             End Get
         End Property
 

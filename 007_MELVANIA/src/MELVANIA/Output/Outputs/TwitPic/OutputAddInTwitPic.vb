@@ -36,13 +36,13 @@ Public Class OutputAddInTwitPic
 
     Protected Overrides ReadOnly Property Image64x32 As Image
         Get
-            Return Icons.BitmapResources.GetBitmap44()
+            Return Icons.BitmapResources.GetTwitPicBitmap64x32()
         End Get
     End Property
 
     Protected Overrides ReadOnly Property Image16x16 As Image
         Get
-            Return Icons.BitmapResources.GetBitmap43()
+            Return Icons.BitmapResources.GetTwitPicBitmap16x16()
         End Get
     End Property
 

@@ -35,12 +35,12 @@ Namespace MELVANIA.Output.Outputs.YouTrack
     End Property
     Protected Overrides ReadOnly Property Image64x32 As Image
       Get
-        Return Icons.BitmapResources.GetBitmap50()
+        Return Icons.BitmapResources.GetYouTrackBitmap64x32()
       End Get
     End Property
     Protected Overrides ReadOnly Property Image16x16 As Image
       Get
-        Return Icons.BitmapResources.GetBitmap49()
+        Return Icons.BitmapResources.GetYouTrackBitmap16x16()
       End Get
     End Property
     Protected Overrides ReadOnly Property Editable As Boolean

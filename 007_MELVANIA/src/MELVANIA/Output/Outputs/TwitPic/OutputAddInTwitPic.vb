@@ -162,7 +162,7 @@ Public Class OutputAddInTwitPic
             Dim strItemUrl As String = String.Empty
 
             ' Only three things end this loop: Success leaves it, FatalError reports an error, and
-            ' a False from Login returns RetryOrCancelLater. Any other upload result calls
+            ' a False from Login returns Canceled. Any other upload result calls
             ' LoginFailed and tries again.
             Do
                 If objLoginHelper.Login = False Then
@@ -210,7 +210,7 @@ Public Class OutputAddInTwitPic
             If objSendOptions.OpenItemInBrowser Then
                 Dim strErrorMessage As String = String.Empty
                 ' The upload has already succeeded at this point. A browser failure still reports
-                ' the whole send as Error with the browser's message.
+                ' the whole send as Failed with the browser's message.
                 If BrowserHelper.OpenURLInDefaultBrowser(strItemUrl, strErrorMessage) = False Then
                     objSendResult.Result = enumSendResult.Failed
                     objSendResult.ResultMessage = strErrorMessage

@@ -137,7 +137,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
         Protected Overrides Sub SendAsync(ByVal objOutput As clsOutputBugTrackerNET, ByVal objImageData As ImageData, ByVal objSendOptions As clsBugTrackerNETSendOptions, ByVal objSendResult As SendResult)
             Try
                 Dim intBugID As Integer = objSendOptions.BugID
-                Dim objOutputImageFormat As New OutputImageFormat(objImageData.Image, objSendOptions.OutputImageFormatMode, objSendOptions.ImageFormat, objSendOptions.ImageQuality)
+                Dim objOutputImageFormat As New OutputImageFormat(objImageData.Image, objSendOptions.FileName, objSendOptions.ImageFormat, objSendOptions.ImageQuality)
                 ' Base64 output can contain '+', '/' and '=', which a form-urlencoded body would
                 ' otherwise misread, so the data is URL-encoded as well. This is done once,
                 ' outside the loop, so a retry after a failed login reuses the same bytes.

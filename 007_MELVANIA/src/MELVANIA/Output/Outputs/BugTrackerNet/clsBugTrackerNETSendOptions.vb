@@ -12,7 +12,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
         ''' <summary>
         ''' The file name of the image, without extension.
         ''' </summary>
-        Public ReadOnly Property OutputImageFormatMode As String
+        Public ReadOnly Property FileName As String
         Public ReadOnly Property ImageFormat As enumImageFormat
         Public ReadOnly Property ImageQuality As Integer
         Public ReadOnly Property UseEnvisionAIProjectDescription As Boolean
@@ -22,7 +22,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
         Public Sub New(ByVal intBugID As Integer, ByVal strFileName As String, ByVal intImageFormat As enumImageFormat, ByVal intImageQuality As Integer,
                        ByVal blnNewBug As Boolean, ByVal strComment As String, ByVal blnOpenBugInBrowser As Boolean)
             BugID = intBugID
-            OutputImageFormatMode = strFileName
+            FileName = strFileName
             ImageFormat = intImageFormat
             ImageQuality = intImageQuality
             UseEnvisionAIProjectDescription = blnNewBug

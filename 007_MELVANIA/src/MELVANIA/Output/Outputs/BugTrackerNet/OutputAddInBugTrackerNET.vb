@@ -86,8 +86,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
 
         Protected Overrides Function GetSendOptions(ByVal objFormOwner As System.Windows.Forms.IWin32Window, ByVal objOutput As clsOutputBugTrackerNET, ByVal objImageData As ImageData, ByRef blnCancel As Boolean) As clsBugTrackerNETSendOptions
             Using objForm As New SendOptionsForm(objOutput, objImageData)
-                Dim objDialogResult As DialogResult = objForm.ShowDialog(objFormOwner)
-                If objDialogResult = DialogResult.OK Then
+                If objForm.ShowDialog(objFormOwner) = DialogResult.OK Then
                     Return objForm.CurrentSendOptions
                 Else
                     ' Setting blnCancel tells the caller that the user dismissed the dialog and

@@ -81,8 +81,7 @@ Namespace MELVANIA.Output.Outputs.Jira
                     ' The last project key, issue type and issue number come from the edited
                     ' output, not from the form. Editing the settings therefore keeps the
                     ' remembered choices.
-                    Dim objNew As New OutputJira(objFormOutputEdit.OutputName, objFormOutputEdit.URL, objFormOutputEdit.UseProxy, objFormOutputEdit.ProxyAddress, objFormOutputEdit.ProxyPort, objFormOutputEdit.ProxyUseAuthentication, objFormOutputEdit.ProxyUserName, objFormOutputEdit.ProxyPassword, objFormOutputEdit.LoginType, objFormOutputEdit.UserName, objFormOutputEdit.Password, objFormOutputEdit.FileNameType, objFormOutputEdit.FileNameValue, objFormOutputEdit.ImageFormat, objFormOutputEdit.ImageQuality, objFormOutputEdit.OpenItemInBrowser, objOutput.LastProjectKey, objOutput.LastIssueTypeID, objOutput.LastIssueID)
-                    Return objNew
+                    Return New OutputJira(objFormOutputEdit.OutputName, objFormOutputEdit.URL, objFormOutputEdit.UseProxy, objFormOutputEdit.ProxyAddress, objFormOutputEdit.ProxyPort, objFormOutputEdit.ProxyUseAuthentication, objFormOutputEdit.ProxyUserName, objFormOutputEdit.ProxyPassword, objFormOutputEdit.LoginType, objFormOutputEdit.UserName, objFormOutputEdit.Password, objFormOutputEdit.FileNameType, objFormOutputEdit.FileNameValue, objFormOutputEdit.ImageFormat, objFormOutputEdit.ImageQuality, objFormOutputEdit.OpenItemInBrowser, objOutput.LastProjectKey, objOutput.LastIssueTypeID, objOutput.LastIssueID)
                 End If
 
                 ' Cancelling the form returns Nothing.

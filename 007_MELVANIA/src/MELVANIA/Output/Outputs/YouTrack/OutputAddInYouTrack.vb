@@ -171,8 +171,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
 
               ' Assigned before the browser step, so the remembered login, project and issue are
               ' already on the result if opening the browser fails.
-              Dim objNewOutput As clsOutputYouTrack = New clsOutputYouTrack(objOutput.Name, objOutput.URL, objOutput.UseProxy, objOutput.ProxyAddress, objOutput.ProxyPort, objOutput.ProxyUseAuthentication, objOutput.ProxyUserName, objOutput.ProxyPassword, objLoginHelper.RememberLoginType, objLoginHelper.RememberUserName, objLoginHelper.RememberPassword, objOutput.FileNameType, objOutput.FileNameValue, objOutput.ImageFormat, objOutput.ImageQuality, objOutput.OpenItemInBrowser, strProjectID, strIssueID)
-              objSendResult.UpdateOutput = objNewOutput
+              objSendResult.UpdateOutput = New clsOutputYouTrack(objOutput.Name, objOutput.URL, objOutput.UseProxy, objOutput.ProxyAddress, objOutput.ProxyPort, objOutput.ProxyUseAuthentication, objOutput.ProxyUserName, objOutput.ProxyPassword, objLoginHelper.RememberLoginType, objLoginHelper.RememberUserName, objLoginHelper.RememberPassword, objOutput.FileNameType, objOutput.FileNameValue, objOutput.ImageFormat, objOutput.ImageQuality, objOutput.OpenItemInBrowser, strProjectID, strIssueID)
 
               'Open issue in browser
               If objUploadOptions.OpenItemInBrowser Then

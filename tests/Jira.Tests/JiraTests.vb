@@ -44,7 +44,7 @@ Public Class JiraTests
         Dim objArgs() As Object = {m_objFixture.ApiUrl("project"), Nothing, JiraFixture.USER, JiraFixture.PASSWORD, Nothing, Nothing}
         Dim objProjects As Object = m_objFixture.Client("GetProjects", objArgs)
         objArgs(0) = m_objFixture.ApiUrl("issue/createmeta?expand=projects.issuetypes.fields")
-        Dim objProjectsResponse As Object = m_objFixture.Client("GetProjectList", objArgs)
+        Dim objProjectsResponse As Object = m_objFixture.Client("GetProjectIssueTypes", objArgs)
 
         Dim strPresets As String = Nothing
         Dim objEditArgs() As Object = {m_objFixture.GetOutput(m_objFixture.BaseUrl, JiraFixture.PASSWORD), NewImage(), objProjects, objProjectsResponse, Nothing}

@@ -50,7 +50,7 @@ Partial Friend Class JiraRestClient
     ''' Fetches create metadata with issue types and their fields expanded for each project. The
     ''' error mapping matches GetProjects.
     ''' </summary>
-    Friend Shared Function GetProjectList(ByVal jurl As String, ByVal proxy As WebProxy, ByVal strLogin As String, _
+    Friend Shared Function GetProjectIssueTypes(ByVal jurl As String, ByVal proxy As WebProxy, ByVal strLogin As String, _
                                                       ByVal strPassword As String, ByRef intTestResult As JiraResult, _
                                                       ByRef strErrorMsg As String) As JiraProjectsResponse
         Dim objIssueTypesData As JiraProjectsResponse = Nothing

@@ -201,8 +201,8 @@ Namespace MELVANIA.Output.Outputs.Jira
                             Return
                     End Select
 
-                    'GET PROJECT LIST
-                    Dim objProjectsResponse As JiraProjectsResponse = JiraRestClient.GetProjectList(objOutput.URL, objProxy, objLoginHelper.UserName, objLoginHelper.Password, objResult, strErrorMessage)
+                    'GET PROJECT ISSUE TYPES
+                    Dim objProjectsResponse As JiraProjectsResponse = JiraRestClient.GetProjectIssueTypes(objOutput.URL, objProxy, objLoginHelper.UserName, objLoginHelper.Password, objResult, strErrorMessage)
 
                     Select Case objResult
                         Case JiraRestClient.JiraResult.Success

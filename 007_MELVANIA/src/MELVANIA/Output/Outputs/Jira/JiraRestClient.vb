@@ -246,13 +246,13 @@ Partial Friend Class JiraRestClient
     ''' <param name="password">Password.</param>
     ''' <returns>Returns a JSON string of data.</returns>
     Private Shared Function InputData(ByVal url As String, ByVal proxy As WebProxy, ByVal login As String, ByVal password As String, ByVal postData As String) As String
-        Dim wrGETURL As WebRequest = WebRequest.Create(url)
-        wrGETURL.Proxy = proxy
-        wrGETURL.Method = "POST"
-        wrGETURL.ContentType = "application/json"
+        Dim wrPOSTURL As WebRequest = WebRequest.Create(url)
+        wrPOSTURL.Proxy = proxy
+        wrPOSTURL.Method = "POST"
+        wrPOSTURL.ContentType = "application/json"
 
         Dim authInfo As String = Convert.ToBase64String(Encoding.ASCII.GetBytes(String.Format("{0}:{1}", login, password)))
-        wrGETURL.Headers.Add("Authorization", "Basic " + authInfo)
+        wrPOSTURL.Headers.Add("Authorization", "Basic " + authInfo)
 
         ' The body is UTF-8, so ContentLength must be the byte count, not the string length. For
         ' example, "é" takes 2 bytes.
@@ -260,16 +260,16 @@ Partial Friend Class JiraRestClient
         Dim byteData() As Byte = objEncoding.GetBytes(postData)
 
         'Set Request content length
-        wrGETURL.ContentLength = byteData.Length
+        wrPOSTURL.ContentLength = byteData.Length
 
         ' The body must be fully written and the stream closed before GetResponse sends the
         ' request.
-        Using strReader As IO.Stream = wrGETURL.GetRequestStream
-            strReader.Write(byteData, 0, byteData.Length)
-            strReader.Close()
+        Using stream As IO.Stream = wrPOSTURL.GetRequestStream
+            stream.Write(byteData, 0, byteData.Length)
+            stream.Close()
         End Using
 
-        Using strReader As IO.StreamReader = New IO.StreamReader(wrGETURL.GetResponse().GetResponseStream)
+        Using strReader As IO.StreamReader = New IO.StreamReader(wrPOSTURL.GetResponse().GetResponseStream)
             Return strReader.ReadToEnd()
         End Using
     End Function
@@ -283,11 +283,11 @@ Partial Friend Class JiraRestClient
     Private Shared Function OutputFile(ByVal url As String, ByVal proxy As WebProxy, ByVal login As String, ByVal password As String, ByVal objOutputFile As MELVANIA.Core.Output.OutputImageFormat) As String
         ' The boundary changes with each call because it comes from the current tick count in hex.
         Dim strBoundary As String = "----------" & DateTime.Now.Ticks.ToString("x")
-        Dim wrGETURL As WebRequest = WebRequest.Create(url)
-        wrGETURL.Proxy = proxy
+        Dim wrPOSTURL As WebRequest = WebRequest.Create(url)
+        wrPOSTURL.Proxy = proxy
 
-        wrGETURL.Method = WebRequestMethods.Http.Post
-        wrGETURL.ContentType = "multipart/form-data; boundary=" & strBoundary
+        wrPOSTURL.Method = WebRequestMethods.Http.Post
+        wrPOSTURL.ContentType = "multipart/form-data; boundary=" & strBoundary
 
         Dim sbPostBody As New StringBuilder
         sbPostBody.Append("--" & strBoundary)
@@ -307,23 +307,23 @@ Partial Friend Class JiraRestClient
             strBoundary & "--" & vbCrLf)
 
         ' Jira refuses attachment uploads that lack this header, because of its XSRF check.
-        wrGETURL.Headers.Add("X-Atlassian-Token", "nocheck")
+        wrPOSTURL.Headers.Add("X-Atlassian-Token", "nocheck")
 
         Dim authInfo As String = Convert.ToBase64String(Encoding.ASCII.GetBytes(String.Format("{0}:{1}", login, password)))
-        wrGETURL.Headers.Add("Authorization", "Basic " + authInfo)
+        wrPOSTURL.Headers.Add("Authorization", "Basic " + authInfo)
 
         ' This length must equal the three writes below exactly. For example, 120 header bytes +
         ' 50,000 image bytes + 46 end bytes = 50,166.
-        wrGETURL.ContentLength = bytPostBody.Length + objOutputFile.ImageBytes.Length + bytEndBoundary.Length
+        wrPOSTURL.ContentLength = bytPostBody.Length + objOutputFile.ImageBytes.Length + bytEndBoundary.Length
 
-        Using stream As IO.Stream = wrGETURL.GetRequestStream
+        Using stream As IO.Stream = wrPOSTURL.GetRequestStream
             stream.Write(bytPostBody, 0, bytPostBody.Length)
             stream.Write(objOutputFile.ImageBytes, 0, objOutputFile.ImageBytes.Length)
             stream.Write(bytEndBoundary, 0, bytEndBoundary.Length)
             stream.Close()
         End Using
 
-        Using strReader As IO.StreamReader = New IO.StreamReader(wrGETURL.GetResponse().GetResponseStream)
+        Using strReader As IO.StreamReader = New IO.StreamReader(wrPOSTURL.GetResponse().GetResponseStream)
             Return strReader.ReadToEnd()
         End Using
     End Function

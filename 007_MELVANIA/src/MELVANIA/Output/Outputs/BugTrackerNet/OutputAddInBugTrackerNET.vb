@@ -37,13 +37,13 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
 
         Protected Overrides ReadOnly Property Image64x32 As Image
             Get
-                Return Icons.BitmapResources.GetBitmap10()
+                Return Icons.BitmapResources.GetBugTrackerNetBitmap64x32()
             End Get
         End Property
 
         Protected Overrides ReadOnly Property Image16x16 As System.Drawing.Image
             Get
-                Return Icons.BitmapResources.GetBitmap09()
+                Return Icons.BitmapResources.GetBugTrackerNetBitmap16x16()
             End Get
         End Property
 
@@ -86,8 +86,7 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
 
         Protected Overrides Function GetSendOptions(ByVal objFormOwner As System.Windows.Forms.IWin32Window, ByVal objOutput As clsOutputBugTrackerNET, ByVal objImageData As ImageData, ByRef blnCancel As Boolean) As clsBugTrackerNETSendOptions
             Using objForm As New SendOptionsForm(objOutput, objImageData)
-                Dim objDialogResult As DialogResult = objForm.ShowDialog(objFormOwner)
-                If objDialogResult = DialogResult.OK Then
+                If objForm.ShowDialog(objFormOwner) = DialogResult.OK Then
                     Return objForm.CurrentSendOptions
                 Else
                     ' Setting blnCancel tells the caller that the user dismissed the dialog and
@@ -131,13 +130,13 @@ Namespace MELVANIA.Output.Outputs.BugTrackerNet
         Protected Overrides Function DeserializeOutput(ByVal objOutputValues As OutputValueCollection) As clsOutputBugTrackerNET
             ' Each setting has a fallback for when its key is missing. The passwords are decrypted
             ' here to reverse the Encrypt calls in SerializeOutput.
-            Return New clsOutputBugTrackerNET(objOutputValues("Name", Me.Name).Value, objOutputValues("URL", String.Empty).Value, CBool(objOutputValues("UseProxy", CStr(False)).Value), objOutputValues("ProxyAddress", String.Empty).Value, CInt(objOutputValues("ProxyPort", CStr(8080)).Value), CBool(objOutputValues("ProxyUseAuthentication", CStr(False)).Value), objOutputValues("ProxyUserName", String.Empty).Value, CryptHelper.Decrypt(objOutputValues("ProxyPassword", String.Empty).Value), CType(CInt(objOutputValues("LoginType", CStr(1)).Value), enumLoginType), objOutputValues("UserName", String.Empty).Value, CryptHelper.Decrypt(objOutputValues("Password", String.Empty).Value), CType(CInt(objOutputValues("FileNameType", CStr(1)).Value), enumFileNameType), objOutputValues("FileNameValue", OutputHelper.GetDefaultFileNameText).Value, CType(CInt(objOutputValues("ImageFormat", CStr(1)).Value), enumImageFormat), CInt(objOutputValues("ImageQuality", CStr(100)).Value), CBool(objOutputValues("OpenItemInBrowser", CStr(True)).Value), CInt(objOutputValues("LastBugID", CStr(1)).Value))
+            Return New clsOutputBugTrackerNET(objOutputValues("Name", Me.Name).Value, objOutputValues("URL", String.Empty).Value, CBool(objOutputValues("UseProxy", CStr(False)).Value), objOutputValues("ProxyAddress", String.Empty).Value, CInt(objOutputValues("ProxyPort", CStr(8080)).Value), CBool(objOutputValues("ProxyUseAuthentication", CStr(False)).Value), objOutputValues("ProxyUserName", String.Empty).Value, CryptHelper.Decrypt(objOutputValues("ProxyPassword", String.Empty).Value), CType(CInt(objOutputValues("LoginType", CStr(enumLoginType.OnDemand)).Value), enumLoginType), objOutputValues("UserName", String.Empty).Value, CryptHelper.Decrypt(objOutputValues("Password", String.Empty).Value), CType(CInt(objOutputValues("FileNameType", CStr(enumFileNameType.FixedText)).Value), enumFileNameType), objOutputValues("FileNameValue", OutputHelper.GetDefaultFileNameText).Value, CType(CInt(objOutputValues("ImageFormat", CStr(enumImageFormat.Png)).Value), enumImageFormat), CInt(objOutputValues("ImageQuality", CStr(100)).Value), CBool(objOutputValues("OpenItemInBrowser", CStr(True)).Value), CInt(objOutputValues("LastBugID", CStr(1)).Value))
         End Function
 
         Protected Overrides Sub SendAsync(ByVal objOutput As clsOutputBugTrackerNET, ByVal objImageData As ImageData, ByVal objSendOptions As clsBugTrackerNETSendOptions, ByVal objSendResult As SendResult)
             Try
                 Dim intBugID As Integer = objSendOptions.BugID
-                Dim objOutputImageFormat As New OutputImageFormat(objImageData.Image, objSendOptions.OutputImageFormatMode, objSendOptions.ImageFormat, objSendOptions.ImageQuality)
+                Dim objOutputImageFormat As New OutputImageFormat(objImageData.Image, objSendOptions.FileName, objSendOptions.ImageFormat, objSendOptions.ImageQuality)
                 ' Base64 output can contain '+', '/' and '=', which a form-urlencoded body would
                 ' otherwise misread, so the data is URL-encoded as well. This is done once,
                 ' outside the loop, so a retry after a failed login reuses the same bytes.

@@ -35,12 +35,12 @@ Namespace MELVANIA.Output.Outputs.YouTrack
     End Property
     Protected Overrides ReadOnly Property Image64x32 As Image
       Get
-        Return Icons.BitmapResources.GetBitmap50()
+        Return Icons.BitmapResources.GetYouTrackBitmap64x32()
       End Get
     End Property
     Protected Overrides ReadOnly Property Image16x16 As Image
       Get
-        Return Icons.BitmapResources.GetBitmap49()
+        Return Icons.BitmapResources.GetYouTrackBitmap16x16()
       End Get
     End Property
     Protected Overrides ReadOnly Property Editable As Boolean
@@ -112,7 +112,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
     Protected Overrides Function DeserializeOutput(ByVal objOutputValues As OutputValueCollection) As clsOutputYouTrack
       ' Each lookup gives a default for a missing key. CInt and CBool throw if a stored value
       ' cannot be converted.
-      Return New clsOutputYouTrack(objOutputValues("Name", Me.Name).Value, objOutputValues("URL", "").Value, CBool(objOutputValues("UseProxy", CStr(False)).Value), objOutputValues("ProxyAddress", "").Value, CInt(objOutputValues("ProxyPort", CStr(8080)).Value), CBool(objOutputValues("ProxyUseAuthentication", CStr(False)).Value), objOutputValues("ProxyUserName", String.Empty).Value, CryptHelper.Decrypt(objOutputValues("ProxyPassword", String.Empty).Value), CType(CInt(objOutputValues("LoginType", CStr(1)).Value), enumLoginType), objOutputValues("UserName", "").Value, CryptHelper.Decrypt(objOutputValues("Password", "").Value), CType(CInt(objOutputValues("FileNameType", CStr(1)).Value), enumFileNameType), objOutputValues("FileNameValue", OutputHelper.GetDefaultFileNameText()).Value, CType(CInt(objOutputValues("ImageFormat", CStr(1)).Value), enumImageFormat), CInt(objOutputValues("ImageQuality", CStr(100)).Value), CBool(objOutputValues("OpenItemInBrowser", CStr(True)).Value), objOutputValues("LastProjectID", String.Empty).Value, objOutputValues("LastIssueID", String.Empty).Value)
+      Return New clsOutputYouTrack(objOutputValues("Name", Me.Name).Value, objOutputValues("URL", "").Value, CBool(objOutputValues("UseProxy", CStr(False)).Value), objOutputValues("ProxyAddress", "").Value, CInt(objOutputValues("ProxyPort", CStr(8080)).Value), CBool(objOutputValues("ProxyUseAuthentication", CStr(False)).Value), objOutputValues("ProxyUserName", String.Empty).Value, CryptHelper.Decrypt(objOutputValues("ProxyPassword", String.Empty).Value), CType(CInt(objOutputValues("LoginType", CStr(enumLoginType.OnDemand)).Value), enumLoginType), objOutputValues("UserName", "").Value, CryptHelper.Decrypt(objOutputValues("Password", "").Value), CType(CInt(objOutputValues("FileNameType", CStr(enumFileNameType.FixedText)).Value), enumFileNameType), objOutputValues("FileNameValue", OutputHelper.GetDefaultFileNameText()).Value, CType(CInt(objOutputValues("ImageFormat", CStr(enumImageFormat.Png)).Value), enumImageFormat), CInt(objOutputValues("ImageQuality", CStr(100)).Value), CBool(objOutputValues("OpenItemInBrowser", CStr(True)).Value), objOutputValues("LastProjectID", String.Empty).Value, objOutputValues("LastIssueID", String.Empty).Value)
     End Function
 
     ''' <summary>
@@ -171,8 +171,7 @@ Namespace MELVANIA.Output.Outputs.YouTrack
 
               ' Assigned before the browser step, so the remembered login, project and issue are
               ' already on the result if opening the browser fails.
-              Dim objNewOutput As clsOutputYouTrack = New clsOutputYouTrack(objOutput.Name, objOutput.URL, objOutput.UseProxy, objOutput.ProxyAddress, objOutput.ProxyPort, objOutput.ProxyUseAuthentication, objOutput.ProxyUserName, objOutput.ProxyPassword, objLoginHelper.RememberLoginType, objLoginHelper.RememberUserName, objLoginHelper.RememberPassword, objOutput.FileNameType, objOutput.FileNameValue, objOutput.ImageFormat, objOutput.ImageQuality, objOutput.OpenItemInBrowser, strProjectID, strIssueID)
-              objSendResult.UpdateOutput = objNewOutput
+              objSendResult.UpdateOutput = New clsOutputYouTrack(objOutput.Name, objOutput.URL, objOutput.UseProxy, objOutput.ProxyAddress, objOutput.ProxyPort, objOutput.ProxyUseAuthentication, objOutput.ProxyUserName, objOutput.ProxyPassword, objLoginHelper.RememberLoginType, objLoginHelper.RememberUserName, objLoginHelper.RememberPassword, objOutput.FileNameType, objOutput.FileNameValue, objOutput.ImageFormat, objOutput.ImageQuality, objOutput.OpenItemInBrowser, strProjectID, strIssueID)
 
               'Open issue in browser
               If objUploadOptions.OpenItemInBrowser Then

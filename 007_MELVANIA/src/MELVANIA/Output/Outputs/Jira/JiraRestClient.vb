@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Text
 Imports System.Web
 
-Namespace Jira
+Namespace MELVANIA.Output.Outputs.Jira
 Partial Friend Class JiraRestClient
 
     ''' <summary>
@@ -50,16 +50,16 @@ Partial Friend Class JiraRestClient
     ''' Fetches create metadata with issue types and their fields expanded for each project. The
     ''' error mapping matches GetProjects.
     ''' </summary>
-    Friend Shared Function GetProjectList(ByVal jurl As String, ByVal proxy As WebProxy, ByVal strLogin As String, _
+    Friend Shared Function GetProjectIssueTypes(ByVal jurl As String, ByVal proxy As WebProxy, ByVal strLogin As String, _
                                                       ByVal strPassword As String, ByRef intTestResult As JiraResult, _
-                                                      ByRef strErrorMsg As String) As Dialogs.JiraProjectsResponse
-        Dim objIssueTypesData As Dialogs.JiraProjectsResponse = Nothing
+                                                      ByRef strErrorMsg As String) As JiraProjectsResponse
+        Dim objIssueTypesData As JiraProjectsResponse = Nothing
         Try
             Dim issueUrl As String = BuildUrl(jurl, "issue/createmeta?expand=projects.issuetypes.fields")
             Dim jsonString As String = GetOutputData(issueUrl, proxy, strLogin, strPassword)
 
             intTestResult = JiraResult.Success
-            objIssueTypesData = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of Dialogs.JiraProjectsResponse)(jsonString)
+            objIssueTypesData = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of JiraProjectsResponse)(jsonString)
 
         Catch webEx As Net.WebException
             If TypeOf (webEx.Response) Is HttpWebResponse Then
@@ -105,7 +105,7 @@ Partial Friend Class JiraRestClient
             intTestResult = JiraResult.Success
 
             ' Only Key is read from the response.
-            Dim objNewIssueInfo As ApiKeys.ApiKeyResult = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ApiKeys.ApiKeyResult)(jsonString)
+            Dim objNewIssueInfo As CreatedIssueResponse = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of CreatedIssueResponse)(jsonString)
 
             strKey = objNewIssueInfo.Key
         Catch webEx As Net.WebException
@@ -119,7 +119,7 @@ Partial Friend Class JiraRestClient
                     ' strErrorMsg.
                     Case Net.HttpStatusCode.BadRequest
                         intTestResult = JiraResult.Failed
-                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorReporting.ErrorResponse)(objResponse).GetAllMessages()
+                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorResponse)(objResponse).GetAllMessages()
                         strKey = String.Empty
                     Case Else
                         MELVANIA.Core.LogHelper.WriteLog(webEx)
@@ -163,7 +163,7 @@ Partial Friend Class JiraRestClient
                         intCommentStatus = JiraResult.InvalidUsernameOrPassword
                     Case Net.HttpStatusCode.BadRequest
                         intCommentStatus = JiraResult.Failed
-                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorReporting.ErrorResponse)(objResponse).GetAllMessages()
+                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorResponse)(objResponse).GetAllMessages()
                     Case Else
                         MELVANIA.Core.LogHelper.WriteLog(webEx)
                         intCommentStatus = JiraResult.Failed
@@ -198,10 +198,10 @@ Partial Friend Class JiraRestClient
                         intAttachmentStatus = JiraResult.InvalidUsernameOrPassword
                     Case Net.HttpStatusCode.Forbidden
                         intAttachmentStatus = JiraResult.Failed
-                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorReporting.ErrorResponse)(objResponse).GetAllMessages()
+                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorResponse)(objResponse).GetAllMessages()
                     Case Net.HttpStatusCode.NotFound
                         intAttachmentStatus = JiraResult.Failed
-                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorReporting.ErrorResponse)(objResponse).GetAllMessages()
+                        strErrorMsg = MELVANIA.Output.Outputs.JsonHelper.FromJson(Of ErrorResponse)(objResponse).GetAllMessages()
                     Case Else
                         MELVANIA.Core.LogHelper.WriteLog(webEx)
                         intAttachmentStatus = JiraResult.Failed
@@ -246,13 +246,13 @@ Partial Friend Class JiraRestClient
     ''' <param name="password">Password.</param>
     ''' <returns>Returns a JSON string of data.</returns>
     Private Shared Function InputData(ByVal url As String, ByVal proxy As WebProxy, ByVal login As String, ByVal password As String, ByVal postData As String) As String
-        Dim wrGETURL As WebRequest = WebRequest.Create(url)
-        wrGETURL.Proxy = proxy
-        wrGETURL.Method = "POST"
-        wrGETURL.ContentType = "application/json"
+        Dim wrPOSTURL As WebRequest = WebRequest.Create(url)
+        wrPOSTURL.Proxy = proxy
+        wrPOSTURL.Method = "POST"
+        wrPOSTURL.ContentType = "application/json"
 
         Dim authInfo As String = Convert.ToBase64String(Encoding.ASCII.GetBytes(String.Format("{0}:{1}", login, password)))
-        wrGETURL.Headers.Add("Authorization", "Basic " + authInfo)
+        wrPOSTURL.Headers.Add("Authorization", "Basic " + authInfo)
 
         ' The body is UTF-8, so ContentLength must be the byte count, not the string length. For
         ' example, "é" takes 2 bytes.
@@ -260,16 +260,16 @@ Partial Friend Class JiraRestClient
         Dim byteData() As Byte = objEncoding.GetBytes(postData)
 
         'Set Request content length
-        wrGETURL.ContentLength = byteData.Length
+        wrPOSTURL.ContentLength = byteData.Length
 
         ' The body must be fully written and the stream closed before GetResponse sends the
         ' request.
-        Using strReader As IO.Stream = wrGETURL.GetRequestStream
-            strReader.Write(byteData, 0, byteData.Length)
-            strReader.Close()
+        Using stream As IO.Stream = wrPOSTURL.GetRequestStream
+            stream.Write(byteData, 0, byteData.Length)
+            stream.Close()
         End Using
 
-        Using strReader As IO.StreamReader = New IO.StreamReader(wrGETURL.GetResponse().GetResponseStream)
+        Using strReader As IO.StreamReader = New IO.StreamReader(wrPOSTURL.GetResponse().GetResponseStream)
             Return strReader.ReadToEnd()
         End Using
     End Function
@@ -283,11 +283,11 @@ Partial Friend Class JiraRestClient
     Private Shared Function OutputFile(ByVal url As String, ByVal proxy As WebProxy, ByVal login As String, ByVal password As String, ByVal objOutputFile As MELVANIA.Core.Output.OutputImageFormat) As String
         ' The boundary changes with each call because it comes from the current tick count in hex.
         Dim strBoundary As String = "----------" & DateTime.Now.Ticks.ToString("x")
-        Dim wrGETURL As WebRequest = WebRequest.Create(url)
-        wrGETURL.Proxy = proxy
+        Dim wrPOSTURL As WebRequest = WebRequest.Create(url)
+        wrPOSTURL.Proxy = proxy
 
-        wrGETURL.Method = WebRequestMethods.Http.Post
-        wrGETURL.ContentType = "multipart/form-data; boundary=" & strBoundary
+        wrPOSTURL.Method = WebRequestMethods.Http.Post
+        wrPOSTURL.ContentType = "multipart/form-data; boundary=" & strBoundary
 
         Dim sbPostBody As New StringBuilder
         sbPostBody.Append("--" & strBoundary)
@@ -307,23 +307,23 @@ Partial Friend Class JiraRestClient
             strBoundary & "--" & vbCrLf)
 
         ' Jira refuses attachment uploads that lack this header, because of its XSRF check.
-        wrGETURL.Headers.Add("X-Atlassian-Token", "nocheck")
+        wrPOSTURL.Headers.Add("X-Atlassian-Token", "nocheck")
 
         Dim authInfo As String = Convert.ToBase64String(Encoding.ASCII.GetBytes(String.Format("{0}:{1}", login, password)))
-        wrGETURL.Headers.Add("Authorization", "Basic " + authInfo)
+        wrPOSTURL.Headers.Add("Authorization", "Basic " + authInfo)
 
         ' This length must equal the three writes below exactly. For example, 120 header bytes +
         ' 50,000 image bytes + 46 end bytes = 50,166.
-        wrGETURL.ContentLength = bytPostBody.Length + objOutputFile.ImageBytes.Length + bytEndBoundary.Length
+        wrPOSTURL.ContentLength = bytPostBody.Length + objOutputFile.ImageBytes.Length + bytEndBoundary.Length
 
-        Using stream As IO.Stream = wrGETURL.GetRequestStream
+        Using stream As IO.Stream = wrPOSTURL.GetRequestStream
             stream.Write(bytPostBody, 0, bytPostBody.Length)
             stream.Write(objOutputFile.ImageBytes, 0, objOutputFile.ImageBytes.Length)
             stream.Write(bytEndBoundary, 0, bytEndBoundary.Length)
             stream.Close()
         End Using
 
-        Using strReader As IO.StreamReader = New IO.StreamReader(wrGETURL.GetResponse().GetResponseStream)
+        Using strReader As IO.StreamReader = New IO.StreamReader(wrPOSTURL.GetResponse().GetResponseStream)
             Return strReader.ReadToEnd()
         End Using
     End Function

@@ -1,4 +1,4 @@
-Namespace ErrorReporting
+Namespace MELVANIA.Output.Outputs.Jira
     <System.Runtime.Serialization.DataContract()> _
     Friend Class ErrorResponse
         <System.Runtime.Serialization.DataMember(Name:="errorMessages")> _
@@ -15,7 +15,7 @@ Namespace ErrorReporting
             lstErrors.AddRange(ErrorMessages)
             lstErrors.AddRange(Errors.Values)
 
-            Return String.Join(StringTable.ResourceStrings.l56H0eyG2U(354), lstErrors)
+            Return String.Join(StringTable.ResourceStrings.GetString(354), lstErrors)
         End Function
     End Class
 End Namespace

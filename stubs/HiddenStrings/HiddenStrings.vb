@@ -1,7 +1,6 @@
 ' Stand-in for the hidden-string tables the code looks its texts up in: Localization.StringTable (001 and 002)
-' and StringTable.ResourceStrings (007). The tables themselves are not
-' part of the code and are not decoded here: each lookup returns its own number as text, so every lookup stays
-' distinct.
+' and StringTable.ResourceStrings (007). The tables themselves are not part of the code and are not decoded here:
+' each lookup returns its own number as text, so every lookup stays distinct.
 
 Namespace Localization
 
